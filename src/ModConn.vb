@@ -77,7 +77,7 @@ Module ModConn
             Return False
         End Try
     End Function
-    Public Function LocalConnect(StringCommand As String) As DataTable
+    Public Function LocalConnect(StringCommand As String, ParamArray Values() As Object) As DataTable
         ServerConn()
         Dim dt As New DataTable
         Dim Sqlda As New MySqlDataAdapter
@@ -85,6 +85,9 @@ Module ModConn
             Using LocalCon As New MySqlConnection(StrConnection)
                 LocalCon.Open
                 Using LocalCmd As New MySqlCommand(StringCommand, LocalCon)
+                    For i = 0 To Values.Length - 1
+                        LocalCmd.Parameters.AddWithValue("@p" & i, Values(i))
+                    Next
                     Using sdr As MySqlDataReader = LocalCmd.ExecuteReader
                         dt.Load(sdr, LoadOption.OverwriteChanges)
                     End Using
@@ -100,11 +103,14 @@ Module ModConn
         Return dt
     End Function
 
-    Public Sub EditDatabase(StringCommand As String)
+    Public Sub EditDatabase(StringCommand As String, ParamArray Values() As Object)
         Try
             Dim dbcon As New MySqlConnection(StrConnection)
             dbcon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, dbcon)
+            For i = 0 To Values.Length - 1
+                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
             SQLCom.ExecuteNonQuery
         Catch ex As Exception
             MsgBox(ex.Message)

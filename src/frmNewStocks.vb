@@ -146,7 +146,7 @@ Public Class frmNewStocks
             If prop_no.Contains("(B)") Then
                 Dim newprop As String = prop_no.Replace("(B)", "")
                 Dim newpro As String = newprop & "(A)"
-                For Each MyRow As DataGridViewRow In frmNewDelivery.DeliveryForm.dgDelivery.Rows
+                For Each MyRow As DataGridViewRow In form1.dgDelivery.Rows
                     With MyRow
 
                         If .Cells("clmPropertyNo").Value = newprop Then
@@ -413,7 +413,7 @@ Public Class frmNewStocks
             If prop_no.Contains("(B)") Then
                 Dim newprop As String = prop_no.Replace("(B)", "")
                 Dim newpro As String = newprop & "(A)"
-                For Each MyRow As DataGridViewRow In frmNewDelivery.DeliveryForm.dgDelivery.Rows
+                For Each MyRow As DataGridViewRow In form1.dgDelivery.Rows
                     With MyRow
 
                         If .Cells("clmPropertyNo").Value = newprop Then

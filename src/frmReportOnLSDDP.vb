@@ -101,7 +101,7 @@ Public Class frmReportOnLSDDP
             strSelected = DGProperty.Item(1, e.RowIndex).Value
 
             ' RowCount - 2 skips the empty new-row placeholder at the end of the grid.
-            For x = 0 To DGProperty.RowCount - 2
+            For x As Integer = 0 To DGProperty.RowCount - 2
                 If x = e.RowIndex Then
 
                 Else
@@ -258,7 +258,7 @@ Public Class frmReportOnLSDDP
         If DGProperty.RowCount < 2 Then
 
         Else
-            For x = 0 To DGProperty.RowCount - 2
+            For x As Integer = 0 To DGProperty.RowCount - 2
                 checkproperty = DGProperty.Item(1, x).Value
 
                 ' In Visual Basic a Nothing string also compares equal to "".

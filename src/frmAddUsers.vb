@@ -1,0 +1,2 @@
+Public Class frmAddUsers
+End Class

@@ -1,0 +1,2 @@
+Public Class frmEmployee
+End Class

@@ -1,0 +1,2 @@
+Public Class frmIssuance
+End Class

@@ -1,0 +1,2 @@
+Public Class frmNewOffice
+End Class

@@ -1,0 +1,3 @@
+Public Class frmNewPropertyType
+    Public StrOrigCode As String
+End Class

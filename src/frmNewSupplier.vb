@@ -1,0 +1,2 @@
+Public Class frmNewSupplier
+End Class

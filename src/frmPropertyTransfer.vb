@@ -1,0 +1,3 @@
+Public Class frmPropertyTransfer
+    Public StrProNoTransfer As String
+End Class

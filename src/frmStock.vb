@@ -1,0 +1,2 @@
+Public Class frmStock
+End Class

@@ -1,0 +1,2 @@
+Public Class frmUploadLoading
+End Class

@@ -1,0 +1,28 @@
+#!/usr/bin/env bash
+# Starts SupplyOffice_IS: MariaDB and its two databases, the Excel templates in the folders
+# where the program opens them, an X display if there is none, then the program under Mono.
+set -e
+cd "$(dirname "$0")"
+bash setup-db.sh
+[ -f src/bin/Debug/net48/SupplyOffice_IS.exe ] || dotnet build src/SupplyOfficeIS.vbproj
+# Mono's MyDocuments: the XDG documents folder where one is set, else the home folder.
+docs=$(. "${XDG_CONFIG_HOME:-$HOME/.config}/user-dirs.dirs" 2>/dev/null; echo "${XDG_DOCUMENTS_DIR:-$HOME}")
+mkdir -p "$docs/DORDEFEN-SupplySystemReports" "$docs/NPC-SupplySystemReports"
+if [ -d src/Templates ]; then
+    for f in src/Templates/*; do
+        case "$f" in
+            */IIRUP.xlsx) dest="$docs/NPC-SupplySystemReports" ;;
+            *) dest="$docs/DORDEFEN-SupplySystemReports" ;;
+        esac
+        [ -e "$dest/$(basename "$f")" ] || cp "$f" "$dest/"
+    done
+fi
+if [ -z "$DISPLAY" ]; then
+    export DISPLAY=:99
+    pgrep -x Xvfb >/dev/null || (Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &)
+    sleep 1
+fi
+# The program opens "Resources\Software Documentation Supply Office.pdf" relative to the
+# working folder, so it runs from src/.
+cd src
+MONO_IOMAP=all exec mono bin/Debug/net48/SupplyOffice_IS.exe

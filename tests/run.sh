@@ -1,0 +1,25 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, prepares the test databases, and runs the tests under Mono
+# on an X display. Ends with the line "N passed, N failed"; exits non-zero if any test fails.
+set -eo pipefail
+cd "$(dirname "$0")/.."
+db=${TEST_DB:-supplyoffice_test}
+bash setup-db.sh "$db" "${db}_online"
+dotnet build tests/SupplyOffice_IS.Tests/SupplyOffice_IS.Tests.vbproj 2>&1 | tail -3
+sed -i "s/=supplyoffice_test;/=$db;/; s/=supplyoffice_test_online;/=${db}_online;/" tests/SupplyOffice_IS.Tests/bin/Debug/net48/SupplyOffice_IS.Tests.dll.config
+if [ -z "$DISPLAY" ]; then
+    export DISPLAY=:98
+    pgrep -f "Xvfb :98" >/dev/null || (Xvfb :98 -screen 0 1366x768x24 >/dev/null 2>&1 &)
+    sleep 1
+fi
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+cd tests/SupplyOffice_IS.Tests/bin/Debug/net48
+set +e
+MONO_IOMAP=all mono "$runner" SupplyOffice_IS.Tests.dll -noshadow "$@" 2>&1 | tee "/tmp/$db.log"
+set -eo pipefail
+summary=$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*" "/tmp/$db.log" | tail -1)
+read -r total errors failed skipped <<<"$(echo "$summary" | grep -o "[0-9]*" | xargs)"
+[ -n "$total" ] || { echo "0 passed, 1 failed"; exit 1; }
+echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed"
+[ "$((errors + failed))" = 0 ] && [ "$total" -gt 0 ]
