@@ -34,6 +34,13 @@ Public Module UI
             t.Start()
             WaitFor(Function() FindForm("frmLogin") IsNot Nothing, 60)
             MainForm = FindForm("frmMain")
+            ' Closes the program as its user does before the test domain goes away, or the
+            ' runner fails on the live windows.
+            AddHandler AppDomain.CurrentDomain.DomainUnload,
+                Sub()
+                    Answer(Sub() Forms.frmMain.Close(), "Yes")
+                    t.Join(10000)
+                End Sub
         End If
         Run(Sub()
                 For Each f In Application.OpenForms.Cast(Of Form).ToList()
