@@ -564,9 +564,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
         ' Close the workbook and release resources
         workbook.Close()
         excelApp.Quit()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(worksheet)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(workbook)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+        If System.Runtime.InteropServices.Marshal.IsComObject(worksheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(worksheet)
+        If System.Runtime.InteropServices.Marshal.IsComObject(workbook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(workbook)
+        If System.Runtime.InteropServices.Marshal.IsComObject(excelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
     End Sub
     Public Function DisplayRecord(ByVal StrType As String) As String
 

@@ -19,17 +19,39 @@ Partial Class frmUploadLoading
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.lblWait = New System.Windows.Forms.Label()
+        Me.pbWait = New System.Windows.Forms.ProgressBar()
         Me.SuspendLayout()
+        '
+        'lblWait
+        '
+        Me.lblWait.Location = New System.Drawing.Point(20, 15)
+        Me.lblWait.Name = "lblWait"
+        Me.lblWait.Size = New System.Drawing.Size(320, 23)
+        Me.lblWait.Text = "Uploading data, please wait..."
+        '
+        'pbWait
+        '
+        Me.pbWait.Location = New System.Drawing.Point(20, 45)
+        Me.pbWait.Name = "pbWait"
+        Me.pbWait.Size = New System.Drawing.Size(320, 20)
+        Me.pbWait.Style = System.Windows.Forms.ProgressBarStyle.Marquee
         '
         'frmUploadLoading
         '
-        Me.ClientSize = New System.Drawing.Size(520, 200)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.ClientSize = New System.Drawing.Size(360, 85)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.lblWait)
+        Me.Controls.Add(Me.pbWait)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Name = "frmUploadLoading"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Supply Office Information System"
+        Me.Text = "Please Wait"
+        Me.TopMost = True
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents lblWait As System.Windows.Forms.Label
+    Friend WithEvents pbWait As System.Windows.Forms.ProgressBar
 End Class
