@@ -110,6 +110,7 @@ Public Class frmRPCI
         ' Loads at most 15 rows starting at offset scrollVal, which a new search does not reset.
         pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
         con.Close()
+        DGSummary.DataSource = Nothing
         DGSummary.DataSource = pagingDS
         DGSummary.DataMember = "property_list"
         Button3.Enabled = False

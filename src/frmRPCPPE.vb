@@ -118,6 +118,7 @@ Public Class frmRPCPPE
         ' each page re-runs the whole query.
         pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
         connection.Close()
+        DGSummary.DataSource = Nothing
         DGSummary.DataSource = pagingDS
         DGSummary.DataMember = "property_list"
 

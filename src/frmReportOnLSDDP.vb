@@ -3,10 +3,10 @@ Imports MySql.Data.MySqlClient
 Public Class frmReportOnLSDDP
     Dim UnserviceablePro As New clsUnserviceableProp
     Public Sub frmReportOnLSDDP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' When the form is shown modally the officer list and report number are not filled here,
-        ' so the caller must fill the public controls itself.
+        ' When the form is shown modally the officer list is not filled here, so the caller must
+        ' fill the public controls itself; the report number is still made here.
         If Me.Modal = True Then
-
+            lblRLSDDP.Text = UnserviceablePro.StrRLSDDPNo(DTSubmitted.Value, cbAccountable.Text)
         Else
             NormalLoad()
         End If

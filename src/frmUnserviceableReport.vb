@@ -59,7 +59,7 @@ Public Class frmUnserviceableReport
 
             Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no"
             Dim conn As New MySqlConnection(connString)
 
@@ -129,7 +129,7 @@ Public Class frmUnserviceableReport
 
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
                                 Like @search and tbl_property.fund_cluster = @cluster"
@@ -162,7 +162,7 @@ Public Class frmUnserviceableReport
                 ' neither bracket.
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
                                 Like @search and tbl_property.amount/tbl_property.qty < 15000"
@@ -187,7 +187,7 @@ Public Class frmUnserviceableReport
                 Dim connString = ModConn.ServerConnString()
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
                                 Like @search and tbl_property.amount/tbl_property.qty >= 15000"
@@ -223,6 +223,7 @@ Public Class frmUnserviceableReport
             conn.Open()
             pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
             conn.Close()
+            DGSummary.DataSource = Nothing
             DGSummary.DataSource = pagingDS
             DGSummary.DataMember = "property_list"
             Button3.Enabled = False
@@ -338,17 +339,17 @@ Public Class frmUnserviceableReport
     End Sub
 
     ''' <summary>
-    ''' Applies the chosen group straight away, without the search text. It reads from the current
-    ''' scrollVal offset.
+    ''' Applies the chosen group straight away, without the search text, from the first page.
     ''' </summary>
     Private Sub CBGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBGroup.SelectedIndexChanged
+        scrollVal = 0
         If cbClass.Text = "Fund Cluster" Then
-            DGSummary.DataMember = ""
+            DGSummary.DataSource = Nothing
             Dim connString = ModConn.ServerConnString()
 
             Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.fund_cluster = @cluster"
             Dim conn As New MySqlConnection(connString)
 
@@ -370,12 +371,12 @@ Public Class frmUnserviceableReport
             ' Only the "Below" text picks "< 15000". Every other group text runs the ">= 15000"
             ' query.
             If CBGroup.Text = "Below 15000 Pesos" Then
-                DGSummary.DataMember = ""
+                DGSummary.DataSource = Nothing
                 Dim connString = ModConn.ServerConnString()
 
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.amount/tbl_property.qty < 15000"
                 Dim conn As New MySqlConnection(connString)
 
@@ -393,11 +394,11 @@ Public Class frmUnserviceableReport
                 Else
                 End If
             Else
-                DGSummary.DataMember = ""
+                DGSummary.DataSource = Nothing
                 Dim connString = ModConn.ServerConnString()
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
-                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp, tbl_rlsddp_details 
+                                as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
                                 left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.amount/tbl_property.qty >= 15000"
                 Dim conn As New MySqlConnection(connString)
 
