@@ -304,7 +304,7 @@ Public Class clsProperty
         Dim y As String = String.Format("{0}", df.ToString("MM"))
         Dim YearMonth As String = temp + "-" + y + "-"
 
-        Dim db As DataTable = ModConn.LocalConnect("SELECT Max(ptr_no) FROM tbl_transfer WHERE ptr_no LIKE '%" & YearMonth & "%'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT concat('" & YearMonth & "', Max(CAST(SUBSTRING(ptr_no, 9) AS UNSIGNED))) FROM tbl_transfer WHERE ptr_no LIKE '%" & YearMonth & "%'")
         Dim reader As DataRow = db.Rows(0)
         Dim tryptr As String = reader(0).ToString
         If reader(0).ToString = "" Then
@@ -735,7 +735,7 @@ Public Class clsProperty
     End Function
 
     Public Function ListPropertyOnTransferPerUser(StrName As String) As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', tbl_property.fund_cluster 
+        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.fund_cluster 
                                                       from tbl_property left join tbl_transfer on tbl_property.property_no = tbl_transfer.property_no where 
                                                       tbl_transfer.from_officer = '" & StrName & "' and tbl_transfer.to_officer is null")
         Return db
@@ -894,7 +894,7 @@ Public Class clsProperty
 
     Public Function ListAllProperty(StrPropertyNo As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.date_acq as 'Date Acquired', tbl_property.property_no as 'Property No.', 
-                                                   CONCAT_WS(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) as 'Particulars/ Articles', 
+                                                   CONCAT_WS(', ', tbl_property.ppe, tbl_property.desc, tbl_property.add_desc) as 'Particulars/ Articles', 
                                                    tbl_property.unit as 'Unit',  tbl_property.qty as 'QTY', tbl_property.amount/ tbl_property.qty 
                                                    as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_po_details.fund_cluster as 'Fund' from tbl_property
                                                    left join tbl_po_details on tbl_property.po_num = tbl_po_details.po_num where 

@@ -1,0 +1,111 @@
+Imports System.Reflection
+Imports SupplyOffice_IS
+
+''' <summary>
+''' Property delivered and issued as the program's own save paths write it: the PO and property
+''' rows as frmNewDelivery's save (clsPO.SaveNewPODetails, clsProperty.SaveNewProperty) leaves
+''' them, then the issue through clsProperty.SavePAR (frmPAR's save).
+''' </summary>
+Module PropertyData
+    Public Const Laptop As String = "124-0601-1"
+    Public Const Chair As String = "SPO24-0602-1"
+
+    Sub Setup()
+        UI.Fresh()
+        Db.Exec("Insert into tbl_emp (id_number, emp_name, designation, office, is_deleted) values ('1', 'Juan Dela Cruz', 'Clerk', 'Accounting', 0), ('2', 'Maria Santos', 'Registrar', 'Registrar', 0)")
+        Db.Exec("Insert into tbl_po_details (po_num, del_date, fund_cluster, supplier, req_office, req_officer, edited_by, iar_num, or_num, is_online) values ('PO-1', '2024-01-10', '101', 'ACME', 'Accounting', 'Juan Dela Cruz', 'admin', 'IAR-1', 'OR-1', 1)")
+        Deliver(Laptop, "Laptop", "Core i7", 45000)
+        Deliver(Chair, "Chair", "Swivel", 3000)
+        Issue(Laptop, "PAR-2024-02-JDC1", 45000)
+        Issue(Chair, "ICS-2024-02-JDC1", 3000)
+    End Sub
+
+    Sub Deliver(no As String, ppe As String, desc As String, amount As Integer)
+        Db.Exec("Insert into tbl_property (property_no, is_deleted, ppe, `desc`, add_desc, pro_type, date_acq, unit, qty, amount, stock_no, po_num, remarks, edited_by, fund_cluster, is_online)
+                 values (@p0, 0, @p1, @p2, 'SN-1', 'Office Equipment', '2024-01-10', 'unit', 1, @p3, '', 'PO-1', '', 'admin', '101', 0)", no, ppe, desc, amount)
+    End Sub
+
+    Sub Issue(no As String, par As String, amount As Integer)
+        UI.Run(Sub() Call New clsProperty().SavePAR("101", no, "Juan Dela Cruz", "2024-02-01 09:00:00", amount, 1, "Accounting", par, "5 years", "admin", ""))
+    End Sub
+
+    ''' <summary>Raises a grid's protected cell event (CellContentClick, CellDoubleClick) as a click does.</summary>
+    Sub Raise(grid As DataGridView, eventName As String, col As Integer, row As Integer)
+        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
+    End Sub
+
+    ''' <summary>File > Property Accountability Transfer, filled as a user does; returns the messages.</summary>
+    Function Transfer(fromOfficer As String, toOfficer As String, day As Date, ParamArray properties() As String) As List(Of String)
+        UI.Answer(Sub() Forms.frmMain.PropertyAccountabilityTransferToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmPropertyTransfer"), frmPropertyTransfer)
+        UI.Run(Sub()
+                   f.txtFromOfficer.Text = fromOfficer
+                   For Each p In properties
+                       f.dgTransfer.Rows(f.dgTransfer.Rows.Add()).Cells("clmPropertyNo").Value = p
+                   Next
+                   f.txtToOfficer.Text = toOfficer
+                   f.checkboxReass.Checked = True
+                   f.txtReason.Text = "Moved to another office"
+                   f.dtDate.Value = day
+               End Sub)
+        Dim shown = UI.Answer(Sub() f.btnSave.PerformClick())
+        UI.Run(Sub() f.Close())
+        Return shown
+    End Function
+End Module
+
+Public Class PropertyTests
+    <Fact>
+    Public Sub TransferMovesPropertyToTheNewOfficerUnderANewPTR()
+        PropertyData.Setup()
+        UI.Answer(Sub() Forms.frmMain.PropertyAccountabilityTransferToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmPropertyTransfer"), frmPropertyTransfer)
+        UI.Run(Sub() f.txtFromOfficer.Text = "Juan Dela Cruz")
+        Assert.Equal({Laptop, Chair}, UI.Run(Function() f.clmPropertyNo.Items.Cast(Of String).ToArray()))
+        UI.Run(Sub()
+                   f.dgTransfer.Rows(f.dgTransfer.Rows.Add()).Cells("clmPropertyNo").Value = Laptop
+                   f.dgTransfer.Rows(f.dgTransfer.Rows.Add()).Cells("clmDesc").Value = "Chair, Swivel, SN-1"
+                   f.txtToOfficer.Text = "Maria Santos"
+                   f.checkboxDonation.Checked = True
+                   f.txtReason.Text = "Reassigned"
+                   f.dtDate.Value = #3/5/2024#
+               End Sub)
+        Assert.Equal("45000.00", UI.Run(Function() f.dgTransfer.Rows(0).Cells("clmTotal").Value))
+        Assert.Equal(Chair, UI.Run(Function() f.dgTransfer.Rows(1).Cells("clmPropertyNo").Value))
+        Assert.Equal({1, 1, 2}, UI.Run(Function() {f.dgPAR.RowCount, f.dgICS.RowCount, f.dgTransfer.RowCount - 1}))
+        Assert.Equal("Registrar", UI.Run(Function() f.txtOffice.Text))
+
+        Dim shown = UI.Answer(Sub() f.btnSave.PerformClick())
+        Assert.Contains("PTR No. 2024-03-1.", shown.Single())
+        Dim rows = Db.Query("Select property_no, from_officer, issued_by, transfer_type, par_no, office from tbl_transfer where ptr_no = '2024-03-1' order by property_no")
+        Assert.Equal(2, rows.Rows.Count)
+        Assert.Equal({Laptop, "Maria Santos", "Juan Dela Cruz", "Donation", "PAR-2024-03-MS1", "Registrar"}, rows.Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Assert.Equal("ICS-2024-03-MS1", rows.Rows(1)("par_no"))
+    End Sub
+
+    <Fact>
+    Public Sub CurrentHolderIsTheLastReceiverAndTransferBeforeIssueIsRefused()
+        PropertyData.Setup()
+        Dim refused = PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #1/15/2024#, Laptop)
+        Assert.Contains("Property cannot be transfer before the date it was issued", refused.First())
+        Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_transfer where ptr_no is not null"))
+
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        Dim holder = "Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null"
+        Assert.Equal("Maria Santos", Db.Scalar(holder, Laptop))
+        Assert.Equal("Juan Dela Cruz", Db.Scalar(holder, Chair))
+        PropertyData.Transfer("Maria Santos", "Juan Dela Cruz", #4/1/2024#, Laptop)
+        Assert.Equal("Juan Dela Cruz", Db.Scalar(holder, Laptop))
+        Assert.Equal(3L, Db.Scalar("Select count(*) from tbl_transfer where property_no = @p0", Laptop))
+    End Sub
+
+    <Fact>
+    Public Sub PTRNumbersCountUpWithinTheMonth()
+        PropertyData.Setup()
+        For i = 1 To 10
+            Db.Exec("Insert into tbl_transfer (property_no, ptr_no, date) values ('X', @p0, '2024-03-02')", "2024-03-" & i)
+        Next
+        Assert.Equal("2024-03-11", UI.Run(Function() New clsProperty().NewPTR("2024-03-20 10:00:00")))
+        Assert.Equal("2024-04-1", UI.Run(Function() New clsProperty().NewPTR("2024-04-01 10:00:00")))
+    End Sub
+End Class
