@@ -388,7 +388,7 @@ Public Class clsProperty
 
         Else
 
-            db2 = ModConn.LocalConnect("Select ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
+            db2 = ModConn.LocalConnect("Select ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
                                                     tbl_po_details.del_date, qty, amount, tbl_property.life_span, stock_no , tbl_po_details.fund_cluster from tbl_property left join tbl_po_details on 
                                                     tbl_property.po_num = tbl_po_details.po_num where property_no =  '" & StrPropertyNo & "' and tbl_property.is_deleted = 0")
 
@@ -759,8 +759,8 @@ Public Class clsProperty
         If StrUser = "Administrator:" Then
 
             Dim strsql As String = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.', 
                                     tbl_transfer.edited_by as 'Last Edit By', tbl_transfer.edit_date as 'Last Edit Date' from tbl_transfer
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
@@ -771,8 +771,8 @@ Public Class clsProperty
             Return strsql
         Else
             Dim strsql2 As String = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.' from tbl_transfer 
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 

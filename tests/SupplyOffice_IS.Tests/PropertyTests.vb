@@ -108,4 +108,40 @@ Public Class PropertyTests
         Assert.Equal("2024-03-11", UI.Run(Function() New clsProperty().NewPTR("2024-03-20 10:00:00")))
         Assert.Equal("2024-04-1", UI.Run(Function() New clsProperty().NewPTR("2024-04-01 10:00:00")))
     End Sub
+    <Fact>
+    Public Sub PropertyCardShowsHistoryAndOpensTransfer()
+        PropertyData.Setup()
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        Dim cell = Function(col As Integer, row As Integer) UI.Run(Function() CStr(c.DGPropertyCard.Rows(row).Cells(col).FormattedValue))
+        Assert.Equal(2, UI.Run(Function() c.DGPropertyCard.RowCount))
+        Assert.Equal({"Juan Dela Cruz", "Maria Santos", "Maria Santos", ""}, {cell(4, 0), cell(5, 0), cell(4, 1), cell(5, 1)})
+        Assert.Equal({"Laptop", "Core i7, SN-1", "101"}, UI.Run(Function() {c.cbItems.Text, c.cbDesc.Text, c.TxtFund.Text}))
+        Assert.False(UI.Run(Function() c.btnRelease.Enabled))
+
+        UI.Run(Sub()
+                   c.DTFrom.Value = #3/1/2024#
+                   c.DTTo.Value = #3/31/2024#
+                   c.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal({"1", "2024-03-1"}, {UI.Run(Function() CStr(c.DGPropertyCard.RowCount)), cell(8, 0)})
+
+        Dim held As String() = Nothing
+        UI.Answer(Sub() c.BtnTransfer.PerformClick(),
+                  New Action(Of Form)(Sub(form)
+                                          Dim t = CType(form, frmPropertyTransfer)
+                                          held = {t.txtFromOfficer.Text, CStr(t.dgTransfer.Rows(0).Cells("clmPropertyNo").Value), CStr(t.dgPAR.RowCount)}
+                                          t.Close()
+                                      End Sub))
+        Assert.Equal({"Maria Santos", Laptop, "1"}, held)
+        UI.Answer(Sub() PropertyData.Raise(c.DGPropertyCard, "CellDoubleClick", 8, 0),
+                  New Action(Of Form)(Sub(form)
+                                          Dim t = CType(form, frmPropertyTransfer)
+                                          held = {t.Text, t.txtFromOfficer.Text, t.txtToOfficer.Text, CStr(t.checkboxReass.Checked), t.txtPAR.Text}
+                                          t.Close()
+                                      End Sub))
+        Assert.Equal({"Update Transfer Details", "Juan Dela Cruz", "Maria Santos", "True", "PAR-2024-03-MS1"}, held)
+    End Sub
 End Class
