@@ -104,15 +104,14 @@ Public Class frmPTR
                 MsgBox("Operation aborted. No data is deleted or modified.", vbInformation + vbOKOnly, "Delete Aborted")
             Else
                 ' The role text is compared with its trailing colon, as shown on the main form.
-                ' Deletion only runs inside this branch.
-                If frmMain.TSRole.Text = "Supply Officer:" Or frmMain.TSRole.Text = "Client:" Then
+                If frmMain.TSRole.Text <> "User Role:" Then
                     With frmAuthorization
                         ' Cleared before the dialog opens, so a role left over from an earlier
                         ' sign-in cannot approve this delete.
                         .txtUsername.Text = ""
                         .txtPass.Text = ""
                         .lblRole.Text = ""
-                        .ShowDialog()
+                        If frmMain.TSRole.Text = "Supply Officer:" Or frmMain.TSRole.Text = "Client:" Then .ShowDialog() Else .lblRole.Text = frmMain.TSRole.Text.TrimEnd(":"c)
 
                         ' The dialog must leave "Administrator" or "Supervisor" in lblRole for the
                         ' delete to go ahead.
@@ -170,6 +169,7 @@ Public Class frmPTR
                             pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
                             connection.Close()
 
+                            dgSummary.DataSource = Nothing
                             dgSummary.DataSource = pagingDS
                             dgSummary.DataMember = "PTR_List"
 
@@ -277,6 +277,7 @@ Public Class frmPTR
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
             connection.Close()
 
+            dgSummary.DataSource = Nothing
             dgSummary.DataSource = pagingDS
             dgSummary.DataMember = "PTR_List"
 
@@ -317,6 +318,7 @@ Public Class frmPTR
                 pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
                 connection.Close()
 
+                dgSummary.DataSource = Nothing
                 dgSummary.DataSource = pagingDS
                 dgSummary.DataMember = "PTR_List"
 
@@ -376,6 +378,7 @@ Public Class frmPTR
                 pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
                 connection.Close()
 
+                dgSummary.DataSource = Nothing
                 dgSummary.DataSource = pagingDS
                 dgSummary.DataMember = "PTR_List"
 
@@ -413,6 +416,7 @@ Public Class frmPTR
                     pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
                     connection.Close()
 
+                    dgSummary.DataSource = Nothing
                     dgSummary.DataSource = pagingDS
                     dgSummary.DataMember = "PTR_List"
 

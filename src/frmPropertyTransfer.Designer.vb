@@ -486,7 +486,7 @@ Partial Class frmPropertyTransfer
         '
         'frmPropertyTransfer
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1082, 705)
         Me.GroupBox1.Controls.Add(Me.checkboxDonation)
@@ -521,7 +521,6 @@ Partial Class frmPropertyTransfer
         Me.Controls.Add(Me.dgICS)
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.btnClose)
-        Me.Font = New System.Drawing.Font("Lucida Sans Unicode", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "frmPropertyTransfer"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Property Accountability Transfer"

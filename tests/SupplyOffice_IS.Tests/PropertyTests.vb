@@ -144,4 +144,44 @@ Public Class PropertyTests
                                       End Sub))
         Assert.Equal({"Update Transfer Details", "Juan Dela Cruz", "Maria Santos", "True", "PAR-2024-03-MS1"}, held)
     End Sub
+    <Fact>
+    Public Sub PTRListSearchViewEditDelete()
+        PropertyData.Setup()
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/6/2024#, Chair)
+        UI.Answer(Sub() Forms.frmMain.PropertyTransferReportToolStripMenuItem.PerformClick())
+        Dim p = CType(UI.FindForm("frmPTR"), frmPTR)
+        Assert.Equal(2, UI.Run(Function() p.dgSummary.RowCount))
+        UI.Run(Sub()
+                   p.txtSearch.Text = "2024-03-2"
+                   p.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal(1, UI.Run(Function() p.dgSummary.RowCount))
+        UI.Run(Sub() p.txtSearch.Text = "nobody")
+        Assert.Equal({"No record found related on the entered keyword. Please try again."}, UI.Answer(Sub() p.btnSearch.PerformClick()))
+        UI.Run(Sub()
+                   p.txtSearch.Text = ""
+                   p.DTFrom.Value = #3/6/2024#
+                   p.DTTo.Value = #3/31/2024#
+               End Sub)
+        Assert.Equal("2024-03-2", UI.Run(Function() CStr(p.dgSummary.Rows(0).Cells(1).Value)))
+
+        UI.Run(Sub() PropertyData.Raise(p.dgSummary, "CellContentClick", 1, 0))
+        Assert.Equal({"Maria Santos", "Juan Dela Cruz", "1"}, UI.Run(Function() {p.txtToOfficer.Text, p.txtFromOfficer.Text, CStr(p.dgTransfer.RowCount)}))
+        Dim shown = UI.Answer(Sub() p.btnEdit.PerformClick(),
+                              New Action(Of Form)(Sub(form)
+                                                      Dim t = CType(form, frmPropertyTransfer)
+                                                      t.checkboxReloc.Checked = True
+                                                      t.txtReason.Text = "Office moved"
+                                                      t.btnSave.PerformClick()
+                                                  End Sub))
+        Assert.Contains("PTR No. 2024-03-2.", shown.Single())
+        Assert.Equal({"Relocation", "Office moved", "Maria Santos"}, Db.Query("Select transfer_type, reason, from_officer from tbl_transfer where ptr_no = '2024-03-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Assert.Equal("Maria Santos", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
+
+        UI.Run(Sub() p.dgSummary.Rows(0).Cells(0).Value = "Delete")
+        UI.Answer(Sub() PropertyData.Raise(p.dgSummary, "CellContentClick", 0, 0), "Yes")
+        Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_transfer where ptr_no = '2024-03-2'"))
+        Assert.Equal("Juan Dela Cruz", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
+    End Sub
 End Class
