@@ -228,7 +228,6 @@ Partial Class frmAcknowledgementReceipt
         Me.dgList.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.dgList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Lucida Sans Unicode", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -238,7 +237,8 @@ Partial Class frmAcknowledgementReceipt
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgList.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmDelete, Me.ItemID, Me.clmPropertyNo, Me.clmDesc, Me.clmQTY, Me.clmUnit, Me.clmFund, Me.clmAmount, Me.clmStatus})
+        Me.dgList.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmDelete, Me.clmPropertyNo, Me.clmDesc, Me.clmQTY, Me.clmUnit, Me.clmFund, Me.clmAmount, Me.clmStatus})
+        Me.dgList.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgList.Location = New System.Drawing.Point(12, 203)
         Me.dgList.MultiSelect = False
         Me.dgList.Name = "dgList"

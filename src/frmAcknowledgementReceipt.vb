@@ -112,6 +112,7 @@ Public Class frmAcknowledgementReceipt
                 If GetARNo.Rows.Count = 0 Then
                     lastno = 0
                 Else
+                    lastno = Mid(getARRw.Item(0).ToString, 9)
                 End If
             Next
 
@@ -264,7 +265,7 @@ Public Class frmAcknowledgementReceipt
                 If GetARNo.Rows.Count = 0 Then
                     currentno = 0
                 Else
-                    currentno = getARRw.Item(0).ToString.Remove(0, 7)
+                    currentno = Mid(getARRw.Item(0).ToString, 9)
                 End If
             Next
 

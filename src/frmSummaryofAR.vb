@@ -289,6 +289,7 @@ Public Class frmSummaryofAR
         sqlconn.Open()
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "AR_List1")
         sqlconn.Close()
+        DGList.DataSource = Nothing
         DGList.DataSource = pagingDS
         DGList.DataMember = "AR_List1"
 

@@ -31,8 +31,13 @@ Module PropertyData
 
     ''' <summary>Raises a grid's protected cell event (CellContentClick, CellDoubleClick) as a click does.</summary>
     Sub Raise(grid As DataGridView, eventName As String, col As Integer, row As Integer)
-        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
+        Dim args As EventArgs = If(eventName = "CellMouseClick", New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)), New DataGridViewCellEventArgs(col, row))
+        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(grid, {args})
     End Sub
+
+    Function RowOf(grid As DataGridView, col As Integer, value As String) As Integer
+        Return UI.Run(Function() grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(col).FormattedValue) = value).Index)
+    End Function
 
     ''' <summary>File > Property Accountability Transfer, filled as a user does; returns the messages.</summary>
     Function Transfer(fromOfficer As String, toOfficer As String, day As Date, ParamArray properties() As String) As List(Of String)
@@ -183,5 +188,101 @@ Public Class PropertyTests
         UI.Answer(Sub() PropertyData.Raise(p.dgSummary, "CellContentClick", 0, 0), "Yes")
         Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_transfer where ptr_no = '2024-03-2'"))
         Assert.Equal("Juan Dela Cruz", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
+    End Sub
+    <Fact>
+    Public Sub ReleaseIssuesAPAROrAnICSByAmount()
+        PropertyData.Setup()
+        PropertyData.Deliver("124-0601-2", "Printer", "Laser", 20000)
+        PropertyData.Deliver("SPO24-0602-2", "Fan", "Stand", 2000)
+        UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
+        Dim initials = Date.Now.ToString("yyyy-MM-") & "MS1"
+        For Each item In {({"124-0601-2", "Property Acknowledgement Receipt"}), ({"SPO24-0602-2", "Inventory Custodian Slip"})}
+            Dim title As String = Nothing
+            UI.Answer(Sub() c.cbProperty.SelectedItem = item(0))
+            Dim shown = UI.Answer(Sub() c.btnRelease.PerformClick(),
+                                  New Action(Of Form)(Sub(form)
+                                                          Dim r = CType(form, frmPAR)
+                                                          title = r.Text
+                                                          r.cbRecName.Text = "Maria Santos"
+                                                          r.cbRecDes.Text = "Registrar"
+                                                          r.dgProperty.Rows(0).Cells("clmEstimate").Value = "3 years"
+                                                          r.btnSave.PerformClick()
+                                                          r.Close()
+                                                      End Sub))
+            Assert.Equal(item(1), title)
+            Assert.Equal({"New Property Acknowledgement Receipt saved under Mr./Ms./Mrs. Maria Santos."}, shown)
+        Next
+        Dim rows = Db.Query("Select property_no, from_officer, par_no, office from tbl_transfer where from_officer = 'Maria Santos' order by property_no")
+        Assert.Equal({"124-0601-2", "Maria Santos", initials, "Registrar"}, rows.Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Assert.Equal("SPO24-0602-2", rows.Rows(1)(0))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryOfPARListsReceiptsAndTheirItems()
+        PropertyData.Setup()
+        UI.Answer(Sub() Forms.frmMain.SummaryOfPARToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmSummaryPAR"), frmSummaryPAR)
+        Assert.Equal(2, UI.Run(Function() f.DGList.RowCount))
+        UI.Run(Sub() PropertyData.Raise(f.DGList, "CellMouseClick", 3, PropertyData.RowOf(f.DGList, 3, "ICS-2024-02-JDC1")))
+        Assert.Equal({"Juan Dela Cruz", "1", Chair}, UI.Run(Function() {f.lblName.Text, CStr(f.DGSummary.RowCount), CStr(f.DGSummary.Rows(0).Cells("Property Number").Value)}))
+    End Sub
+
+    <Fact>
+    Public Sub AccountabilityListsOfficersAndWhatEachHolds()
+        PropertyData.Setup()
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        UI.Answer(Sub() Forms.frmMain.SummaryOfAccountabilityToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmAccountability"), frmAccountability)
+        Assert.Equal(2, UI.Run(Function() f.DGList.RowCount))
+        UI.Run(Sub() PropertyData.Raise(f.DGList, "CellContentClick", 0, PropertyData.RowOf(f.DGList, 0, "Maria Santos")))
+        Assert.Equal({"1", Laptop}, UI.Run(Function() {CStr(f.DGSummary.RowCount), CStr(f.DGSummary.Rows(0).Cells("Property Number").Value)}))
+    End Sub
+
+    <Fact>
+    Public Sub AcknowledgementReceiptsAreNumberedSavedEditedClaimedAndDeleted()
+        PropertyData.Setup()
+        Dim month = Date.Today.ToString("yyyy-MM-")
+        For Each no In {1, 2}
+            UI.Answer(Sub() Forms.frmMain.AcknowledgementReceiptToolStripMenuItem.PerformClick())
+            Dim a = CType(UI.FindForm("frmAcknowledgementReceipt"), frmAcknowledgementReceipt)
+            Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
+            UI.Run(Sub()
+                       a.DateReturned.Value = New Date(Date.Today.Year, Date.Today.Month, If(Date.Today.Day = 1, 2, 1))
+                       a.CBOfficer.SelectedItem = "Juan Dela Cruz"
+                       a.CBOffice.Text = "Accounting"
+                       a.txtReason.Text = "Returned"
+                       a.dgList.Rows.Add()
+                       a.dgList.Rows(0).Cells("clmPropertyNo").Value = If(no = 1, Laptop, Chair)
+                       PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, 0)
+                   End Sub)
+            Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
+            Assert.Equal({"Record saved."}, UI.Answer(Sub() a.btnSave.PerformClick()))
+            UI.Run(Sub() a.Close())
+        Next
+        Assert.Equal({month & "1", Laptop, "101"}, Db.Query("Select ar_no, pro_no, fund_cluster from tbl_aritems order by id").Rows(0).ItemArray.Select(Function(o) o.ToString))
+
+        UI.Answer(Sub() Forms.frmMain.SummaryOfAcknowledmentReceiptToolStripMenuItem.PerformClick())
+        Dim s = CType(UI.FindForm("frmSummaryofAR"), frmSummaryofAR)
+        Assert.Equal(2, UI.Run(Function() s.DGList.RowCount))
+        Dim row = PropertyData.RowOf(s.DGList, 2, month & "1")
+        Dim items As String() = Nothing
+        UI.Answer(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 0, row),
+                  New Action(Of Form)(Sub(form)
+                                          Dim a = CType(form, frmAcknowledgementReceipt)
+                                          items = {a.Text, CStr(a.dgList.Rows(0).Cells("clmPropertyNo").Value), CStr(a.dgList.Rows(0).Cells("clmStatus").Value)}
+                                          a.txtReason.Text = "Damaged"
+                                          a.btnSave.PerformClick()
+                                          a.Close()
+                                      End Sub))
+        Assert.Equal({"Edit AR Details", Laptop, "Pending"}, items)
+        Assert.Equal("Damaged", Db.Scalar("Select reason from tbl_ardetails where ar_no = @p0", month & "1"))
+        Assert.Equal(Laptop, Db.Scalar("Select pro_no from tbl_aritems where ar_no = @p0 and is_deleted = 0", month & "1"))
+
+        UI.Run(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 2, PropertyData.RowOf(s.DGList, 2, month & "1")))
+        UI.Answer(Sub() PropertyData.Raise(s.DGItems, "CellMouseClick", 0, 0), "Yes")
+        Assert.True(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
+        UI.Answer(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 1, PropertyData.RowOf(s.DGList, 2, month & "2")), "Yes")
+        Assert.True(CBool(Db.Scalar("Select is_deleted from tbl_ardetails where ar_no = @p0", month & "2")))
     End Sub
 End Class

@@ -32,3 +32,16 @@ Public Class ZShot
         Console.WriteLine(UI.Run(Function() String.Join(" | ", c.DGPropertyCard.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(x) CStr(x.FormattedValue)))))))
     End Sub
 End Class
+Public Class ZDebug
+    <Fact>
+    Public Sub Ctor()
+        UI.Fresh()
+        Try
+            UI.Run(Sub()
+                   Dim x As New frmAcknowledgementReceipt()
+               End Sub)
+        Catch ex As Exception
+            Console.WriteLine(ex.ToString())
+        End Try
+    End Sub
+End Class
