@@ -814,7 +814,7 @@ Public Class clsProperty
                                                       tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price', 
                                                       tbl_property.life_span as 'Estimated Time of Use', tbl_transfer.office, tbl_transfer.received_by, 
 							                          tbl_transfer.issued_by, tbl_transfer.date from tbl_transfer left join tbl_property on 
-							                          tbl_transfer.property_no = tbl_property.property_no where par_no = '" & StrPAR & "'")
+							                          tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.par_no = '" & StrPAR & "'")
         Return db
     End Function
     Public Sub UpdatePARICS(StrPARNo As String, StrPropertyNo As String, StrDate As String, StrReceivedBy As String, StrRecOffice As String, StrIssuedBy As String, StrCost As String, StrQTY As String, StrEditBy As String)

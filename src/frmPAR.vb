@@ -178,7 +178,7 @@ Public Class frmPAR
                 ' last row returned wins.
                 cbRecName.Text = row(10)
                 cbRecDes.Text = row(9)
-                cbIssName.Text = row(11)
+                cbIssName.Text = row(11).ToString
                 dtDes.Value = DateIss
                 ' The sixth value goes to the Unit Price column. Only when it is below 15000, or
                 ' non-numeric because Val then gives 0, is Estimated Useful Life filled from the
@@ -381,6 +381,7 @@ Public Class frmPAR
     ''' whenever the date changes.
     ''' </summary>
     Private Sub dtDes_ValueChanged(sender As Object, e As EventArgs) Handles dtDes.ValueChanged
+        If Me.Text = "ICS Details" Or Me.Text = "PAR Details" Then Exit Sub
         Dim ResNam() As String = cbRecName.Text.Split()
         Dim DateIss As String = dtDes.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Dim Firstname As String = ""

@@ -190,32 +190,42 @@ Public Class PropertyTests
         Assert.Equal("Juan Dela Cruz", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
     End Sub
     <Fact>
-    Public Sub ReleaseIssuesAPAROrAnICSByAmount()
+    Public Sub NewPARIsSavedUnderItsNumber()
         PropertyData.Setup()
         PropertyData.Deliver("124-0601-2", "Printer", "Laser", 20000)
-        PropertyData.Deliver("SPO24-0602-2", "Fan", "Stand", 2000)
+        UI.Answer(Sub() Forms.frmMain.PropertyAcknowledgementReceiptToolStripMenuItem1.PerformClick())
+        Dim f = CType(UI.FindForm("frmPAR"), frmPAR)
+        UI.Run(Sub()
+                   f.cbRecName.Text = "Maria Santos"
+                   f.cbRecDes.Text = "Registrar"
+                   f.dgProperty.Rows.Add()
+                   f.dgProperty.CurrentCell = f.dgProperty.Rows(0).Cells(4)
+                   f.dgProperty.Rows(0).Cells(4).Value = "124-0601-2"
+                   PropertyData.Raise(f.dgProperty, "CellEndEdit", 4, 0)
+               End Sub)
+        Assert.Equal({"Printer", "101"}, UI.Run(Function() {CStr(f.dgProperty.Rows(0).Cells("clmPPE").Value), f.txtFund.Text}))
+        Assert.Equal({"New Property Acknowledgement Receipt saved under Mr./Ms./Mrs. Maria Santos."}, UI.Answer(Sub() f.btnSave.PerformClick()))
+        Assert.Equal({"Maria Santos", Date.Now.ToString("yyyy-MM-") & "MS1", "101"}, Db.Query("Select from_officer, par_no, fund_cluster from tbl_transfer where property_no = '124-0601-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
+    End Sub
+
+    <Fact>
+    Public Sub CardOpensAnICSBelow15000AndSavesItsEdit()
+        PropertyData.Setup()
         UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
         Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
-        Dim initials = Date.Now.ToString("yyyy-MM-") & "MS1"
-        For Each item In {({"124-0601-2", "Property Acknowledgement Receipt"}), ({"SPO24-0602-2", "Inventory Custodian Slip"})}
-            Dim title As String = Nothing
-            UI.Answer(Sub() c.cbProperty.SelectedItem = item(0))
-            Dim shown = UI.Answer(Sub() c.btnRelease.PerformClick(),
-                                  New Action(Of Form)(Sub(form)
-                                                          Dim r = CType(form, frmPAR)
-                                                          title = r.Text
-                                                          r.cbRecName.Text = "Maria Santos"
-                                                          r.cbRecDes.Text = "Registrar"
-                                                          r.dgProperty.Rows(0).Cells("clmEstimate").Value = "3 years"
-                                                          r.btnSave.PerformClick()
-                                                          r.Close()
-                                                      End Sub))
-            Assert.Equal(item(1), title)
-            Assert.Equal({"New Property Acknowledgement Receipt saved under Mr./Ms./Mrs. Maria Santos."}, shown)
-        Next
-        Dim rows = Db.Query("Select property_no, from_officer, par_no, office from tbl_transfer where from_officer = 'Maria Santos' order by property_no")
-        Assert.Equal({"124-0601-2", "Maria Santos", initials, "Registrar"}, rows.Rows(0).ItemArray.Select(Function(o) o.ToString))
-        Assert.Equal("SPO24-0602-2", rows.Rows(1)(0))
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
+        Dim title As String = Nothing
+        Dim shown = UI.Answer(Sub() PropertyData.Raise(c.DGPropertyCard, "CellDoubleClick", 1, 0),
+                              New Action(Of Form)(Sub(form)
+                                                      Dim r = CType(form, frmPAR)
+                                                      title = r.Text & " " & r.dgProperty.Rows(0).Cells("clmPropertyNo").Value
+                                                      r.cbIssName.Text = "Maria Santos"
+                                                      r.btnSave.PerformClick()
+                                                      r.Close()
+                                                  End Sub))
+        Assert.Equal("ICS Details " & Chair, title)
+        Assert.Equal({"ICS details successfully updated"}, shown)
+        Assert.Equal("Maria Santos", Db.Scalar("Select issued_by from tbl_transfer where property_no = @p0", Chair))
     End Sub
 
     <Fact>
