@@ -304,7 +304,7 @@ Public Class clsProperty
         Dim y As String = String.Format("{0}", df.ToString("MM"))
         Dim YearMonth As String = temp + "-" + y + "-"
 
-        Dim db As DataTable = ModConn.LocalConnect("SELECT Max(ptr_no) FROM tbl_transfer WHERE ptr_no LIKE '%" & YearMonth & "%'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT concat('" & YearMonth & "', Max(CAST(SUBSTRING(ptr_no, 9) AS UNSIGNED))) FROM tbl_transfer WHERE ptr_no LIKE '%" & YearMonth & "%'")
         Dim reader As DataRow = db.Rows(0)
         Dim tryptr As String = reader(0).ToString
         If reader(0).ToString = "" Then
@@ -388,7 +388,7 @@ Public Class clsProperty
 
         Else
 
-            db2 = ModConn.LocalConnect("Select ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
+            db2 = ModConn.LocalConnect("Select ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
                                                     tbl_po_details.del_date, qty, amount, tbl_property.life_span, stock_no , tbl_po_details.fund_cluster from tbl_property left join tbl_po_details on 
                                                     tbl_property.po_num = tbl_po_details.po_num where property_no =  '" & StrPropertyNo & "' and tbl_property.is_deleted = 0")
 
@@ -735,7 +735,7 @@ Public Class clsProperty
     End Function
 
     Public Function ListPropertyOnTransferPerUser(StrName As String) As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', tbl_property.fund_cluster 
+        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.fund_cluster 
                                                       from tbl_property left join tbl_transfer on tbl_property.property_no = tbl_transfer.property_no where 
                                                       tbl_transfer.from_officer = '" & StrName & "' and tbl_transfer.to_officer is null")
         Return db
@@ -759,8 +759,8 @@ Public Class clsProperty
         If StrUser = "Administrator:" Then
 
             Dim strsql As String = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.', 
                                     tbl_transfer.edited_by as 'Last Edit By', tbl_transfer.edit_date as 'Last Edit Date' from tbl_transfer
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
@@ -771,8 +771,8 @@ Public Class clsProperty
             Return strsql
         Else
             Dim strsql2 As String = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.' from tbl_transfer 
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 
@@ -814,7 +814,7 @@ Public Class clsProperty
                                                       tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price', 
                                                       tbl_property.life_span as 'Estimated Time of Use', tbl_transfer.office, tbl_transfer.received_by, 
 							                          tbl_transfer.issued_by, tbl_transfer.date from tbl_transfer left join tbl_property on 
-							                          tbl_transfer.property_no = tbl_property.property_no where par_no = '" & StrPAR & "'")
+							                          tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.par_no = '" & StrPAR & "'")
         Return db
     End Function
     Public Sub UpdatePARICS(StrPARNo As String, StrPropertyNo As String, StrDate As String, StrReceivedBy As String, StrRecOffice As String, StrIssuedBy As String, StrCost As String, StrQTY As String, StrEditBy As String)
@@ -894,7 +894,7 @@ Public Class clsProperty
 
     Public Function ListAllProperty(StrPropertyNo As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.date_acq as 'Date Acquired', tbl_property.property_no as 'Property No.', 
-                                                   CONCAT_WS(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) as 'Particulars/ Articles', 
+                                                   CONCAT_WS(', ', tbl_property.ppe, tbl_property.desc, tbl_property.add_desc) as 'Particulars/ Articles', 
                                                    tbl_property.unit as 'Unit',  tbl_property.qty as 'QTY', tbl_property.amount/ tbl_property.qty 
                                                    as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_po_details.fund_cluster as 'Fund' from tbl_property
                                                    left join tbl_po_details on tbl_property.po_num = tbl_po_details.po_num where 
