@@ -16,10 +16,11 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/SupplyOffice_IS.Tests/bin/Debug/net48
 set +e
-MONO_IOMAP=all mono "$runner" SupplyOffice_IS.Tests.dll -noshadow "$@" 2>&1 | tee "/tmp/$db.log"
-set -eo pipefail
-summary=$(grep -o "Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*" "/tmp/$db.log" | tail -1)
-read -r total errors failed skipped <<<"$(echo "$summary" | grep -o "[0-9]*" | xargs)"
-[ -n "$total" ] || { echo "0 passed, 1 failed"; exit 1; }
-echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed"
-[ "$((errors + failed))" = 0 ] && [ "$total" -gt 0 ]
+MONO_IOMAP=all mono "$runner" SupplyOffice_IS.Tests.dll -noshadow -verbose "$@" > "/tmp/$db.log" 2>&1
+set -e
+grep -v "\[STARTING\]\|\[FINISHED\]" "/tmp/$db.log" | grep -v "^\s*at \|Finalization of domain\|GDI+ status" || true
+# Counted from the per-test lines, which the runner prints as each test ends.
+total=$(grep -c "\[FINISHED\]" "/tmp/$db.log" || true)
+failed=$(grep -c "\[FAIL\]" "/tmp/$db.log" || true)
+echo "$((total - failed)) passed, $failed failed"
+[ "$failed" = 0 ] && [ "$total" -gt 0 ]

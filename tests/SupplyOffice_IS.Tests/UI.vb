@@ -38,6 +38,7 @@ Public Module UI
             ' runner fails on the live windows.
             AddHandler AppDomain.CurrentDomain.DomainUnload,
                 Sub()
+                    Run(AddressOf DisposeForms)
                     Answer(Sub() Forms.frmMain.Close(), "Yes")
                     t.Join(10000)
                 End Sub
@@ -51,6 +52,26 @@ Public Module UI
         If isIn AndAlso Not loggedIn Then Answer(Sub() Forms.frmMain.LoginToolStripMenuItem.PerformClick(), "Yes")
         If loggedIn AndAlso Not isIn Then LogIn("admin", "admin123")
         Messages.Clear()
+    End Sub
+
+    ''' <summary>Disposes, on the UI thread, the forms the program keeps (default instances and the
+    ''' dialogs they hold), which Mono's finalizers would otherwise fail on when the test domain unloads.</summary>
+    Private Sub DisposeForms()
+        Dim found As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim holders As New List(Of Object) From {Forms}
+        holders.AddRange(found)
+        For Each holder In holders.ToList()
+            For Each field In holder.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                Dim f = TryCast(field.GetValue(holder), Form)
+                If f IsNot Nothing AndAlso Not found.Contains(f) Then
+                    found.Add(f)
+                    holders.Add(f)
+                End If
+            Next
+        Next
+        For Each f In found
+            If f IsNot MainForm AndAlso Not f.IsDisposed Then f.Dispose()
+        Next
     End Sub
 
     ''' <summary>Fills the open login form and clicks Log-In; returns the messages it showed.</summary>
