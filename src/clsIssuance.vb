@@ -104,7 +104,7 @@ Public Class clsIssuance
         Dt = LocalConnect("Select tbl_ris.date from tbl_ris where ris_no = '" & StrRIS & "'")
         Dim DtStockCard As DataTable 'Get the balance quantity of the chosen stock no under given RIS
         DtStockCard = LocalConnect("Select qty from tbl_stockcard where ris = '" & StrRIS & "' and stock_no = '" & StrStock & "'")
-        Dim intQty As Integer = CInt(Val(DtStockCard.Rows(0)(0).ToString))
+        Dim intQty As Integer = If(DtStockCard.Rows.Count > 0, CInt(Val(DtStockCard.Rows(0)(0).ToString)), 0)
         If Dt.Rows.Count < 1 Then
             MsgBox("An error occured. Please contact your IT department for assistance.", MsgBoxStyle.Information, "Error")
         Else

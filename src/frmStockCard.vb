@@ -321,12 +321,12 @@ Public Class frmStockCard
 
     Private Sub DGStockCard_RowPrePaint(sender As Object, e As DataGridViewRowPrePaintEventArgs) Handles DGStockCard.RowPrePaint
 
-        ' Each row's prepaint recolors every row. The grid must have a column named "Office".
+        ' Each row's prepaint recolors every row. The office is read from column clmOffice.
         ' Blank Office rows are green and the rest light cyan.
         For row As Integer = 0 To DGStockCard.Rows.Count - 1
 
 
-            Dim strOffice = DGStockCard.Rows(row).Cells("Office").Value.ToString
+            Dim strOffice = DGStockCard.Rows(row).Cells("clmOffice").Value.ToString
 
             If strOffice = "" Then
                 DGStockCard.Rows(row).DefaultCellStyle.BackColor = Color.Green

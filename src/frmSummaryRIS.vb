@@ -37,7 +37,7 @@ Public Class frmSummaryRIS
             If Search = "" Then
                 Query = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
-                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.date 
+                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
                                                 BETWEEN @StartDate and @EndDate group by tbl_stockcard.ris"
             Else
                 Query = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
@@ -501,6 +501,7 @@ Public Class frmSummaryRIS
                 cnn1.Open()
                 pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
                 cnn1.Close()
+                DGSummary.DataSource = Nothing
                 DGSummary.DataSource = pagingDS
                 DGSummary.DataMember = "RIS_Summary"
                 btnListPrev.Enabled = False
