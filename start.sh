@@ -5,8 +5,8 @@ set -e
 cd "$(dirname "$0")"
 bash setup-db.sh
 [ -f src/bin/Debug/net48/SupplyOffice_IS.exe ] || dotnet build src/SupplyOfficeIS.vbproj
-# Mono's MyDocuments: the XDG documents folder where one is set, else the home folder.
-docs=$(. "${XDG_CONFIG_HOME:-$HOME/.config}/user-dirs.dirs" 2>/dev/null; echo "${XDG_DOCUMENTS_DIR:-$HOME}")
+# Mono's MyDocuments is the home folder (it does not read the XDG documents folder).
+docs=$HOME
 mkdir -p "$docs/DORDEFEN-SupplySystemReports" "$docs/NPC-SupplySystemReports"
 if [ -d src/Templates ]; then
     for f in src/Templates/*; do

@@ -27,6 +27,7 @@ Public Module UI
     Public Sub Fresh(Optional loggedIn As Boolean = True)
         Db.Reset()
         If MainForm Is Nothing Then
+            CopyTemplates()
             Dim exe = Path.Combine(Path.GetDirectoryName(GetType(UI).Assembly.Location), "SupplyOffice_IS.exe")
             Dim t As New Thread(Sub() AppDomain.CurrentDomain.ExecuteAssembly(exe))
             t.SetApartmentState(ApartmentState.STA)
@@ -145,6 +146,16 @@ Public Module UI
                    f.btnOK.PerformClick()
                End Sub
     End Function
+
+    ''' <summary>Puts the Excel templates (src/Templates) where the exports open them, as start.sh does.</summary>
+    Private Sub CopyTemplates()
+        Dim docs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        For Each f In Directory.GetFiles(Path.Combine(Repo, "src", "Templates"))
+            Dim dest = Path.Combine(docs, If(Path.GetFileName(f) = "IIRUP.xlsx", "NPC", "DORDEFEN") & "-SupplySystemReports", Path.GetFileName(f))
+            Directory.CreateDirectory(Path.GetDirectoryName(dest))
+            If Not File.Exists(dest) OrElse File.GetLastWriteTime(f) > File.GetLastWriteTime(dest) Then File.Copy(f, dest, True)
+        Next
+    End Sub
 End Module
 
 ''' <summary>Direct access to the test database, to set up records and read back what the program wrote.</summary>
