@@ -4,7 +4,7 @@
 set -e
 cd "$(dirname "$0")"
 bash setup-db.sh
-[ -f src/bin/Debug/net48/SupplyOffice_IS.exe ] || dotnet build src/SupplyOfficeIS.vbproj
+dotnet build src/SupplyOfficeIS.vbproj -nologo -v q
 # Mono's MyDocuments is the home folder (it does not read the XDG documents folder).
 docs=$HOME
 mkdir -p "$docs/DORDEFEN-SupplySystemReports" "$docs/NPC-SupplySystemReports"
