@@ -608,7 +608,7 @@ Public Class clsProperty
 
     Public Sub DeletePropertyDetails(StrDate As String, StrAccOfficer As String, StrPropertyNo As String)
         Dim DbSql As String = "Delete from tbl_transfer where property_no = '" & StrPropertyNo & "' and date = '" & StrDate & "' and from_officer = '" & StrAccOfficer & "'"
-        Dim toUpdate As String = "Update tbl_transfer set to_officer = '' where property_no = '" & StrPropertyNo & "' and date = (select max(date) from 
+        Dim toUpdate As String = "Update tbl_transfer set to_officer = null where property_no = '" & StrPropertyNo & "' and date = (select max(date) from 
                                  tbl_transfer where property_no = '" & StrPropertyNo & "')"
 
         ModConn.EditDatabase(DbSql)

@@ -58,7 +58,7 @@ Public Class frmAccountability
         Name = DGList.Item(e.ColumnIndex, e.RowIndex).Value.ToString
         ' Unbinding first makes the grid drop the previous officer's columns before the new table
         ' is bound.
-        DGSummary.DataMember = ""
+        DGSummary.DataSource = Nothing
         lblName.Text = ""
         lblName.Text = Name
 
@@ -177,7 +177,7 @@ Public Class frmAccountability
         End If
         Dim Name As String
         Name = DGList.Item(e.ColumnIndex, e.RowIndex).Value.ToString
-        DGSummary.DataMember = ""
+        DGSummary.DataSource = Nothing
         lblName.Text = ""
         lblName.Text = Name
 

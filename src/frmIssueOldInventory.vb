@@ -28,7 +28,7 @@ Public Class frmIssueOldInventory
             txtAddDesc.Text = rowData.Item(2).ToString()
             txtUnit.Text = rowData.Item(3).ToString()
             txtEntity.Text = "RIVERBEND PUBLIC COLLEGE"
-            DTAcquired.Text = rowData.Item(4).ToString()
+            DTAcquired.Value = rowData.Item(4)
             txtQuantity.Text = rowData.Item(5).ToString()
             txtAmount.Text = rowData.Item(6).ToString()
             CBProperty.Text = rowData.Item(0).ToString()

@@ -40,8 +40,8 @@ Public Class frmNewPropertyCard
                 Dim dt As DataTable = LocalConnect("Select ppe, tbl_property.desc, add_desc, unit, date_acq, qty, amount, pro_type, stock_no
                                                          from tbl_property  where property_no = '" + MySqlHelper.EscapeString(txtPropertyNo.Text) + "' and is_deleted = 0")
 
-                Dim dtO As DataTable = LocalConnect("Select property_no, to_officer, from_officer, office, current_ao, tbl_users.emp_name
-                                                         from tbl_transfer left join on tbl_emp.id = tbl_transfer.to_officer where property_no = '" + MySqlHelper.EscapeString(txtPropertyNo.Text) + "' 
+                Dim dtO As DataTable = LocalConnect("Select property_no, tbl_emp.emp_name, from_officer, tbl_transfer.office, current_ao, to_officer
+                                                         from tbl_transfer left join tbl_emp on tbl_emp.id = tbl_transfer.to_officer where property_no = '" + MySqlHelper.EscapeString(txtPropertyNo.Text) + "' 
                                                          and current_ao = 1")
                 For Each dr As DataRow In dt.Rows
                     CBDesc.Text = dr(1).ToString
@@ -50,7 +50,7 @@ Public Class frmNewPropertyCard
                     ' The entity name is always reset to the fixed agency text and never read from
                     ' the row.
                     txtEntity.Text = "SAMPLE PUBLIC AGENCY"
-                    DTAcquired.Text = dr(4).ToString
+                    DTAcquired.Value = dr(4)
                     txtQuantity.Text = dr(5).ToString
                     txtAmount.Text = dr(6).ToString
                     CBProperty.Text = dr(0).ToString
@@ -74,7 +74,7 @@ Public Class frmNewPropertyCard
                     txtUnit.Text = dr(3).ToString
                     txtEntity.Text = "SAMPLE PUBLIC AGENCY"
                     txtFund.Text = dr(10).ToString
-                    DTAcquired.Text = dr(4).ToString
+                    DTAcquired.Value = dr(4)
                     txtQuantity.Text = dr(5).ToString
                     txtAmount.Text = dr(6).ToString
                     CBProperty.Text = dr(0).ToString
@@ -184,7 +184,7 @@ Public Class frmNewPropertyCard
                 ' "1,200" becomes 1, and 12.5 becomes 12, so unit price and total are saved
                 ' without cents.
                 PropertyCard.EditProperty(txtPropertyNo.Text, CBProperty.Text, CBDesc.Text, txtAddDesc.Text, CBCode.Text,
-                                          acquired, txtUnit.Text, CInt(Val(txtQuantity.Text)), CInt(Val(txtAmount.Text)), CInt(Val(txtTotal.Text)), "", txtFund.Text.Trim(), "")
+                                          acquired, txtUnit.Text, CInt(Val(txtQuantity.Text)), CInt(Val(txtAmount.Text)), CInt(Val(txtTotal.Text)), LocalConnect("Select po_num from tbl_property where property_no = @p0", txtPropertyNo.Text).Rows(0)(0).ToString, txtFund.Text.Trim(), "")
 
                 ' The logged-in user name from the main form is passed as the status argument.
                 Dim status As String = frmMain.lblUsername.Text
@@ -427,7 +427,7 @@ Public Class frmNewPropertyCard
                 txtUnit.Text = dr(3).ToString
                 txtEntity.Text = dr(4).ToString
                 txtFund.Text = dr(5).ToString
-                DTAcquired.Text = dr(6).ToString
+                DTAcquired.Value = dr(6)
                 txtQuantity.Text = dr(7).ToString
                 txtAmount.Text = dr(8).ToString
                 CBProperty.Text = dr(0).ToString

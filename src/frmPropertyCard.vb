@@ -75,6 +75,7 @@ Public Class frmPropertyCard
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
         conn.Close()
 
+        Me.DGPropertyCard.DataSource = Nothing
         Me.DGPropertyCard.DataSource = pagingDS
         Me.DGPropertyCard.DataMember = "property_list"
         btnPrev.Enabled = False

@@ -25,12 +25,10 @@ Public Class frmSummaryPAR
                                                    inner JOIN (Select property_no, max(date) as MaxDate from tbl_transfer 
                                                    group by property_no) GroupedTT on TT.property_no = GroupedTT.property_no 
                                                    and TT.date = groupedTT.MaxDate where TT.from_officer like '%" & SearchText & "%' or TT.par_no like '%" & SearchText & "%'")
-        Dim stmtquery As String = "Select distinct TT.from_officer as 'Name', TT.par_no as 'PAR/ICS Number', tt.date as 'Date' from tbl_transfer TT 
+        Dim stmtquery As String = "Select distinct TT.from_officer as 'Name', TT.par_no as 'PAR/ICS Number', tt.date as 'Date', tt.fund_cluster as Fund from tbl_transfer TT 
                                    inner JOIN (Select property_no, max(date) as MaxDate from tbl_transfer 
                                    group by property_no) GroupedTT on TT.property_no = GroupedTT.property_no 
                                    and TT.date = groupedTT.MaxDate where TT.from_officer like '%" & SearchText & "%' or TT.par_no like '%" & SearchText & "%'"
-        ' This search query has no Fund column, unlike the load query, so the grid then has one
-        ' column fewer.
         SelectQueryDGList(stmtquery)
         DGList.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         Timer1.Start()
@@ -96,7 +94,7 @@ Public Class frmSummaryPAR
         Dim PARName As String = lblName.Text
         excelWorkSheet.Cells(36, 8) = PAR_ICSNo
         excelWorkSheet.Cells(31, 1) = PARName
-        For i As Integer = 0 To DGRow - 2
+        For i As Integer = 0 To DGRow - 1
             Count = Count + 1
             ' From the 21st item on, a row is inserted at sheet row 27, taking the format of the
             ' row below, and "---Nothing Follows---" goes in column D of row 27.
@@ -168,6 +166,7 @@ Public Class frmSummaryPAR
         ' repeated in every paging handler.
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "PAR_Summary")
         connection.Close()
+        DGList.DataSource = Nothing
         DGList.DataSource = pagingDS
         DGList.DataMember = "PAR_Summary"
         btnPrev2.Enabled = False

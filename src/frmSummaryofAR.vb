@@ -487,6 +487,7 @@ Public Class frmSummaryofAR
         ' record.
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "AR_List2")
         sqlconn.Close()
+        DGList.DataSource = Nothing
         DGList.DataSource = pagingDS
         DGList.DataMember = "AR_List2"
 
@@ -512,6 +513,7 @@ Public Class frmSummaryofAR
     ''' </summary>
     Private Sub DTTo_ValueChanged(sender As Object, e As EventArgs) Handles DTTo.ValueChanged
         'Filter Sort
+        DGList.DataSource = Nothing
 
         Dim searchVal As String = txtSearch.Text.Trim()
 

@@ -57,6 +57,22 @@ Module PropertyData
         UI.Run(Sub() f.Close())
         Return shown
     End Function
+
+    ''' <summary>Clicks an export button; returns the cells of the workbook that the Excel stand-in saved, from the path it prints.</summary>
+    Function Export(button As Button) As ClosedXML.Excel.IXLWorksheet
+        Dim out = Console.Out, printed As New IO.StringWriter
+        Console.SetOut(printed)
+        Try
+            UI.Answer(Sub() button.PerformClick())
+        Finally
+            Console.SetOut(out)
+        End Try
+        Return New ClosedXML.Excel.XLWorkbook(printed.ToString.Trim).Worksheet(1)
+    End Function
+
+    Function Cells(sheet As ClosedXML.Excel.IXLWorksheet, ParamArray addresses() As String) As String()
+        Return addresses.Select(Function(a) sheet.Cell(a).GetString()).ToArray()
+    End Function
 End Module
 
 Public Class PropertyTests
@@ -294,5 +310,128 @@ Public Class PropertyTests
         Assert.True(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
         UI.Answer(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 1, PropertyData.RowOf(s.DGList, 2, month & "2")), "Yes")
         Assert.True(CBool(Db.Scalar("Select is_deleted from tbl_ardetails where ar_no = @p0", month & "2")))
+    End Sub
+    <Fact>
+    Public Sub CardEditSavesThePPEAndKeepsItsPurchaseOrder()
+        PropertyData.Setup()
+        UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        Dim shown = UI.Answer(Sub() c.btnEdit.PerformClick(),
+                              New Action(Of Form)(Sub(form)
+                                                      Dim n = CType(form, frmNewPropertyCard)
+                                                      n.txtAddDesc.Text = "SN-9"
+                                                      n.CBIssuedTo.SelectedItem = "Maria Santos"
+                                                      n.btnSave.PerformClick()
+                                                      n.Close()
+                                                  End Sub), "Yes")
+        Assert.Equal("Property/Plant/Equipment successfully updated.", shown.Last())
+        Assert.Equal({"SN-9", "2024-01-10", "PO-1"}, Db.Query("Select add_desc, date_format(date_acq, '%Y-%m-%d'), po_num from tbl_property where property_no = @p0", Laptop).Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Dim details As String() = Nothing
+        UI.Answer(Sub() c.btnDetails.PerformClick(),
+                  New Action(Of Form)(Sub(form)
+                                          Dim n = CType(form, frmNewPropertyCard)
+                                          details = {n.txtAddDesc.Text, n.cbSupplier.Text, CStr(n.btnSave.Visible)}
+                                          n.Close()
+                                      End Sub))
+        Assert.Equal({"SN-9", "ACME", "False"}, details)
+    End Sub
+
+    <Fact>
+    Public Sub OldInventoryIsIssuedOnlyToAChosenEmployee()
+        PropertyData.Setup()
+        PropertyData.Deliver("124-0601-3", "Desk", "Wooden", 8000)
+        Db.Exec("Update tbl_property set po_num = '' where property_no = '124-0601-3'")
+        UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = "124-0601-3")
+        Dim shown = UI.Answer(Sub() c.BtnTransfer.PerformClick(),
+                              New Action(Of Form)(Sub(form)
+                                                      Dim i = CType(form, frmIssueOldInventory)
+                                                      i.btnSave.PerformClick()
+                                                      i.CBIssuedTo.SelectedItem = "Juan Dela Cruz"
+                                                      i.CBOffice.Text = "Accounting"
+                                                      i.btnSave.PerformClick()
+                                                      i.Close()
+                                                  End Sub))
+        Assert.Equal({"Please select an employee.", "Property Details successfully updated."}, shown)
+        Dim details As String() = Nothing
+        UI.Answer(Sub() c.btnDetails.PerformClick(),
+                  New Action(Of Form)(Sub(form)
+                                          Dim n = CType(form, frmNewPropertyCard)
+                                          details = {n.CBProperty.Text, n.CBIssuedTo.Text, n.CBOffice.Text}
+                                          n.Close()
+                                      End Sub))
+        Assert.Equal({"Desk", "Juan Dela Cruz", "Accounting"}, details)
+    End Sub
+
+    <Fact>
+    Public Sub PropertyCardExportHoldsTheCard()
+        PropertyData.Setup()
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        Dim sheet = PropertyData.Export(c.btnExport)
+        Assert.Equal({"101", "Laptop", "Core i7, SN-1", Laptop, "PAR-2024-02-JDC1", "Juan Dela Cruz", "Maria Santos", "PAR-2024-03-MS1", "Maria Santos", ""},
+                     PropertyData.Cells(sheet, "I3", "C4", "C5", "I4", "B8", "E8", "F8", "B9", "E9", "A10"))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryOfPARSearchAndExportWriteTheItems()
+        PropertyData.Setup()
+        UI.Answer(Sub() Forms.frmMain.SummaryOfPARToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmSummaryPAR"), frmSummaryPAR)
+        UI.Run(Sub()
+                   f.txtSearch.Text = "ICS"
+                   f.Button1.PerformClick()
+               End Sub)
+        Assert.Equal(1, UI.Run(Function() f.DGList.RowCount))
+        UI.Run(Sub() PropertyData.Raise(f.DGList, "CellMouseClick", 3, 0))
+        Dim sheet = PropertyData.Export(f.btnExport)
+        Assert.Equal({"INVENTORY CUSTODIAN SLIP", "ICS-2024-02-JDC1", "Juan Dela Cruz", "1", "Chair, Swivel, SN-1", Chair, "3000", ""},
+                     PropertyData.Cells(sheet, "A1", "H36", "A31", "A8", "C8", "F8", "I8", "A9"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountabilityExportListsWhatTheOfficerHolds()
+        PropertyData.Setup()
+        PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        UI.Answer(Sub() Forms.frmMain.SummaryOfAccountabilityToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmAccountability"), frmAccountability)
+        UI.Run(Sub() PropertyData.Raise(f.DGList, "CellContentClick", 0, PropertyData.RowOf(f.DGList, 0, "Juan Dela Cruz")))
+        UI.Run(Sub() PropertyData.Raise(f.DGList, "CellContentClick", 0, PropertyData.RowOf(f.DGList, 0, "Maria Santos")))
+        Dim sheet = PropertyData.Export(f.btnExport)
+        Assert.Equal({"MR/MS/MRS. Maria Santos", Laptop, "PAR-2024-03-MS1", "Registrar", ""}, PropertyData.Cells(sheet, "D3", "E9", "F9", "K9", "E10"))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryOfARSearchDateFilterAndExport()
+        PropertyData.Setup()
+        UI.Run(Sub()
+                   Dim p As New clsProperty
+                   p.SaveARDetails("2024-06-1", "Returned", "2024-06-03", "Accounting", "Juan Dela Cruz", "admin")
+                   p.SaveARItems("2024-06-1", Laptop, "101")
+                   p.SaveARDetails("2024-07-2", "Damaged", "2024-07-10", "Registrar", "Maria Santos", "admin")
+                   p.SaveARItems("2024-07-2", Chair, "101")
+               End Sub)
+        UI.Answer(Sub() Forms.frmMain.SummaryOfAcknowledmentReceiptToolStripMenuItem.PerformClick())
+        Dim s = CType(UI.FindForm("frmSummaryofAR"), frmSummaryofAR)
+        Dim listed = Function() UI.Run(Function() String.Join(",", s.DGList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value)))
+        UI.Run(Sub()
+                   s.txtSearch.Text = "Maria"
+                   s.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal("2024-07-2", listed())
+        UI.Run(Sub()
+                   s.txtSearch.Text = ""
+                   s.DTFrom.Value = #6/1/2024#
+                   s.DTTo.Value = #6/30/2024#
+               End Sub)
+        Assert.Equal("2024-06-1", listed())
+        UI.Run(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 2, 0))
+        Dim sheet = PropertyData.Export(s.btnExport)
+        Assert.Equal({Laptop, "Laptop, Core i7, SN-1", "PAR-2024-02-JDC1", "Juan Dela Cruz", Laptop, ""}, PropertyData.Cells(sheet, "J7", "D7", "D17", "G22", "J32", "J8"))
     End Sub
 End Class
