@@ -5,7 +5,7 @@ Public Class clsEmployee
         If StrSearch = "" Then
             Dt = LocalConnect("Select id_number as 'ID Number', emp_name as 'Name', designation as 'Designation', office as 'Office' from tbl_emp where is_deleted = 0 or isnull(is_deleted)")
         Else
-            Dt = LocalConnect("Select emp_name, id_number, designation, office from tbl_emp where emp_name like '%" & StrSearch & "%' or id_number like '%" & StrSearch & "%'or designation like '%" & StrSearch & "%' or office like '%" & StrSearch & "%' and (is_deleted = 0 or isnull(is_deleted))")
+            Dt = LocalConnect("Select id_number as 'ID Number', emp_name as 'Name', designation as 'Designation', office as 'Office' from tbl_emp where (emp_name like '%" & StrSearch & "%' or id_number like '%" & StrSearch & "%'or designation like '%" & StrSearch & "%' or office like '%" & StrSearch & "%') and (is_deleted = 0 or isnull(is_deleted))")
         End If
         Return Dt
     End Function

@@ -12,4 +12,14 @@ Public Class clsSupplier
             MsgBox("Operation canceled. No record deleted", MsgBoxStyle.Information, "Delete Info.")
         End If
     End Sub
+
+    Sub SaveSupplier(StrName As String, StrAddress As String, StrTIN As String, StrVAT As String, StrContact As String, StrNumber As String)
+        EditDatabase("Insert into tbl_supplier (name, address, tin, vat_type, contact, number, is_deleted) Values (@p0, @p1, @p2, @p3, @p4, @p5, 0)",
+                     StrName, StrAddress, StrTIN, StrVAT, StrContact, StrNumber)
+    End Sub
+
+    Sub UpdateSupplier(StrName As String, StrAddress As String, StrTIN As String, StrVAT As String, StrContact As String, StrNumber As String, StrNo As String)
+        EditDatabase("Update tbl_supplier set name = @p0, address = @p1, tin = @p2, vat_type = @p3, contact = @p4, number = @p5 where no = @p6",
+                     StrName, StrAddress, StrTIN, StrVAT, StrContact, StrNumber, StrNo)
+    End Sub
 End Class

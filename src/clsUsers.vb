@@ -29,6 +29,18 @@ Public Class clsUsers
         End If
     End Sub
 
+    Function UserExists(StrUserName As String) As Boolean
+        Return LocalConnect("Select user_name from tbl_users where user_name = @p0", StrUserName).Rows.Count > 0
+    End Function
+
+    Sub AddUser(StrUserName As String, StrPass As String, StrRole As String)
+        EditDatabase("Insert into tbl_users (user_name, user_password, user_roles) Values (@p0, @p1, @p2)", StrUserName, base64Encode(StrPass), StrRole)
+    End Sub
+
+    Sub ChangePassword(StrUserName As String, StrPass As String)
+        EditDatabase("Update tbl_users set user_password = @p0 where user_name = @p1", base64Encode(StrPass), StrUserName)
+    End Sub
+
     'fills frmServer's boxes from the saved connection strings
     Sub DisplayServerSettings()
         Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)

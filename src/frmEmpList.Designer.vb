@@ -66,6 +66,7 @@ Partial Class frmEmpList
         Me.DGEmp.Location = New System.Drawing.Point(16, 57)
         Me.DGEmp.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.DGEmp.Name = "DGEmp"
+        Me.DGEmp.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGEmp.Size = New System.Drawing.Size(941, 411)
         Me.DGEmp.TabIndex = 0
         '

@@ -344,7 +344,11 @@ Public Class frmMain
     Private Sub UserManualToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserManualToolStripMenuItem.Click
         ' A relative path is resolved against the process's current working directory, not
         ' necessarily the folder holding the executable.
-        Process.Start("Resources\Software Documentation Supply Office.pdf")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """Resources/Software Documentation Supply Office.pdf""")
+        Else
+            Process.Start("Resources\Software Documentation Supply Office.pdf")
+        End If
     End Sub
 
     Private Sub ReportOnThePhysicalCountOfInventoriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReportOnThePhysicalCountOfInventoriesToolStripMenuItem.Click

@@ -232,6 +232,7 @@ Partial Class frmServer
         Me.txtCampus.AutoCompleteCustomSource.AddRange(New String() {"LAMUT", "LAGAWE", "POTIA"})
         Me.txtCampus.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.txtCampus.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtCampus.Enabled = False
         Me.txtCampus.FormattingEnabled = True
         Me.txtCampus.Items.AddRange(New Object() {"LAMUT", "LAGAWE", "POTIA", "HAPAO", "TINOC", "AGUINALDO"})
         Me.txtCampus.Location = New System.Drawing.Point(131, 30)
