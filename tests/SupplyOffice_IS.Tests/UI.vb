@@ -50,8 +50,9 @@ Public Module UI
                 Next
             End Sub)
         Dim isIn = Run(Function() Forms.frmMain.LoginToolStripMenuItem.ToolTipText <> "Log-In")
-        If isIn AndAlso Not loggedIn Then Answer(Sub() Forms.frmMain.LoginToolStripMenuItem.PerformClick(), "Yes")
-        If loggedIn AndAlso Not isIn Then LogIn("admin", "admin123")
+        Dim isAdmin = isIn AndAlso Run(Function() Forms.frmMain.lblUsername.Text = "admin")
+        If isIn AndAlso Not (loggedIn AndAlso isAdmin) Then Answer(Sub() Forms.frmMain.LoginToolStripMenuItem.PerformClick(), "Yes")
+        If loggedIn AndAlso Not isAdmin Then LogIn("admin", "admin123")
         Messages.Clear()
     End Sub
 
