@@ -110,8 +110,8 @@ Public Class frmNewDelivery
             For Each row As DataRow In tbl_dt5.Rows
                 Dim stockNo, PropertyNo, Item, Desc, AddDesc, StockType, PropertyType, Unit, RQTY, OldQTY, QTY, Remarks As String
                 Dim UnitPrice As String
-                stockNo = row(0).ToString
-                PropertyNo = row(1).ToString
+                stockNo = row(1).ToString
+                PropertyNo = row(0).ToString
                 Item = row(2).ToString
                 Desc = row(3).ToString
                 AddDesc = row(4).ToString
@@ -120,9 +120,9 @@ Public Class frmNewDelivery
                 Unit = row(7).ToString
                 RQTY = row(9).ToString
                 OldQTY = row(8).ToString
-                QTY = row(11).ToString
-                Remarks = row(12).ToString
-                ' Unit price is column 11 over column 9, e.g. 500 / 10 = 50. Val returns Double,
+                QTY = (Val(row(10).ToString) * Val(RQTY)).ToString
+                Remarks = row(11).ToString
+                ' Unit price is the total over the quantity, e.g. 500 / 10 = 50. Val returns Double,
                 ' so a zero quantity gives Infinity or NaN rather than an exception. This is
                 ' computed before RQTY is forced to "1" for properties.
                 UnitPrice = (Val(QTY) / Val(RQTY)).ToString()
@@ -895,8 +895,8 @@ Public Class frmNewDelivery
                 For Each row As DataRow In tbl_dt.Rows
                     Dim stockNo, PropertyNo, Item, Desc, AddDesc, StockType, PropertyType, Unit, RQTY, OldQTY, Remarks As String
                     Dim TotalPrice As String
-                    stockNo = row(0).ToString
-                    PropertyNo = row(1).ToString
+                    stockNo = row(1).ToString
+                    PropertyNo = row(0).ToString
                     Item = row(2).ToString
                     Desc = row(3).ToString
                     AddDesc = row(4).ToString
@@ -905,7 +905,7 @@ Public Class frmNewDelivery
                     Unit = row(7).ToString
                     RQTY = row(9).ToString
                     OldQTY = row(8).ToString
-                    Remarks = row(12).ToString
+                    Remarks = row(11).ToString
                     Dim unitPrice2 As String = row(10).ToString()
                     ' A supply total is unit price times quantity, e.g. 25 × 4 = 100. Property
                     ' rows show the unit price as their total, since their quantity is 1.
@@ -1160,8 +1160,8 @@ Public Class frmNewDelivery
             For Each row As DataRow In tbl_dt7.Rows
                 Dim stockNo, PropertyNo, Item, Desc, AddDesc, StockType, PropertyType, Unit, RQTY, OldQTY, Remarks As String
                 Dim TotalPrice As String
-                stockNo = row(0).ToString
-                PropertyNo = row(1).ToString
+                stockNo = row(1).ToString
+                PropertyNo = row(0).ToString
                 Item = row(2).ToString
                 Desc = row(3).ToString
                 AddDesc = row(4).ToString
@@ -1171,7 +1171,7 @@ Public Class frmNewDelivery
                 RQTY = row(9).ToString
                 OldQTY = row(8).ToString
                 TotalPrice = Val(row(10).ToString) * Val(RQTY)
-                Remarks = row(12).ToString
+                Remarks = row(11).ToString
                 Dim TotalPrice2 As String
                 TotalPrice2 = row(10).ToString
                 If PropertyNo <> "" Then

@@ -1075,6 +1075,10 @@ Public Class frmNewStocks
                 form1.dgDelivery.Rows.Item(i).DefaultCellStyle.BackColor = Color.Empty
             Next
             Me.Hide()
+            ' Mono gives back the windows ShowDialog disabled only when the dialog closes.
+            For Each f As Form In Application.OpenForms
+                f.Enabled = True
+            Next
         Else
             e.Cancel = False
         End If

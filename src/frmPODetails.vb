@@ -159,6 +159,7 @@ Public Class frmPODetails
                         ' After a direct delete, the list is rebound to the full unpaged table and
                         ' the details panel is reset. Prev/Next still page the old adapter.
                         Dim dtList As DataTable = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' from tbl_po_details where is_deleted = 0")
+                        DGList.DataSource = Nothing
                         DGList.DataSource = dtList
                         dgItems.Rows.Clear()
                         txtFund.Text = ""
@@ -212,7 +213,7 @@ Public Class frmPODetails
                 Dim Remarks As String = Row(7).ToString
                 Dim QtyPO As String = Row(9).ToString
                 Dim Issuance As String = Row(8).ToString
-                Dim OrigPrice As String = Row(10).ToString
+                Dim OrigPrice As String = (Val(Row(10).ToString) * Val(QtyPO)).ToString
                 Dim existing_stock As String = Row(11).ToString
 
                 Dim pUnitPrice As String

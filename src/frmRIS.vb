@@ -112,9 +112,8 @@ Public Class frmRIS
                 Dim row4 As String = dr6(3).ToString
                 Dim row5 As String = dr6(4).ToString
                 Dim row6 As String = dr6(5).ToString
-                ' The loaded column 5 fills Available QTY, column 3 fills QTY and column 4 fills
-                ' Remarks.
-                dgRecord.Rows.Add(row1, row2, row3, row6, row4, row5)
+                ' The balance after the issuance fills Available QTY, then the issued QTY and Remarks.
+                dgRecord.Rows.Add(row1, row2, row3, row4, row5, row6)
             Next
             dgRecord.ReadOnly = False
             For i = 0 To dgRecord.Rows.Count - 1
@@ -189,7 +188,7 @@ Public Class frmRIS
         ' This runs after the mode branch while Text still says Edit, so DTReceived_ValueChanged
         ' does not replace the loaded RIS number.
         If Me.Text = "Edit Supply and Property Issuance" Then
-            DTReceived.Text = StrDate
+            DTReceived.Value = CDate(StrDate)
         End If
         dgRecord.Visible = True
 
@@ -946,7 +945,6 @@ Public Class frmRIS
             End If
         Else
             If Me.Text <> "Supply and Property Issuance" And txtRIS.Enabled = True Then
-                dgRecord.AllowUserToAddRows = True
                 btnEdit.Image = My.Resources.Resources.Cancel_48px
                 Dim Str = "Select "
                 txtRIS.Enabled = False
@@ -972,6 +970,7 @@ Public Class frmRIS
                     End With
                     dgRecord.Columns.Add(delete)
                 End If
+                dgRecord.AllowUserToAddRows = True
             Else
                 btnEdit.Image = My.Resources.Resources.Edit_File_48px
                 txtRIS.Enabled = True

@@ -248,7 +248,7 @@ Public Class frmStockCard
             frmRIS.dgRecord.DataSource = Nothing
             frmRIS.dgRecord.Rows.Clear()
 
-            frmRIS.Text = "Edit RIS Details"
+            frmRIS.Text = "Edit Supply and Property Issuance"
             For Each drow As DataRow In Issuance.DisplayRIS(StrIssuance).Rows
                 frmRIS.txtRequested.Text = (drow(0).ToString())
                 frmRIS.cbOffice.Text = (drow(1).ToString())
@@ -260,7 +260,7 @@ Public Class frmStockCard
                 frmRIS.cbIssuedBy.Text = (drow(4).ToString())
                 frmRIS.StrRIS = StrIssuance
             Next
-            frmRIS.Text = "Edit RIS Details"
+            frmRIS.Text = "Edit Supply and Property Issuance"
             frmRIS.ShowDialog()
         Else
             frmNewDelivery.Text = "Edit PO No. " & StrIssuance
@@ -321,12 +321,12 @@ Public Class frmStockCard
 
     Private Sub DGStockCard_RowPrePaint(sender As Object, e As DataGridViewRowPrePaintEventArgs) Handles DGStockCard.RowPrePaint
 
-        ' Each row's prepaint recolors every row. The grid must have a column named "Office".
+        ' Each row's prepaint recolors every row. The Office column is clmOffice.
         ' Blank Office rows are green and the rest light cyan.
         For row As Integer = 0 To DGStockCard.Rows.Count - 1
 
 
-            Dim strOffice = DGStockCard.Rows(row).Cells("Office").Value.ToString
+            Dim strOffice = DGStockCard.Rows(row).Cells("clmOffice").Value.ToString
 
             If strOffice = "" Then
                 DGStockCard.Rows(row).DefaultCellStyle.BackColor = Color.Green

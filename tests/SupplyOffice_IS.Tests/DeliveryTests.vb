@@ -1,0 +1,159 @@
+Imports System.Reflection
+Imports SupplyOffice_IS
+
+''' <summary>Deliveries (frmNewDelivery, frmNewStocks), the summary of PO/IAR, the stock card with
+''' its RIS form, and the inventory list.</summary>
+Public Class DeliveryTests
+
+    Private Shared Sub Seed()
+        Db.Exec("Insert into tbl_supplier (name) values ('ACME TRADING')")
+        Db.Exec("Insert into tbl_emp (emp_name, office) values ('JUAN CRUZ', 'ADMIN')")
+        Db.Exec("Insert into tbl_office (office) values ('ADMIN')")
+        Db.Exec("Insert into tbl_property_type (no, type, item_type) values ('1040401000', 'OFFICE SUPPLIES', 'Supply'), ('1060503000', 'OFFICE EQUIPMENT', 'PPE')")
+    End Sub
+
+    ''' <summary>Raises a grid's cell event on the current cell, as a click on it does.</summary>
+    Private Shared Sub Raise(grid As DataGridView, eventName As String, col As Integer, row As Integer)
+        grid.CurrentCell = grid(col, row)
+        Dim args As EventArgs = If(eventName = "CellMouseClick", New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)), New DataGridViewCellEventArgs(col, row))
+        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(grid, {args})
+    End Sub
+
+    ''' <summary>Fills the item dialog and saves: a supply, or a property when addDesc is given.</summary>
+    Private Shared Sub AddItem(s As frmNewStocks, item As String, desc As String, unit As String, type As String, qty As String, price As String, Optional addDesc As String = Nothing, Optional numbers As List(Of String) = Nothing)
+        s.CBItems.Text = item
+        s.cbDesc.Text = desc
+        s.cbUnit.Text = unit
+        s.cbPropertyType.Text = type
+        If addDesc Is Nothing Then
+            s.cbSupply.Checked = True
+        Else
+            s.cbProperty.Checked = True
+            s.txtAddDesc.Text = addDesc
+        End If
+        s.txtQty.Text = qty
+        s.txtUnitPrice.Text = price
+        numbers?.Add(s.txtPropertyNo.Text)
+        s.btnSave.PerformClick()
+    End Sub
+
+    Private Shared Function Dialog(fill As Action(Of frmNewStocks)) As Action(Of Form)
+        Return Sub(d) fill(CType(d, frmNewStocks))
+    End Function
+
+    ''' <summary>File > New Supply and Property Delivery: the header, the items through the item
+    ''' dialog, then Save (no stickers) unless asked not to. Returns the form left open.</summary>
+    Private Shared Function Deliver(po As String, day As Integer, items As Action(Of frmNewStocks), Optional save As Boolean = True) As frmNewDelivery
+        UI.Answer(Sub() Forms.frmMain.NewSupplyAndPropertyDeliveryToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
+        UI.Run(Sub()
+                   f.txtPO.Text = po
+                   f.txtFund.Text = "01"
+                   f.cbSupplier.Text = "ACME TRADING"
+                   f.cbOffice.Text = "ADMIN"
+                   f.cbOfficer.Text = "JUAN CRUZ"
+                   f.txtIAR.Text = "IAR-" & po
+                   f.txtEntity.Text = "CAMPUS"
+                   f.txtDate.Value = New Date(2026, 1, day, 9, 0, 0)
+               End Sub)
+        UI.WaitFor(Function() UI.Run(Function() f.btnAdd.Enabled))
+        UI.Answer(Sub() f.btnAdd.PerformClick(), Dialog(Sub(s)
+                                                            items(s)
+                                                            s.Close()
+                                                        End Sub))
+        If save Then UI.Answer(Sub() f.btnSave.PerformClick(), "OK", "No")
+        Return f
+    End Function
+
+    ''' <summary>PO-1 on Jan 5 (10 reams of bond paper at 250 and a laptop) and PO-2 on Jan 10
+    ''' (5 more reams), each window closed after its Save.</summary>
+    Private Shared Sub TwoDeliveries()
+        Seed()
+        Dim f = Deliver("PO-1", 5, Sub(s)
+                                       AddItem(s, "BOND PAPER", "A4 WHITE", "REAM", "OFFICE SUPPLIES", "10", "250")
+                                       AddItem(s, "LAPTOP", "CORE I5", "UNIT", "OFFICE EQUIPMENT", "1", "20000", "SN-1")
+                                   End Sub)
+        UI.Run(Sub() f.Close())
+        f = Deliver("PO-2", 10, Sub(s) AddItem(s, "BOND PAPER", "A4 WHITE", "REAM", "OFFICE SUPPLIES", "5", "250"))
+        UI.Run(Sub() f.Close())
+    End Sub
+
+    ''' <summary>An issuance of 3 reams on Jan 7 under RIS 2026-01-0000, written as frmRIS writes one.</summary>
+    Private Shared Sub Issue()
+        Db.Exec("Insert into tbl_ris (ris_no, date, po, office, issued_by, received_by) values ('2026-01-0000', '2026-01-07 10:00:00', 'PO-1', 'ADMIN', 'admin', 'JUAN CRUZ')")
+        UI.Run(Sub()
+                   Dim issuance As New clsIssuance
+                   issuance.SubtractStockRIS("4010-1", 3)
+                   issuance.SaveRIS("01", "ADMIN", "PO-1", "ACME TRADING", "2026-01-0000", "2026-01-07 10:00:00", "4010-1", 3, "", "JUAN CRUZ", "JUAN CRUZ", "admin")
+               End Sub)
+    End Sub
+
+    Private Shared Function Rows(sql As String) As String()
+        Return Db.Query(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) x.ToString))).ToArray()
+    End Function
+
+    Private Shared Function GridRows(g As DataGridView, ParamArray cols() As Integer) As String()
+        Return UI.Run(Function() g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", cols.Select(Function(c) If(r.Cells(c).Value, "").ToString))).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub DeliverySavesSuppliesAndPropertyAndItsRowsCanBeEditedAndDeleted()
+        UI.Fresh()
+        Seed()
+        Dim f = Deliver("PO-1", 5, Sub(s)
+                                       AddItem(s, "BOND PAPER", "A4 WHITE", "REAM", "OFFICE SUPPLIES", "10", "250")
+                                       AddItem(s, "BALLPEN", "BLACK", "PC", "OFFICE SUPPLIES", "20", "10")
+                                       AddItem(s, "LAPTOP", "CORE I5", "UNIT", "OFFICE EQUIPMENT", "1", "20000", "SN-1")
+                                   End Sub, save:=False)
+        Assert.Equal({"4010-1||10|250", "4010-2||20|10", "|026-5030-1|1|20000"}, GridRows(f.dgDelivery, 2, 3, 11, 12))
+        UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 0, 0), Dialog(Sub(s)
+                                                                                  s.txtQty.Text = "12"
+                                                                                  s.btnSave.PerformClick()
+                                                                                  s.Close()
+                                                                              End Sub))
+        Assert.Equal({"Are you sure you want to delete selected record? Item quantity will be deducted.", "Selected item/s successfully deleted."},
+                     UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 1, 2), "Yes"))
+        Assert.Equal({"New stock/s record saved."}, UI.Answer(Sub() f.btnSave.PerformClick()))
+        Assert.Equal({"PO-1|2026-01-05 09:00|01|ACME TRADING|ADMIN|JUAN CRUZ|IAR-PO-1"}, Rows("Select po_num, date_format(del_date, '%Y-%m-%d %H:%i'), fund_cluster, supplier, req_office, req_officer, iar_num from tbl_po_details"))
+        Assert.Equal({"4010-1|BOND PAPER|12|PO-1", "4010-2|BALLPEN|20|PO-1", "|LAPTOP|1|PO-1"}, Rows("Select stock_no, items, qty, po_num from tbl_items order by id"))
+        Assert.Equal({"4010-1|12|12|250.00|PO-1", "4010-2|20|20|10.00|PO-1"}, Rows("Select stock_no, qty, bal_qty, unit_price, po_num from tbl_stockcard order by id"))
+        Assert.Equal({"026-5030-1|LAPTOP|SN-1|OFFICE EQUIPMENT|20000.00|PO-1|1"}, Rows("Select property_no, ppe, add_desc, pro_type, amount, po_num, is_deleted + 0 from tbl_property"))
+    End Sub
+
+    <Fact>
+    Public Sub PropertyNumbersCountOnByFundYearAndTypeCode()
+        UI.Fresh()
+        TwoDeliveries()
+        Dim numbers As New List(Of String)
+        Dim f = Deliver("PO-3", 12, Sub(s)
+                                        AddItem(s, "LAPTOP", "CORE I7", "UNIT", "OFFICE EQUIPMENT", "1", "30000", "SN-2", numbers)
+                                        AddItem(s, "STAPLER", "HEAVY DUTY", "PC", "OFFICE EQUIPMENT", "3", "500", "BLUE", numbers)
+                                    End Sub)
+        Assert.Equal({"026-5030-2", "SPO26-5030-1 to 3"}, numbers)
+        Assert.Equal({"026-5030-2|30000.00", "SPO26-5030-1|500.00", "SPO26-5030-2|500.00", "SPO26-5030-3|500.00"},
+                     Rows("Select property_no, amount from tbl_property where po_num = 'PO-3' order by id"))
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryRefusesIncompleteItemsAnEmptySaveIssuedRowsAndStickersWithoutProperty()
+        UI.Fresh()
+        TwoDeliveries()
+        Issue()
+        UI.Answer(Sub() Forms.frmMain.NewSupplyAndPropertyDeliveryToolStripMenuItem.PerformClick())
+        Dim f = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
+        Assert.Equal({"Please fill up the form properly before saving it."}, UI.Answer(Sub() f.btnSave.PerformClick()))
+        f = Deliver("PO-3", 12, Sub(s)
+                                    s.cbSupply.Checked = True
+                                    s.btnSave.PerformClick()
+                                End Sub, save:=False)
+        Assert.Equal("Please fill-up the form properly. Cannot save item with incomplete details.", UI.Messages.Last())
+        Assert.Equal({"No property detected under P.0. Number PO-3. No Property Sticker will be generated."}, UI.Answer(Sub() f.btnBarCode.PerformClick()))
+        UI.Answer(Sub()
+                      f.txtPO.Text = "PO-1"
+                      GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtPO, {New KeyEventArgs(Keys.Enter)})
+                  End Sub)
+        Assert.Equal({"|026-5030-1", "4010-1|"}, GridRows(f.dgDelivery, 2, 3))
+        Assert.Equal({"Item cannot be edited or deleted since it is already issued."}, UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 1, 1)))
+        Assert.Equal(2L, Db.Scalar("Select count(*) from tbl_stockcard where stock_no = '4010-1' and po_num = 'PO-1' and is_deleted = 0"))
+    End Sub
+End Class
