@@ -248,7 +248,7 @@ Public Class frmStockCard
             frmRIS.dgRecord.DataSource = Nothing
             frmRIS.dgRecord.Rows.Clear()
 
-            frmRIS.Text = "Edit RIS Details"
+            frmRIS.Text = "Edit Supply and Property Issuance"
             For Each drow As DataRow In Issuance.DisplayRIS(StrIssuance).Rows
                 frmRIS.txtRequested.Text = (drow(0).ToString())
                 frmRIS.cbOffice.Text = (drow(1).ToString())
@@ -260,7 +260,7 @@ Public Class frmStockCard
                 frmRIS.cbIssuedBy.Text = (drow(4).ToString())
                 frmRIS.StrRIS = StrIssuance
             Next
-            frmRIS.Text = "Edit RIS Details"
+            frmRIS.Text = "Edit Supply and Property Issuance"
             frmRIS.ShowDialog()
         Else
             frmNewDelivery.Text = "Edit PO No. " & StrIssuance
