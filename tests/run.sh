@@ -15,10 +15,20 @@ fi
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/SupplyOffice_IS.Tests/bin/Debug/net48
-set +e
-MONO_IOMAP=all mono "$runner" SupplyOffice_IS.Tests.dll -noshadow -verbose "$@" > "/tmp/$db.log" 2>&1
-set -e
-grep -v "\[STARTING\]\|\[FINISHED\]" "/tmp/$db.log" | grep -v "^\s*at \|Finalization of domain\|GDI+ status" || true
+MONO_IOMAP=all mono "$runner" SupplyOffice_IS.Tests.dll -noshadow -verbose "$@" > "/tmp/$db.log" 2>&1 &
+runner_pid=$!
+# Mono's finalizers can crash or hang the runner after the last test (in libgdiplus); the
+# results are already printed by then, so the runner gets 30 s to exit after it says Finished.
+for i in $(seq 1 3600); do
+    kill -0 $runner_pid 2>/dev/null || break
+    if grep -q "^  Finished:" "/tmp/$db.log"; then
+        for j in $(seq 1 30); do kill -0 $runner_pid 2>/dev/null || break; sleep 1; done
+        break
+    fi
+    sleep 1
+done
+kill -9 $runner_pid 2>/dev/null || true
+grep -v "\[STARTING\]\|\[FINISHED\]" "/tmp/$db.log" | grep -v "^\s*at \|^\s*0x\|Finalization of domain\|GDI+ status" || true
 # Counted from the per-test lines, which the runner prints as each test ends.
 total=$(grep -c "\[FINISHED\]" "/tmp/$db.log" || true)
 failed=$(grep -c "\[FAIL\]" "/tmp/$db.log" || true)
