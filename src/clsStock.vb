@@ -1111,7 +1111,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
         If StrRole = "Administrator:" Then
             Dim StrQueryAdmin As String = ("select distinct tbl_stockcard.date as 'Date', tbl_po_details.supplier as 'Suppliers', tbl_stockcard.qty as 'QTY', tbl_items.unit as 'Units'," &
-                                      " tbl_ris.office as 'Office', tbl_stockcard.bal_qty as 'Balance QTY', coalesce(tbl_stockcard.po_num, tbl_stockcard.ris) as 'RIS # / PO #', 
+                                      " tbl_ris.office as 'Office', tbl_stockcard.bal_qty as 'Balance QTY', coalesce(tbl_stockcard.ris, tbl_stockcard.po_num) as 'RIS # / PO #', 
                                       tbl_stockcard.edit_by as 'Last Edit By', tbl_stockcard.edit_date as 'Last Edit Date' From tbl_items, tbl_stockcard left join 
                                       tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no left join tbl_po_details on tbl_stockcard.po_num = tbl_po_details.po_num where 
                                       tbl_stockcard.stock_no = '" & StrStockNo & "' And tbl_items.stock_no = tbl_stockcard.stock_no and tbl_stockcard.is_deleted = 0 and 
@@ -1122,7 +1122,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
             Return StrQueryAdmin
         Else
             Dim StrQueryUser As String = ("select distinct tbl_stockcard.date as 'Date', tbl_po_details.supplier as 'Suppliers', tbl_stockcard.qty as 'QTY', tbl_items.unit as 'Units'," &
-                                      " tbl_ris.office as 'Office', tbl_stockcard.bal_qty as 'Balance QTY', coalesce(tbl_stockcard.po_num, tbl_stockcard.ris) as 'RIS # / PO #'" &
+                                      " tbl_ris.office as 'Office', tbl_stockcard.bal_qty as 'Balance QTY', coalesce(tbl_stockcard.ris, tbl_stockcard.po_num) as 'RIS # / PO #'" &
                                       " From tbl_items, tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no left join tbl_po_details on" &
                                       " tbl_stockcard.po_num = tbl_po_details.po_num where tbl_stockcard.stock_no = '" & StrStockNo & "'" &
                                       " And tbl_items.stock_no = tbl_stockcard.stock_no and tbl_stockcard.is_deleted = 0 and tbl_stockcard.is_deleted = 0 and " &

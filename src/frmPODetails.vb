@@ -137,7 +137,7 @@ Public Class frmPODetails
                     Else
                         Try
                             Dim issueDate As String
-                            issueDate = txtDate.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+                            issueDate = CDate(DGList.CurrentRow.Cells(3).Value).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
 
                             Dim Query As String
                             Query = "Update tbl_po_details set is_deleted = 1 where po_num = '" & MySqlHelper.EscapeString(PO) & "'"
@@ -459,6 +459,7 @@ Public Class frmPODetails
     ''' the pager untouched.
     ''' </summary>
     Private Sub DTTo_ValueChanged(sender As Object, e As EventArgs) Handles DTTo.ValueChanged
+        DGList.DataSource = Nothing
         Dim sfrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         Dim sTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         If CBList.Text = "P.O. Number" Then

@@ -79,6 +79,7 @@ Public Class frmStockCard
         ' scrollVal to scrollVal+19. With scrollVal 40, rows 41 to 60 are shown.
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "stock_list")
         conPaging.Close()
+        DGStockCard.DataSource = Nothing
         DGStockCard.DataSource = pagingDS
         ' DataMember must match the "stock_list" table name passed to every Fill, or the grid
         ' binds to nothing.
@@ -304,6 +305,7 @@ Public Class frmStockCard
             conPaging.Open()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "stock_list")
             conPaging.Close()
+            DGStockCard.DataSource = Nothing
             DGStockCard.DataSource = pagingDS
             DGStockCard.DataMember = "stock_list"
             btnPrev.Enabled = False

@@ -156,4 +156,163 @@ Public Class DeliveryTests
         Assert.Equal({"Item cannot be edited or deleted since it is already issued."}, UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 1, 1)))
         Assert.Equal(2L, Db.Scalar("Select count(*) from tbl_stockcard where stock_no = '4010-1' and po_num = 'PO-1' and is_deleted = 0"))
     End Sub
+    <Fact>
+    Public Sub POSummaryListsSearchesFiltersPagesAndShowsTheItemsOfAPO()
+        UI.Fresh()
+        TwoDeliveries()
+        UI.Answer(Sub() Forms.frmMain.SummaryOfPOIARToolStripMenuItem.PerformClick())
+        Dim p = CType(UI.FindForm("frmPODetails"), frmPODetails)
+        Assert.Equal({"PO-1|IAR-PO-1", "PO-2|IAR-PO-2"}, GridRows(p.DGList, 2, 5))
+        UI.Run(Sub() Raise(p.DGList, "CellMouseClick", 2, 0))
+        Assert.Equal("PO-1|01|ACME TRADING|ADMIN|JUAN CRUZ|IAR-PO-1", UI.Run(Function() String.Join("|", p.txtPO.Text, p.txtFund.Text, p.cbSupplier.Text, p.cbOffice.Text, p.cbOfficer.Text, p.txtIAR.Text)))
+        Assert.Equal({"|026-5030-1|LAPTOP|1|20000|20000", "4010-1||BOND PAPER|10|250|2500"}, GridRows(p.dgItems, 0, 1, 2, 6, 7, 8))
+        UI.Run(Sub()
+                   p.CBList.Text = "P.O. Number"
+                   p.txtSearch.Text = "PO-2"
+               End Sub)
+        Assert.Empty(UI.Answer(Sub() p.btnSearch.PerformClick()))
+        Assert.Equal({"PO-2"}, GridRows(p.DGList, 2))
+        Assert.Equal({"No record found related on the entered keyword. Please try again."}, UI.Answer(Sub()
+                                                                                                            p.txtSearch.Text = "PO-9"
+                                                                                                            p.btnSearch.PerformClick()
+                                                                                                        End Sub))
+        Assert.Empty(UI.Answer(Sub()
+                                   p.txtSearch.Text = ""
+                                   p.DTFrom.Value = New Date(2026, 1, 1)
+                                   p.DTTo.Value = New Date(2026, 1, 6)
+                               End Sub))
+        Assert.Equal({"PO-1"}, GridRows(p.DGList, 2))
+        For i = 3 To 22
+            Db.Exec("Insert into tbl_po_details (po_num, del_date) values (@p0, '2025-12-01')", "PO-" & i)
+        Next
+        UI.Run(Sub()
+                   p.btnRefresh.PerformClick()
+                   p.btnListNext.PerformClick()
+               End Sub)
+        Assert.Equal({"PO-21", "PO-22"}, GridRows(p.DGList, 2))
+        Assert.False(UI.Run(Function() p.btnListNext.Enabled))
+        UI.Run(Sub() p.btnListPrev.PerformClick())
+        Assert.Equal(20, GridRows(p.DGList, 2).Length)
+    End Sub
+
+    <Fact>
+    Public Sub POSummaryEditsADeliveryAndDeletesOnlyAPOWithoutIssuance()
+        UI.Fresh()
+        TwoDeliveries()
+        Issue()
+        UI.Answer(Sub() Forms.frmMain.SummaryOfPOIARToolStripMenuItem.PerformClick())
+        Dim p = CType(UI.FindForm("frmPODetails"), frmPODetails)
+        UI.Run(Sub() Raise(p.DGList, "CellMouseClick", 2, 0))
+        UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 0, 0))
+        Dim d = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
+        Assert.Equal("Edit PO No. PO-1|IAR-PO-1|ACME TRADING", UI.Run(Function() String.Join("|", d.Text, d.txtIAR.Text, d.cbSupplier.Text)))
+        Assert.Equal({"|026-5030-1|LAPTOP", "4010-1||BOND PAPER"}, GridRows(d.dgDelivery, 2, 3, 4))
+        UI.Run(Sub() d.Close())
+        Assert.Equal({"You cannot delete this PO details because it has already a issuance record in the system."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 0)))
+        Assert.Equal({"Are you sure you want to delete this PO Number?", "PO number PO-2 has been removed."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 1), "Yes"))
+        Assert.Equal({"PO-1"}, GridRows(p.DGList, 2))
+        Assert.Equal({"PO-1|0", "PO-2|1"}, Rows("Select po_num, is_deleted + 0 from tbl_po_details order by id"))
+        Assert.Equal({"PO-1|10|0", "2026-01-0000|7|0", "PO-2|7|1"}, Rows("Select ifnull(ris, po_num), bal_qty, is_deleted + 0 from tbl_stockcard order by date"))
+    End Sub
+
+    <Fact>
+    Public Sub StockCardShowsBalancesPagesSearchesByDateAndOpensTheDelivery()
+        UI.Fresh()
+        TwoDeliveries()
+        Issue()
+        UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmStockCard"), frmStockCard)
+        UI.Run(Sub()
+                   c.cbStock.SelectedItem = "4010-1"
+                   c.DGStockCard.Refresh()
+               End Sub)
+        Assert.Equal("BOND PAPER|A4 WHITE|REAM", UI.Run(Function() String.Join("|", c.cbItems.Text, c.cbDesc.Text, c.txtUnit.Text)))
+        Assert.Equal({"10||10|PO-1", "3|ADMIN|7|2026-01-0000", "5||12|PO-2"}, GridRows(c.DGStockCard, 2, 4, 5, 6))
+        Assert.Equal({Drawing.Color.Green, Drawing.Color.LightCyan}, UI.Run(Function() {c.DGStockCard.Rows(0).DefaultCellStyle.BackColor, c.DGStockCard.Rows(1).DefaultCellStyle.BackColor}))
+        UI.Run(Sub()
+                   c.DTFrom.Value = New Date(2026, 1, 6)
+                   c.DTTo.Value = New Date(2026, 1, 31)
+                   c.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal({"2026-01-0000", "PO-2"}, GridRows(c.DGStockCard, 6))
+        For i = 1 To 20
+            Db.Exec("Insert into tbl_stockcard (stock_no, date, qty, bal_qty, ris) values ('4010-1', @p0, 0, 12, 'X')", New Date(2026, 2, i))
+        Next
+        UI.Run(Sub() c.btnRefresh.PerformClick())
+        Assert.Equal(20, GridRows(c.DGStockCard, 6).Length)
+        UI.Run(Sub() c.btnNext.PerformClick())
+        Assert.Equal(3, GridRows(c.DGStockCard, 6).Length)
+        UI.Run(Sub() c.btnPrev.PerformClick())
+        Assert.Equal("PO-1", GridRows(c.DGStockCard, 6)(0))
+        UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 2))
+        Dim d = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
+        Assert.Equal({"4010-1|BOND PAPER"}, GridRows(d.dgDelivery, 2, 4))
+        Assert.Equal("Edit PO No. PO-2", UI.Run(Function() d.Text))
+    End Sub
+
+    <Fact>
+    Public Sub StockCardOpensAnRISWhichSavesItAndANewOneThatLowersTheBalance()
+        UI.Fresh()
+        TwoDeliveries()
+        Issue()
+        UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
+        Dim c = CType(UI.FindForm("frmStockCard"), frmStockCard)
+        UI.Run(Sub() c.cbStock.SelectedItem = "4010-1")
+        Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing
+        Dim msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 1),
+                             CType(Sub(f As Form)
+                                       Dim r = CType(f, frmRIS)
+                                       shown = String.Join("|", r.txtRIS.Text, r.txtPO.Text, r.cbOffice.Text, r.txtReceived.Text, r.DTReceived.Value.ToString("yyyy-MM-dd HH:mm"))
+                                       opened = GridRows(r.dgRecord, 0, 2, 3, 4)
+                                       r.btnEdit.PerformClick()
+                                       r.btnSave.PerformClick()
+                                       r.DTReceived.Value = New Date(2026, 1, 8, 11, 0, 0)
+                                       r.txtPO.SelectedItem = "PO-1"
+                                       r.txtReceived.Text = "JUAN CRUZ"
+                                       loaded = GridRows(r.dgRecord, 0, 3, 4)
+                                       r.dgRecord.Rows.RemoveAt(1)
+                                       r.dgRecord.Rows(0).Cells("clmQTY").Value = 2
+                                       r.btnSave.PerformClick()
+                                       r.Close()
+                                   End Sub, Action(Of Form)))
+        ' Disposed here, or its finalizer reaches the closed main window when the tests end.
+        UI.Run(Sub() Forms.frmRIS.Dispose())
+        Assert.Equal("2026-01-0000|PO-1|ADMIN|JUAN CRUZ|2026-01-07 10:00", shown)
+        Assert.Equal({"4010-1|BOND PAPER, A4 WHITE|7|3"}, opened)
+        Assert.Equal({"4010-1|7|10", "026-5030-1|1|1"}, loaded)
+        Assert.Equal({"Items successfully updated and saved.", "Items successfully updated and saved."}, msgs)
+        Assert.Equal({"2026-01-0000|PO-1|JUAN CRUZ", "2026-01-0001|PO-1|JUAN CRUZ"}, Rows("Select ris_no, po, received_by from tbl_ris order by id"))
+        Assert.Equal({"PO-1|10|10", "2026-01-0000|3|7", "2026-01-0001|2|5", "PO-2|5|10"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
+        Assert.Equal(5L, Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'"))
+    End Sub
+
+    <Fact>
+    Public Sub InventoryListShowsSuppliesAndPropertyAndSearchesThem()
+        UI.Fresh()
+        Seed()
+        Dim f = Deliver("PO-1", 5, Sub(s)
+                                       AddItem(s, "BOND PAPER", "A4 WHITE", "REAM", "OFFICE SUPPLIES", "10", "250")
+                                       AddItem(s, "BALLPEN", "BLACK", "PC", "OFFICE SUPPLIES", "20", "10")
+                                       AddItem(s, "LAPTOP", "CORE I5", "UNIT", "OFFICE EQUIPMENT", "1", "20000", "SN-1")
+                                       AddItem(s, "STAPLER", "HEAVY DUTY", "PC", "OFFICE EQUIPMENT", "2", "500", "BLUE")
+                                   End Sub)
+        UI.Run(Sub() f.Close())
+        UI.Answer(Sub() Forms.frmMain.SuppliesAndPPEInventoryListToolStripMenuItem.PerformClick())
+        Dim l = CType(UI.FindForm("frmStock"), frmStock)
+        Assert.Equal({"10|4010-1|BOND PAPER", "20|4010-2|BALLPEN"}, GridRows(l.dgStock, 0, 2, 3))
+        UI.Run(Sub()
+                   l.txtSearch.Text = "BALL"
+                   l.btnSearch.PerformClick()
+               End Sub)
+        Assert.Equal({"4010-2"}, GridRows(l.dgStock, 2))
+        UI.Run(Sub() l.cbType.SelectedItem = "Property, Plant and Equipments")
+        Assert.Equal({"026-5030-1|LAPTOP|20000.00", "SPO26-5030-1|STAPLER|500.00", "SPO26-5030-2|STAPLER|500.00"}, GridRows(l.dgStock, 2, 3, 6))
+        UI.Run(Sub()
+                   l.txtSearch.Text = "STAPLER"
+                   l.btnSearch.PerformClick()
+                   l.Close()
+               End Sub)
+        UI.Run(Sub() GetType(frmMain).GetMethod("NotifyIcon1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.frmMain, {Nothing, EventArgs.Empty}))
+        Assert.Equal("Supplies/PPE Inventory", UI.Run(Function() UI.FindForm("frmStock").Text))
+    End Sub
 End Class
