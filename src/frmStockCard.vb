@@ -323,7 +323,7 @@ Public Class frmStockCard
 
     Private Sub DGStockCard_RowPrePaint(sender As Object, e As DataGridViewRowPrePaintEventArgs) Handles DGStockCard.RowPrePaint
 
-        ' Each row's prepaint recolors every row. The Office column is clmOffice.
+        ' Each row's prepaint recolors every row. The office is read from column clmOffice.
         ' Blank Office rows are green and the rest light cyan.
         For row As Integer = 0 To DGStockCard.Rows.Count - 1
 

@@ -27,6 +27,7 @@ Public Module UI
     Public Sub Fresh(Optional loggedIn As Boolean = True)
         Db.Reset()
         If MainForm Is Nothing Then
+            CopyTemplates()
             Dim exe = Path.Combine(Path.GetDirectoryName(GetType(UI).Assembly.Location), "SupplyOffice_IS.exe")
             Dim t As New Thread(Sub() AppDomain.CurrentDomain.ExecuteAssembly(exe))
             t.SetApartmentState(ApartmentState.STA)
@@ -38,6 +39,7 @@ Public Module UI
             ' runner fails on the live windows.
             AddHandler AppDomain.CurrentDomain.DomainUnload,
                 Sub()
+                    Run(AddressOf DisposeForms)
                     Answer(Sub() Forms.frmMain.Close(), "Yes")
                     t.Join(10000)
                 End Sub
@@ -48,9 +50,30 @@ Public Module UI
                 Next
             End Sub)
         Dim isIn = Run(Function() Forms.frmMain.LoginToolStripMenuItem.ToolTipText <> "Log-In")
-        If isIn AndAlso Not loggedIn Then Answer(Sub() Forms.frmMain.LoginToolStripMenuItem.PerformClick(), "Yes")
-        If loggedIn AndAlso Not isIn Then LogIn("admin", "admin123")
+        Dim isAdmin = isIn AndAlso Run(Function() Forms.frmMain.lblUsername.Text = "admin")
+        If isIn AndAlso Not (loggedIn AndAlso isAdmin) Then Answer(Sub() Forms.frmMain.LoginToolStripMenuItem.PerformClick(), "Yes")
+        If loggedIn AndAlso Not isAdmin Then LogIn("admin", "admin123")
         Messages.Clear()
+    End Sub
+
+    ''' <summary>Disposes, on the UI thread, the forms the program keeps (default instances and the
+    ''' dialogs they hold), which Mono's finalizers would otherwise fail on when the test domain unloads.</summary>
+    Private Sub DisposeForms()
+        Dim found As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim holders As New List(Of Object) From {Forms}
+        holders.AddRange(found)
+        For Each holder In holders.ToList()
+            For Each field In holder.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                Dim f = TryCast(field.GetValue(holder), Form)
+                If f IsNot Nothing AndAlso Not found.Contains(f) Then
+                    found.Add(f)
+                    holders.Add(f)
+                End If
+            Next
+        Next
+        For Each f In found
+            If f IsNot MainForm AndAlso Not f.IsDisposed Then f.Dispose()
+        Next
     End Sub
 
     ''' <summary>Fills the open login form and clicks Log-In; returns the messages it showed.</summary>
@@ -145,6 +168,16 @@ Public Module UI
                    f.btnOK.PerformClick()
                End Sub
     End Function
+
+    ''' <summary>Puts the Excel templates (src/Templates) where the exports open them, as start.sh does.</summary>
+    Private Sub CopyTemplates()
+        Dim docs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        For Each f In Directory.GetFiles(Path.Combine(Repo, "src", "Templates"))
+            Dim dest = Path.Combine(docs, If(Path.GetFileName(f) = "IIRUP.xlsx", "NPC", "DORDEFEN") & "-SupplySystemReports", Path.GetFileName(f))
+            Directory.CreateDirectory(Path.GetDirectoryName(dest))
+            If Not File.Exists(dest) OrElse File.GetLastWriteTime(f) > File.GetLastWriteTime(dest) Then File.Copy(f, dest, True)
+        Next
+    End Sub
 End Module
 
 ''' <summary>Direct access to the test database, to set up records and read back what the program wrote.</summary>
