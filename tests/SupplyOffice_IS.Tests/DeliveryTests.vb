@@ -130,6 +130,10 @@ Public Class DeliveryTests
                                         AddItem(s, "STAPLER", "HEAVY DUTY", "PC", "OFFICE EQUIPMENT", "3", "500", "BLUE", numbers)
                                     End Sub)
         Assert.Equal({"026-5030-2", "SPO26-5030-1 to 3"}, numbers)
+        UI.Run(Sub() f.txtPO.Text = "PO-3")
+        Dim stickers = PropertyData.Export(f.btnBarCode)
+        Assert.Equal({"LAPTOP, CORE I7", "30000", "STAPLER, HEAVY DUTY", "STAPLER, HEAVY DUTY"}, PropertyData.Cells(stickers, "B6", "B7", "G6", "B21"))
+        Assert.Equal(4, stickers.Pictures.Count)
         Assert.Equal({"026-5030-2|30000.00", "SPO26-5030-1|500.00", "SPO26-5030-2|500.00", "SPO26-5030-3|500.00"},
                      Rows("Select property_no, amount from tbl_property where po_num = 'PO-3' order by id"))
     End Sub
@@ -244,6 +248,7 @@ Public Class DeliveryTests
         Assert.Equal(3, GridRows(c.DGStockCard, 6).Length)
         UI.Run(Sub() c.btnPrev.PerformClick())
         Assert.Equal("PO-1", GridRows(c.DGStockCard, 6)(0))
+        Assert.Equal({"BOND PAPER", "PO-1", "10", "2026-01-0000", "7"}, PropertyData.Cells(PropertyData.Export(c.btnExport), "B8", "H13", "G13", "H14", "G14"))
         UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 2))
         Dim d = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
         Assert.Equal({"4010-1|BOND PAPER"}, GridRows(d.dgDelivery, 2, 4))
@@ -258,12 +263,17 @@ Public Class DeliveryTests
         UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
         Dim c = CType(UI.FindForm("frmStockCard"), frmStockCard)
         UI.Run(Sub() c.cbStock.SelectedItem = "4010-1")
-        Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing
+        Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing, exported As String() = Nothing
         Dim msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 1),
                              CType(Sub(f As Form)
                                        Dim r = CType(f, frmRIS)
                                        shown = String.Join("|", r.txtRIS.Text, r.txtPO.Text, r.cbOffice.Text, r.txtReceived.Text, r.DTReceived.Value.ToString("yyyy-MM-dd HH:mm"))
                                        opened = GridRows(r.dgRecord, 0, 2, 3, 4)
+                                       Dim out = Console.Out, printed As New IO.StringWriter
+                                       Console.SetOut(printed)
+                                       r.btnExport.PerformClick()
+                                       Console.SetOut(out)
+                                       exported = PropertyData.Cells(New ClosedXML.Excel.XLWorkbook(printed.ToString.Trim).Worksheet(1), "G11", "C12", "C15", "E15", "H15")
                                        r.btnEdit.PerformClick()
                                        r.btnSave.PerformClick()
                                        r.DTReceived.Value = New Date(2026, 1, 8, 11, 0, 0)
@@ -275,10 +285,9 @@ Public Class DeliveryTests
                                        r.btnSave.PerformClick()
                                        r.Close()
                                    End Sub, Action(Of Form)))
-        ' Disposed here, or its finalizer reaches the closed main window when the tests end.
-        UI.Run(Sub() Forms.frmRIS.Dispose())
         Assert.Equal("2026-01-0000|PO-1|ADMIN|JUAN CRUZ|2026-01-07 10:00", shown)
         Assert.Equal({"4010-1|BOND PAPER, A4 WHITE|7|3"}, opened)
+        Assert.Equal({"2026-01-0000", "PO-1 / ACME TRADING", "BOND PAPER, A4 WHITE", "7", "3"}, exported)
         Assert.Equal({"4010-1|7|10", "026-5030-1|1|1"}, loaded)
         Assert.Equal({"Items successfully updated and saved.", "Items successfully updated and saved."}, msgs)
         Assert.Equal({"2026-01-0000|PO-1|JUAN CRUZ", "2026-01-0001|PO-1|JUAN CRUZ"}, Rows("Select ris_no, po, received_by from tbl_ris order by id"))
@@ -300,6 +309,7 @@ Public Class DeliveryTests
         UI.Answer(Sub() Forms.frmMain.SuppliesAndPPEInventoryListToolStripMenuItem.PerformClick())
         Dim l = CType(UI.FindForm("frmStock"), frmStock)
         Assert.Equal({"10|4010-1|BOND PAPER", "20|4010-2|BALLPEN"}, GridRows(l.dgStock, 0, 2, 3))
+        Assert.Equal({"1", "10", "BOND PAPER", "2", "BALLPEN"}, PropertyData.Cells(PropertyData.Export(l.btnExport), "A8", "B8", "E8", "A9", "E9"))
         UI.Run(Sub()
                    l.txtSearch.Text = "BALL"
                    l.btnSearch.PerformClick()
@@ -307,6 +317,7 @@ Public Class DeliveryTests
         Assert.Equal({"4010-2"}, GridRows(l.dgStock, 2))
         UI.Run(Sub() l.cbType.SelectedItem = "Property, Plant and Equipments")
         Assert.Equal({"026-5030-1|LAPTOP|20000.00", "SPO26-5030-1|STAPLER|500.00", "SPO26-5030-2|STAPLER|500.00"}, GridRows(l.dgStock, 2, 3, 6))
+        Assert.Equal({"026-5030-1", "LAPTOP", "SPO26-5030-2"}, PropertyData.Cells(PropertyData.Export(l.btnExport), "D8", "E8", "D10"))
         UI.Run(Sub()
                    l.txtSearch.Text = "STAPLER"
                    l.btnSearch.PerformClick()
