@@ -160,6 +160,7 @@ Public Class DeliveryTests
         Assert.Equal({"Item cannot be edited or deleted since it is already issued."}, UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 1, 1)))
         Assert.Equal(2L, Db.Scalar("Select count(*) from tbl_stockcard where stock_no = '4010-1' and po_num = 'PO-1' and is_deleted = 0"))
     End Sub
+
     <Fact>
     Public Sub POSummaryListsSearchesFiltersPagesAndShowsTheItemsOfAPO()
         UI.Fresh()
@@ -321,8 +322,9 @@ Public Class DeliveryTests
         UI.Run(Sub()
                    l.txtSearch.Text = "STAPLER"
                    l.btnSearch.PerformClick()
-                   l.Close()
                End Sub)
+        Assert.Equal({"SPO26-5030-1", "SPO26-5030-2"}, GridRows(l.dgStock, 2))
+        UI.Run(Sub() l.Close())
         UI.Run(Sub() GetType(frmMain).GetMethod("NotifyIcon1_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.frmMain, {Nothing, EventArgs.Empty}))
         Assert.Equal("Supplies/PPE Inventory", UI.Run(Function() UI.FindForm("frmStock").Text))
     End Sub
