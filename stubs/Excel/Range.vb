@@ -55,6 +55,9 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim cells = _sheet.Range(FirstRow, FirstColumn, LastRow, LastColumn)
                 If value Is Nothing OrElse TypeOf value Is DBNull Then
                     cells.Clear(XLClearOptions.Contents)
+                ElseIf TypeOf value Is String AndAlso Not IsNumeric(value) Then
+                    ' Text stays text (stock numbers such as 4010-1 are not dates); numbers in text stay numbers.
+                    cells.SetValue(CStr(value))
                 Else
                     cells.Value = value
                 End If
