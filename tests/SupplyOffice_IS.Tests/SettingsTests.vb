@@ -35,12 +35,7 @@ Public Class SettingsTests
     End Sub
 
     Private Shared Function Online(sql As String) As DataTable
-        Using con As New MySqlConnection(Configuration.ConfigurationManager.AppSettings("onlineconn")), cmd As New MySqlCommand(sql, con)
-            Dim dt As New DataTable
-            con.Open()
-            dt.Load(cmd.ExecuteReader())
-            Return dt
-        End Using
+        Return Db.QueryOn(Configuration.ConfigurationManager.AppSettings("onlineconn"), sql)
     End Function
 
     <Fact>

@@ -189,7 +189,12 @@ Public Module Db
     End Property
 
     Public Function Query(sql As String, ParamArray values() As Object) As DataTable
-        Using con As New MySqlConnection(ConnectionString), cmd As New MySqlCommand(sql, con)
+        Return QueryOn(ConnectionString, sql, values)
+    End Function
+
+    ''' <summary>The same on another database, such as the online one (appSettings "onlineconn").</summary>
+    Public Function QueryOn(connection As String, sql As String, ParamArray values() As Object) As DataTable
+        Using con As New MySqlConnection(connection), cmd As New MySqlCommand(sql, con)
             For i = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
             Next
