@@ -17,6 +17,8 @@ if [ -d src/Templates ]; then
         [ -e "$dest/$(basename "$f")" ] || cp "$f" "$dest/"
     done
 fi
+# Mono's file dialog opens in ~/Desktop and stops on an error message where it is missing.
+mkdir -p "$HOME/Desktop"
 if [ -z "$DISPLAY" ]; then
     export DISPLAY=:99
     pgrep -x Xvfb >/dev/null || (Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &)

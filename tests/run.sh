@@ -12,6 +12,8 @@ if [ -z "$DISPLAY" ]; then
     pgrep -f "Xvfb :98" >/dev/null || (Xvfb :98 -screen 0 1366x768x24 >/dev/null 2>&1 &)
     sleep 1
 fi
+# Mono's file dialog opens in ~/Desktop and stops on an error message where it is missing.
+mkdir -p "$HOME/Desktop"
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/SupplyOffice_IS.Tests/bin/Debug/net48
