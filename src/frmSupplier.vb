@@ -147,4 +147,7 @@ Public Class frmSupplier
     End Sub
 
 
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
 End Class

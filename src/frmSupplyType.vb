@@ -95,4 +95,8 @@ Public Class frmSupplyType
             DGType.DataSource = PropertyType.DisplayPropertyType
         End If
     End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
 End Class
