@@ -184,6 +184,7 @@ Partial Class frmAccountability
         Me.DGList.Margin = New System.Windows.Forms.Padding(4)
         Me.DGList.Name = "DGList"
         Me.DGList.ReadOnly = True
+        Me.DGList.RowTemplate.Height = 30
         Me.DGList.Size = New System.Drawing.Size(517, 422)
         Me.DGList.TabIndex = 144
         '

@@ -70,6 +70,7 @@ Partial Class frmOffice
         Me.DGOffice.Location = New System.Drawing.Point(16, 15)
         Me.DGOffice.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.DGOffice.Name = "DGOffice"
+        Me.DGOffice.RowTemplate.Height = 30
         Me.DGOffice.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGOffice.Size = New System.Drawing.Size(1013, 471)
         Me.DGOffice.TabIndex = 60

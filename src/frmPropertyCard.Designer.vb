@@ -144,6 +144,7 @@ Partial Class frmPropertyCard
         Me.DGPropertyCard.Margin = New System.Windows.Forms.Padding(4)
         Me.DGPropertyCard.Name = "DGPropertyCard"
         Me.DGPropertyCard.RowHeadersWidth = 51
+        Me.DGPropertyCard.RowTemplate.Height = 30
         Me.DGPropertyCard.Size = New System.Drawing.Size(1309, 274)
         Me.DGPropertyCard.TabIndex = 58
         '

@@ -94,6 +94,7 @@ Partial Class frmStockCard
         Me.DGStockCard.Location = New System.Drawing.Point(12, 193)
         Me.DGStockCard.Name = "DGStockCard"
         Me.DGStockCard.ReadOnly = True
+        Me.DGStockCard.RowTemplate.Height = 30
         Me.DGStockCard.Size = New System.Drawing.Size(1340, 404)
         Me.DGStockCard.TabIndex = 1
         '

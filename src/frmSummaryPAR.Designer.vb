@@ -177,6 +177,7 @@ Partial Class frmSummaryPAR
         Me.DGList.Location = New System.Drawing.Point(19, 90)
         Me.DGList.Margin = New System.Windows.Forms.Padding(4)
         Me.DGList.Name = "DGList"
+        Me.DGList.RowTemplate.Height = 30
         Me.DGList.Size = New System.Drawing.Size(549, 439)
         Me.DGList.TabIndex = 135
         '

@@ -74,6 +74,7 @@ Partial Class frmSupplier
         Me.DGSupplier.Location = New System.Drawing.Point(16, 15)
         Me.DGSupplier.Margin = New System.Windows.Forms.Padding(4)
         Me.DGSupplier.Name = "DGSupplier"
+        Me.DGSupplier.RowTemplate.Height = 30
         Me.DGSupplier.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGSupplier.Size = New System.Drawing.Size(1147, 458)
         Me.DGSupplier.TabIndex = 60

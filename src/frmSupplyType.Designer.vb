@@ -66,6 +66,7 @@ Partial Class frmSupplyType
         Me.DGType.Location = New System.Drawing.Point(16, 15)
         Me.DGType.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.DGType.Name = "DGType"
+        Me.DGType.RowTemplate.Height = 30
         Me.DGType.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGType.Size = New System.Drawing.Size(947, 594)
         Me.DGType.TabIndex = 65

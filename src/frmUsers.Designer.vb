@@ -71,6 +71,7 @@ Partial Class frmUsers
     Me.DGUsers.Location = New System.Drawing.Point(16, 15)
     Me.DGUsers.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
     Me.DGUsers.Name = "DGUsers"
+    Me.DGUsers.RowTemplate.Height = 30
     Me.DGUsers.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
     Me.DGUsers.ReadOnly = True
     Me.DGUsers.Size = New System.Drawing.Size(880, 348)
