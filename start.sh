@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Starts SupplyOffice_IS: MariaDB and its two databases, the Excel templates in the folders
-# where the program opens them, an X display if there is none, then the program under Mono.
+# where the program opens them, Xvfb on :99 if DISPLAY is unset and :99 is not running, then
+# the program under Mono.
 set -e
 cd "$(dirname "$0")"
 bash setup-db.sh
@@ -21,7 +22,7 @@ fi
 mkdir -p "$HOME/Desktop"
 if [ -z "$DISPLAY" ]; then
     export DISPLAY=:99
-    pgrep -x Xvfb >/dev/null || (Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &)
+    pgrep -f "Xvfb :99" >/dev/null || (Xvfb :99 -screen 0 1366x768x24 >/dev/null 2>&1 &)
     sleep 1
 fi
 # The program opens "Resources\Software Documentation Supply Office.pdf" relative to the
