@@ -319,7 +319,7 @@ Public Class clsProperty
     End Function
 
     Public Function ListPropertyNo() As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select distinct property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description'  from tbl_property where tbl_property.RLSDDP_no is null and tbl_property.is_deleted = 0")
+        Dim db As DataTable = ModConn.LocalConnect("Select distinct property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description'  from tbl_property where tbl_property.RLSDDP_no is null and tbl_property.is_deleted = 0")
         Return db
     End Function
 
@@ -374,16 +374,16 @@ Public Class clsProperty
             Else
                 LblDesc = StrPPE & ", " & StrDesc
             End If
-            Dim db1 As DataTable = ModConn.LocalConnect("Select property_no, CONCAT_WS(ppe, ', ', tbl_property.desc ,', ', add_desc) as 'Description', unit, entity, fund_cluster, date_acq, qty, amount from tbl_property where CONCAT_WS(ppe, ', ', tbl_property.desc ,', ', add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0")
+            Dim db1 As DataTable = ModConn.LocalConnect("Select property_no, CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) as 'Description', unit, entity, fund_cluster, date_acq, qty, amount from tbl_property where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0")
 
 
                 For Each rw As DataRow In db1.Rows
                     PropertyNO = rw(0).ToString
                 Next
 
-            db3 = ModConn.LocalConnect("Select property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
+            db3 = ModConn.LocalConnect("Select property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
                                                     tbl_po_details.del_date, qty, amount, tbl_property.life_span, stock_no, tbl_po_details.fund_cluster from tbl_property left join tbl_po_details on 
-                                                    tbl_property.po_num = tbl_po_details.po_num where CONCAT_WS(ppe, ', ', tbl_property.desc ,', ', add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0")
+                                                    tbl_property.po_num = tbl_po_details.po_num where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0")
             Return db3
 
         Else
@@ -412,10 +412,10 @@ Public Class clsProperty
 
     Public Function ListItemDesc(StrPropertyNo As String, StrPropertyDesc As String) As DataTable
         If StrPropertyDesc = "" Then
-            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(tbl_property.desc ,' ', add_desc) as 'Description', property_no, fund_cluster from tbl_property where property_no = '" & StrPropertyNo & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where property_no = '" & StrPropertyNo & "' and is_deleted = 0")
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(tbl_property.desc ,' ', add_desc) as 'Description', property_no, fund_cluster from tbl_property where is_deleted = 0 having ItemDesc = '" & StrPropertyDesc & "'")
+            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where is_deleted = 0 having ItemDesc = '" & StrPropertyDesc & "'")
             Return db
 
         End If
@@ -504,11 +504,11 @@ Public Class clsProperty
 
     Public Function ListDetail(StrPPE As String, StrPO As String) As DataTable
         If StrPO = "" Then
-            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and is_deleted = 0")
 
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and po_num = '" & StrPO & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and po_num = '" & StrPO & "' and is_deleted = 0")
             Return db
         End If
     End Function
