@@ -669,7 +669,7 @@ Public Class clsProperty
             & " office = '" & StrOffice.Replace("'", "''") & "',  fund_cluster = '" & StrFund & "' where property_no = '" & StrProNo & "'"
         Dim FromTransfer As String = "Insert into tbl_transfer (property_no, to_officer, issued_by, office, fund_cluster, current_ao)" _
             & "Values ('" & StrProNo & "', '" & StrEmp.Replace("'", "''") & "', '" & StrIssuedBy.Replace("'", "''") & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFund & "', 1)"
-        ModConn.EditDatabase(FromTransfer)
+        ModConn.EditDatabase(If(ModConn.LocalConnect("Select property_no from tbl_transfer where property_no = @p0", StrProNo).Rows.Count = 0, FromTransfer, sql))
     End Sub
 
     Public Sub EditPropertyOnline(StrProNo As String, StrPPE As String, StrDesc As String, StrAddDesc As String, StrProType As String, StrDate As String, StrUnit As String, IntQTY As Integer, IntPrice As Integer, IntTotal As Integer, StrPONum As String, StrFund As String, StrCampus As String)

@@ -338,6 +338,9 @@ Public Class PropertyTests
                                           n.Close()
                                       End Sub))
         Assert.Equal({"SN-9", "ACME", "False"}, details)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        Assert.Equal({"PAR-2024-02-JDC1", "Maria Santos", ""}, PropertyData.Cells(PropertyData.Export(c.btnExport), "B8", "E8", "A9"))
     End Sub
 
     <Fact>
