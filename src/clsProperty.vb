@@ -1253,7 +1253,7 @@ Public Class clsProperty
 
     Public Sub ReleaseAR(StrARNo As String, StrPropertyNo As String, StrName As String)
 
-        Dim sqlAR As String = "Update tbl_aritems set status = 1 where ar_no = '" & StrARNo & "'"
+        Dim sqlAR As String = "Update tbl_aritems set status = 1 where ar_no = '" & StrARNo & "' and pro_no = '" & StrPropertyNo & "'"
         ModConn.EditDatabase(sqlAR)
 
         Dim sql As String = "Select * from tbl_aritems where ar_no = '" & StrARNo & "' and status = 0"

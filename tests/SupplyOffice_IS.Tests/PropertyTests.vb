@@ -270,6 +270,8 @@ Public Class PropertyTests
     <Fact>
     Public Sub AcknowledgementReceiptsAreNumberedSavedEditedClaimedAndDeleted()
         PropertyData.Setup()
+        PropertyData.Deliver("124-0601-2", "Printer", "Laser", 20000)
+        PropertyData.Issue("124-0601-2", "PAR-2024-02-JDC2", 20000)
         Dim month = Date.Today.ToString("yyyy-MM-")
         For Each no In {1, 2}
             UI.Answer(Sub() Forms.frmMain.AcknowledgementReceiptToolStripMenuItem.PerformClick())
@@ -280,9 +282,11 @@ Public Class PropertyTests
                        a.CBOfficer.SelectedItem = "Juan Dela Cruz"
                        a.CBOffice.Text = "Accounting"
                        a.txtReason.Text = "Returned"
-                       a.dgList.Rows.Add()
-                       a.dgList.Rows(0).Cells("clmPropertyNo").Value = If(no = 1, Laptop, Chair)
-                       PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, 0)
+                       For Each p In If(no = 1, {Laptop, "124-0601-2"}, {Chair})
+                           Dim r = a.dgList.Rows.Add()
+                           a.dgList.Rows(r).Cells("clmPropertyNo").Value = p
+                           PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, r)
+                       Next
                    End Sub)
             Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
             Assert.Equal({"Record saved."}, UI.Answer(Sub() a.btnSave.PerformClick()))
@@ -308,6 +312,9 @@ Public Class PropertyTests
         Assert.Equal(Laptop, Db.Scalar("Select pro_no from tbl_aritems where ar_no = @p0 and is_deleted = 0", month & "1"))
 
         UI.Run(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 2, PropertyData.RowOf(s.DGList, 2, month & "1")))
+        UI.Answer(Sub() PropertyData.Raise(s.DGItems, "CellMouseClick", 0, 0), "Yes")
+        Assert.Equal("1,0", Db.Scalar("Select group_concat(status order by pro_no) from tbl_aritems where ar_no = @p0 and is_deleted = 0", month & "1"))
+        Assert.False(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
         UI.Answer(Sub() PropertyData.Raise(s.DGItems, "CellMouseClick", 0, 0), "Yes")
         Assert.True(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
         UI.Answer(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 1, PropertyData.RowOf(s.DGList, 2, month & "2")), "Yes")
