@@ -135,11 +135,13 @@ Public Class PropertyTests
         PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
         UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
         Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
-        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        UI.Run(Sub() c.cbItems.SelectedItem = "Laptop")
+        Assert.Equal({"Core i7, SN-1"}, UI.Run(Function() c.cbDesc.Items.Cast(Of String).ToArray()))
+        UI.Answer(Sub() c.cbDesc.SelectedIndex = 0)
         Dim cell = Function(col As Integer, row As Integer) UI.Run(Function() CStr(c.DGPropertyCard.Rows(row).Cells(col).FormattedValue))
         Assert.Equal(2, UI.Run(Function() c.DGPropertyCard.RowCount))
         Assert.Equal({"Juan Dela Cruz", "Maria Santos", "Maria Santos", ""}, {cell(4, 0), cell(5, 0), cell(4, 1), cell(5, 1)})
-        Assert.Equal({"Laptop", "Core i7, SN-1", "101"}, UI.Run(Function() {c.cbItems.Text, c.cbDesc.Text, c.TxtFund.Text}))
+        Assert.Equal({Laptop, "Laptop", "Core i7, SN-1", "101"}, UI.Run(Function() {c.cbProperty.Text, c.cbItems.Text, c.cbDesc.Text, c.TxtFund.Text}))
         Assert.False(UI.Run(Function() c.btnRelease.Enabled))
 
         UI.Run(Sub()
@@ -268,6 +270,8 @@ Public Class PropertyTests
     <Fact>
     Public Sub AcknowledgementReceiptsAreNumberedSavedEditedClaimedAndDeleted()
         PropertyData.Setup()
+        PropertyData.Deliver("124-0601-2", "Printer", "Laser", 20000)
+        PropertyData.Issue("124-0601-2", "PAR-2024-02-JDC2", 20000)
         Dim month = Date.Today.ToString("yyyy-MM-")
         For Each no In {1, 2}
             UI.Answer(Sub() Forms.frmMain.AcknowledgementReceiptToolStripMenuItem.PerformClick())
@@ -278,9 +282,11 @@ Public Class PropertyTests
                        a.CBOfficer.SelectedItem = "Juan Dela Cruz"
                        a.CBOffice.Text = "Accounting"
                        a.txtReason.Text = "Returned"
-                       a.dgList.Rows.Add()
-                       a.dgList.Rows(0).Cells("clmPropertyNo").Value = If(no = 1, Laptop, Chair)
-                       PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, 0)
+                       For Each p In If(no = 1, {Laptop, "124-0601-2"}, {Chair})
+                           Dim r = a.dgList.Rows.Add()
+                           a.dgList.Rows(r).Cells("clmPropertyNo").Value = p
+                           PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, r)
+                       Next
                    End Sub)
             Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
             Assert.Equal({"Record saved."}, UI.Answer(Sub() a.btnSave.PerformClick()))
@@ -306,6 +312,9 @@ Public Class PropertyTests
         Assert.Equal(Laptop, Db.Scalar("Select pro_no from tbl_aritems where ar_no = @p0 and is_deleted = 0", month & "1"))
 
         UI.Run(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 2, PropertyData.RowOf(s.DGList, 2, month & "1")))
+        UI.Answer(Sub() PropertyData.Raise(s.DGItems, "CellMouseClick", 0, 0), "Yes")
+        Assert.Equal("1,0", Db.Scalar("Select group_concat(status order by pro_no) from tbl_aritems where ar_no = @p0 and is_deleted = 0", month & "1"))
+        Assert.False(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
         UI.Answer(Sub() PropertyData.Raise(s.DGItems, "CellMouseClick", 0, 0), "Yes")
         Assert.True(CBool(Db.Scalar("Select status from tbl_ardetails where ar_no = @p0", month & "1")))
         UI.Answer(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 1, PropertyData.RowOf(s.DGList, 2, month & "2")), "Yes")
@@ -336,6 +345,9 @@ Public Class PropertyTests
                                           n.Close()
                                       End Sub))
         Assert.Equal({"SN-9", "ACME", "False"}, details)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
+        UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        Assert.Equal({"PAR-2024-02-JDC1", "Maria Santos", ""}, PropertyData.Cells(PropertyData.Export(c.btnExport), "B8", "E8", "A9"))
     End Sub
 
     <Fact>
