@@ -124,10 +124,12 @@ Public Class frmPODetails
                                     ' call.
                                     Stock.DeleteStockRecord(StockNo, issueDate, Qty, PO, PropertyNo)
                                 Next
-                                ' Removes the row from the grid by the clicked index rather than
-                                ' reloading, so the current page keeps its other rows.
-                                DGList.Rows.Remove(DGList.Rows(e.RowIndex))
                                 MsgBox("PO number " & PO & " has been removed.", MsgBoxStyle.Information, "Success")
+                                ' Removes the row from the grid by the clicked index rather than
+                                ' reloading, so the current page keeps its other rows. It is
+                                ' removed once the click is handled: Mono's grid reads the
+                                ' clicked row again after this handler returns.
+                                BeginInvoke(New MethodInvoker(Sub() DGList.Rows.Remove(DGList.Rows(e.RowIndex))))
                             Catch
 
                             End Try
@@ -151,16 +153,18 @@ Public Class frmPODetails
                                 Dim PropertyNo As String = Row(1).ToString
                                 Stock.DeleteStockRecord(StockNo, issueDate, Qty, PO, PropertyNo)
                             Next
-                            DGList.Rows.Remove(DGList.Rows(e.RowIndex))
                             MsgBox("PO number " & PO & " has been removed.", MsgBoxStyle.Information, "Success")
                         Catch
 
                         End Try
                         ' After a direct delete, the list is rebound to the full unpaged table and
-                        ' the details panel is reset. Prev/Next still page the old adapter.
-                        Dim dtList As DataTable = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' from tbl_po_details where is_deleted = 0")
-                        DGList.DataSource = Nothing
-                        DGList.DataSource = dtList
+                        ' the details panel is reset. Prev/Next still page the old adapter. The
+                        ' rebind waits until the click is handled, as the removal above does.
+                        BeginInvoke(New MethodInvoker(Sub()
+                                                          Dim dtList As DataTable = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' from tbl_po_details where is_deleted = 0")
+                                                          DGList.DataSource = Nothing
+                                                          DGList.DataSource = dtList
+                                                      End Sub))
                         dgItems.Rows.Clear()
                         txtFund.Text = ""
                         txtIAR.Text = ""

@@ -121,7 +121,10 @@ Public Class frmPropertyCard
         TxtFund.Text = cs
 
 
-        ' This binding is not paged, so it replaces any paged view and its Next/Prev state.
+        ' This binding is not paged, so it replaces any paged view and its Next/Prev state. The
+        ' paged view's DataMember goes first, unbound, as Mono's grid throws on a stale one.
+        Me.DGPropertyCard.DataSource = Nothing
+        Me.DGPropertyCard.DataMember = ""
         Me.DGPropertyCard.DataSource = PropertyCard.DisplayProperty(cbProperty.Text, "", "")
         If DGPropertyCard.RowCount > 0 Then
             btnRelease.Enabled = False

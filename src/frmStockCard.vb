@@ -229,9 +229,10 @@ Public Class frmStockCard
         DGStockCard.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
     End Sub
 
-    Private Sub DGStockCard_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGStockCard.CellContentDoubleClick
+    Private Sub DGStockCard_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGStockCard.CellDoubleClick
         ' The double-clicked cell's value is used as the document number. If it matches an RIS it
-        ' opens that RIS, otherwise it is opened as a PO delivery.
+        ' opens that RIS, otherwise it is opened as a PO delivery. It handles CellDoubleClick, the
+        ' event that Mono's grid raises on a double-click (it never raises CellContentDoubleClick).
         Dim StrIssuance As String = DGStockCard.CurrentCell.Value.ToString
         If Issuance.DisplayDTRIS(StrIssuance).Rows.Count <> 0 Then
             frmRIS.txtRequested.Text = ""

@@ -395,6 +395,8 @@ Public Class frmSummaryRIS
             Timer1.Start()
             Dim RIS As String = DGSummary.CurrentRow.Cells(2).Value.ToString
             Dim Details As DataTable = Issuance.DisplayDTRIS(RIS)
+            ' Unbound first: Mono's grid throws when DataMember changes while it is still bound.
+            dgRISDetails.DataSource = Nothing
             dgRISDetails.DataMember = ""
             ' The group box title carries the RIS number. btnRefresh reads it back from here as
             ' its key.
@@ -666,6 +668,7 @@ Public Class frmSummaryRIS
         Dim RIS As String = GroupBox2.Text
         Dim Details As DataTable = Issuance.DisplayDTRIS(RIS)
 
+        dgRISDetails.DataSource = Nothing
         dgRISDetails.DataMember = ""
         Dim StockQuery As String = "Select tbl_stockcard.stock_no As 'Stock/ Property No.', concat(tbl_items.items, ', ', tbl_items.description) as 'Item Description'
                                         , tbl_items.unit as 'Unit', tbl_stockcard.qty as 'QTY', tbl_stockcard.remarks as 'Remarks' from tbl_items, tbl_stockcard 

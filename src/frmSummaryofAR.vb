@@ -625,8 +625,9 @@ Public Class frmSummaryofAR
         End If
 
         ' This runs after any non-header click in the item grid, not only a claim. The items then
-        ' shrink to pending ones and the list reloads.
-        btnRefresh_Click(sender, e)
+        ' shrink to pending ones and the list reloads, once the click is handled: Mono's grid
+        ' reads the clicked cell again after this handler returns.
+        BeginInvoke(New MethodInvoker(Sub() btnRefresh_Click(sender, e)))
     End Sub
 
 End Class

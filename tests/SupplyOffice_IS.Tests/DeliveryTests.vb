@@ -15,8 +15,7 @@ Public Class DeliveryTests
     ''' <summary>Raises a grid's cell event on the current cell, as a click on it does.</summary>
     Private Shared Sub Raise(grid As DataGridView, eventName As String, col As Integer, row As Integer)
         grid.CurrentCell = grid(col, row)
-        Dim args As EventArgs = If(eventName = "CellMouseClick", New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)), New DataGridViewCellEventArgs(col, row))
-        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(grid, {args})
+        PropertyData.Raise(grid, eventName, col, row)
     End Sub
 
     ''' <summary>Fills the item dialog and saves: a supply, or a property when addDesc is given.</summary>
@@ -250,7 +249,7 @@ Public Class DeliveryTests
         UI.Run(Sub() c.btnPrev.PerformClick())
         Assert.Equal("PO-1", GridRows(c.DGStockCard, 6)(0))
         Assert.Equal({"BOND PAPER", "PO-1", "10", "2026-01-0000", "7"}, PropertyData.Cells(PropertyData.Export(c.btnExport), "B8", "H13", "G13", "H14", "G14"))
-        UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 2))
+        UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 2))
         Dim d = CType(UI.FindForm("frmNewDelivery"), frmNewDelivery)
         Assert.Equal({"4010-1|BOND PAPER"}, GridRows(d.dgDelivery, 2, 4))
         Assert.Equal("Edit PO No. PO-2", UI.Run(Function() d.Text))
@@ -265,7 +264,7 @@ Public Class DeliveryTests
         Dim c = CType(UI.FindForm("frmStockCard"), frmStockCard)
         UI.Run(Sub() c.cbStock.SelectedItem = "4010-1")
         Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing, exported As String() = Nothing
-        Dim msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellContentDoubleClick", 6, 1),
+        Dim msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
                              CType(Sub(f As Form)
                                        Dim r = CType(f, frmRIS)
                                        shown = String.Join("|", r.txtRIS.Text, r.txtPO.Text, r.cbOffice.Text, r.txtReceived.Text, r.DTReceived.Value.ToString("yyyy-MM-dd HH:mm"))

@@ -149,7 +149,13 @@ Public Class IssuanceTests
                    s.Button1.PerformClick()
                End Sub)
         Assert.Equal({Month & "-0000"}, RISList())
-        UI.Run(Sub() ClickCell(s.DGSummary, 2, 0))
+        ' A second click on the RIS No., after a line of its details was picked, loads them again.
+        For Each i In {1, 2}
+            UI.Run(Sub()
+                       ClickCell(s.DGSummary, 2, 0)
+                       s.dgRISDetails.CurrentCell = s.dgRISDetails(3, 1)
+                   End Sub)
+        Next
         Assert.Equal({"CHR-0001", "LAP-0001", "S-001", "S-002"}, UI.Run(Function() s.dgRISDetails.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).OrderBy(Function(x) x).ToArray()))
 
         Dim shown = UI.Answer(Sub() ClickCell(s.DGSummary, 1, 0), "Yes")

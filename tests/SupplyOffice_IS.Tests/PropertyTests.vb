@@ -29,10 +29,13 @@ Module PropertyData
         UI.Run(Sub() Call New clsProperty().SavePAR("101", no, "Juan Dela Cruz", "2024-02-01 09:00:00", amount, 1, "Accounting", par, "5 years", "admin", ""))
     End Sub
 
-    ''' <summary>Raises a grid's protected cell event (CellContentClick, CellDoubleClick) as a click does.</summary>
+    ''' <summary>Raises a grid's protected cell event (CellContentClick, CellDoubleClick) as a click does.
+    ''' CellMouseClick comes, as in Mono's grid, from a mouse click in the middle of the cell, which
+    ''' then reads the clicked cell again and raises CellContentClick on its content.</summary>
     Sub Raise(grid As DataGridView, eventName As String, col As Integer, row As Integer)
-        Dim args As EventArgs = If(eventName = "CellMouseClick", New DataGridViewCellMouseEventArgs(col, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)), New DataGridViewCellEventArgs(col, row))
-        GetType(DataGridView).GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(grid, {args})
+        Dim cell = grid.GetCellDisplayRectangle(col, row, False)
+        Dim args As EventArgs = If(eventName = "CellMouseClick", New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0), New DataGridViewCellEventArgs(col, row))
+        GetType(DataGridView).GetMethod("On" & eventName.Replace("CellMouse", "Mouse"), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(grid, {args})
     End Sub
 
     Function RowOf(grid As DataGridView, col As Integer, value As String) As Integer
@@ -141,6 +144,8 @@ Public Class PropertyTests
         Assert.Equal({"Juan Dela Cruz", "Maria Santos", "Maria Santos", ""}, {cell(4, 0), cell(5, 0), cell(4, 1), cell(5, 1)})
         Assert.Equal({"Laptop", "Core i7, SN-1", "101"}, UI.Run(Function() {c.cbItems.Text, c.cbDesc.Text, c.TxtFund.Text}))
         Assert.False(UI.Run(Function() c.btnRelease.Enabled))
+        UI.Run(Sub() c.btnRefresh.PerformClick())
+        Assert.Equal(2, UI.Run(Function() c.DGPropertyCard.RowCount))
 
         UI.Run(Sub()
                    c.DTFrom.Value = #3/1/2024#
