@@ -8,6 +8,11 @@ Public Class frmEmpList
         ToolTip1.SetToolTip(btnSearch, "Search")
         DGEmp.DataSource = Employee.EmployeeList("")
     End Sub
+    ''' <summary>Mono's grid applies AutoSizeColumnsMode only to the rows it has when the columns
+    ''' are made, so the columns are sized again to the rows that binding adds.</summary>
+    Private Sub DGEmp_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DGEmp.DataBindingComplete
+        DGEmp.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+    End Sub
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         DGEmp.DataSource = Employee.EmployeeList(txtSearch.Text)
     End Sub

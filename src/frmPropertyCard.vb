@@ -142,6 +142,11 @@ Public Class frmPropertyCard
     End Sub
 
 
+    ''' <summary>Mono's grid applies AutoSizeColumnsMode only to the rows it has when the columns
+    ''' are made, so the columns are sized again to the rows that binding adds.</summary>
+    Private Sub DGPropertyCard_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DGPropertyCard.DataBindingComplete
+        DGPropertyCard.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+    End Sub
     Private Sub DGPropertyCard_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGPropertyCard.CellContentClick
 
     End Sub

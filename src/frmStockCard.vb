@@ -8,6 +8,11 @@ Public Class frmStockCard
     Public StrUserRoles As String
     Public Shared SC As frmStockCard
 
+    ''' <summary>Mono's grid applies AutoSizeColumnsMode only to the rows it has when the columns
+    ''' are made, so the columns are sized again to the rows that binding adds.</summary>
+    Private Sub DGStockCard_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DGStockCard.DataBindingComplete
+        DGStockCard.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+    End Sub
     Sub bindStockCardData(ByVal StrStock)
         DGStockCard.DataSource = Nothing
         DGStockCard.DataSource = New BindingSource(Stock.DisplayStockCard(StrStock), Nothing)

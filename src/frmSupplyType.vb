@@ -5,6 +5,11 @@ Imports MySql.Data
 Public Class frmSupplyType
 
     Dim PropertyType As New clsPropertyType
+    ''' <summary>Mono's grid applies AutoSizeColumnsMode only to the rows it has when the columns
+    ''' are made, so the columns are sized again to the rows that binding adds.</summary>
+    Private Sub DGType_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DGType.DataBindingComplete
+        DGType.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+    End Sub
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         frmNewPropertyType.Text = "New Supply/ PPE Clasification"
         frmNewPropertyType.ShowDialog()
