@@ -336,8 +336,8 @@ Public Class clsProperty
             End Try
 
             strsql = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.', 
                                     tbl_transfer.edited_by as 'Last Edit By', tbl_transfer.edit_date as 'Last Edit Date' from tbl_transfer
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
@@ -347,8 +347,8 @@ Public Class clsProperty
                                     order by tbl_transfer.date asc"
         Else
             strsql = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
-                                    tbl_transfer.office as 'Office', from_officer.emp_name AS 'Accountable Officer',
-                                    to_officer.emp_name AS 'Transfer To', 
+                                    tbl_transfer.office as 'Office', ifnull(from_officer.emp_name, tbl_transfer.from_officer) AS 'Accountable Officer',
+                                    ifnull(to_officer.emp_name, tbl_transfer.to_officer) AS 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.', 
                                     tbl_transfer.edited_by as 'Last Edit By', tbl_transfer.edit_date as 'Last Edit Date' from tbl_transfer
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no

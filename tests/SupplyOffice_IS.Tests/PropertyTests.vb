@@ -147,7 +147,7 @@ Public Class PropertyTests
         Assert.Equal({Laptop, "Laptop", "Core i7, SN-1", "101"}, UI.Run(Function() {c.cbProperty.Text, c.cbItems.Text, c.cbDesc.Text, c.TxtFund.Text}))
         Assert.False(UI.Run(Function() c.btnRelease.Enabled))
         UI.Run(Sub() c.btnRefresh.PerformClick())
-        Assert.Equal(2, UI.Run(Function() c.DGPropertyCard.RowCount))
+        Assert.Equal({"Juan Dela Cruz", "Maria Santos", "Maria Santos", ""}, {cell(4, 0), cell(5, 0), cell(4, 1), cell(5, 1)})
 
         UI.Run(Sub()
                    c.DTFrom.Value = #3/1/2024#
