@@ -128,7 +128,12 @@ Public Module UI
         Dim until = Date.Now.AddSeconds(60)
         Do Until result.IsCompleted
             If Date.Now > until Then Throw New TimeoutException("Dialog left open: " & String.Join(" | ", shown))
-            Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not handled.Contains(f) AndAlso f.Visible AndAlso f.Modal)
+            Dim dialog As Form = Nothing
+            Try
+                dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not handled.Contains(f) AndAlso f.Visible AndAlso f.Modal)
+            Catch ex As InvalidOperationException
+                ' The program's thread opened or closed a form while this one read the list.
+            End Try
             If dialog Is Nothing Then
                 Thread.Sleep(50)
                 Continue Do
