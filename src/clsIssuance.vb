@@ -108,7 +108,7 @@ Public Class clsIssuance
         If Dt.Rows.Count < 1 Then
             MsgBox("An error occured. Please contact your IT department for assistance.", MsgBoxStyle.Information, "Error")
         Else
-            Dim strRISDate As String = Dt.Rows(0)(0).ToString
+            Dim strRISDate As String = CDate(Dt.Rows(0)(0)).ToString("yyyy-MM-dd HH:mm:ss")
             If strRISDate = StrDate Then
                 Try
                     Dim CurrentDateNow As Date = Date.Now

@@ -14,6 +14,7 @@ Public Class frmIssuance
     Dim Employee As New clsEmployee
     Dim Users As New clsUsers
     Dim PropertyDetails As New clsProperty
+    Dim PO As New clsPO
     Const EditTitle As String = "Edit Issuance Details"
 
     Private Sub frmIssuance_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -41,7 +42,7 @@ Public Class frmIssuance
 
     Private Sub ListPO()
         cbPO.Items.Clear()
-        For Each dr As DataRow In Stock.ListPODetails.Rows
+        For Each dr As DataRow In PO.ListAllPONum.Rows
             If Not cbPO.Items.Contains(dr(0).ToString) Then cbPO.Items.Add(dr(0).ToString)
         Next
     End Sub
@@ -98,17 +99,17 @@ Public Class frmIssuance
         If Me.Text <> EditTitle Then ShowPARNo()
     End Sub
 
-    ''' <summary>The PAR number is the date and the receiver's initials (frmPAR does the same).</summary>
-    Private Function NewPARNo() As String
+    ''' <summary>A PAR or ICS number: the prefix, the date and the receiver's initials (as frmPropertyTransfer numbers them).</summary>
+    Private Function NewPARNo(Prefix As String) As String
         Dim Initials As String = ""
         For Each Name As String In cbReceived.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
             Initials &= Name(0)
         Next
-        Return Issuance.StrPARNo(DTReceived.Value, Initials)
+        Return Prefix & Issuance.StrPARNo(DTReceived.Value, Initials)
     End Function
 
     Private Sub ShowPARNo()
-        txtPAR.Text = If(cbReceived.Text.Trim = "", "", NewPARNo())
+        txtPAR.Text = If(cbReceived.Text.Trim = "", "", NewPARNo("PAR-"))
     End Sub
 
     Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgRecord.CellContentClick, dgPAR.CellContentClick, dgICS.CellContentClick
@@ -215,7 +216,7 @@ Public Class frmIssuance
                 If SavedProperty.ContainsKey(PropertyNo) Then
                     PropertyDetails.UpdatePARICS(SavedProperty(PropertyNo), PropertyNo, StrDate, cbReceived.Text, txtOffice.Text, cbIssuedBy.Text, Total, Val(Qty).ToString, User)
                 Else
-                    If PARNo = "" Then PARNo = NewPARNo()
+                    If PARNo = "" Then PARNo = NewPARNo(If(Grid Is dgPAR, "PAR-", "ICS-"))
                     Dim Life As String = If(Grid Is dgICS, row.Cells(8).Value & "", "")
                     PropertyDetails.SavePAR(txtFund.Text, PropertyNo, cbReceived.Text, StrDate, Val(Total), Val(Qty), txtOffice.Text, PARNo, Life, User, StrRIS)
                 End If

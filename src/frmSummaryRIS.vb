@@ -432,6 +432,11 @@ Public Class frmSummaryRIS
             If ISTransfered.Rows.Count > 0 Then
                 MsgBox("Item/s under this RIS no. already transfered to other employee. Please contact system administrator for assistance. This RIS details cannot be deleted", vbExclamation, "Information")
             Else
+                ' Loads this RIS's lines into dgRISDetails, as a click on its number does; the
+                ' delete below returns the stock of the rows loaded there. The grid is unbound
+                ' first, as Mono's DataGridView throws when DataMember changes while it is bound.
+                dgRISDetails.DataSource = Nothing
+                DGSummary_CellContentClick(sender, New DataGridViewCellEventArgs(2, e.RowIndex))
                 ' Supply Officer and Client accounts need a login that frmAuthorization reports as
                 ' Administrator or Supervisor. Other roles go straight to the confirmation.
                 If frmMain.TSRole.Text = "Supply Officer:" Or frmMain.TSRole.Text = "Client:" Then
@@ -446,7 +451,7 @@ Public Class frmSummaryRIS
                             MsgBox("Operation aborted. No records were deleted", vbInformation, "Information")
                             Exit Sub
                         End If
-                        ' The lines passed to DeleteIssuance are the rows currently loaded in
+                        ' The lines passed to DeleteIssuance are this RIS's rows loaded above in
                         ' dgRISDetails, with the stock no. taken from column 0 and the quantity
                         ' from column 3.
                         For x As Integer = 0 To dgRISDetails.RowCount - 1

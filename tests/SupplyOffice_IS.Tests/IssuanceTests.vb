@@ -50,7 +50,15 @@ Public Class IssuanceTests
     Public Sub NewIssuanceWritesRISStockCardAndPropertyTransfers()
         UI.Fresh()
         Deliver()
+        ' A delivery of property only, which writes no stock card line.
+        UI.Run(Sub()
+                   Call New clsPO().SaveNewPODetails("PO-2", Date.Now.ToString("yyyy-MM-dd"), "ACME Trading", "Juan Dela Cruz", "Registrar", "Fund 101", "admin", "IAR-2", "OR-2", "")
+                   Call New clsProperty().SaveNewProperty("Printer", "Laser", "ICT Equipment", "PRN-0001", "", "1", "unit", Date.Now.ToString("yyyy-MM-dd"), "Mono", 20000, "PO-2", "", "Fund 101", "")
+               End Sub)
         Dim f = OpenIssuance()
+        Assert.Equal({"PO-1", "PO-2"}, UI.Run(Function() f.cbPO.Items.Cast(Of String).ToArray()))
+        UI.Run(Sub() f.cbPO.SelectedItem = "PO-2")
+        Assert.Equal("PRN-0001", UI.Run(Function() f.dgPAR.Rows(0).Cells(5).Value))
         UI.Run(Sub() f.cbPO.SelectedItem = "PO-1")
         Assert.Equal({"S-001|10", "S-002|5"}, UI.Run(Function() f.dgRecord.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value & "|" & r.Cells(4).Value).ToArray()))
         Assert.Equal("LAP-0001", UI.Run(Function() f.dgPAR.Rows(0).Cells(5).Value))
@@ -61,7 +69,7 @@ Public Class IssuanceTests
         Assert.Equal("Registrar|Maria Santos|admin", Db.Query("Select concat(office, '|', received_by, '|', issued_by) from tbl_ris where ris_no = @p0", Month & "-0000").Rows(0)(0))
         Assert.Equal({"S-001 4 6", "S-002 2 3"}, Db.Query("Select concat_ws(' ', stock_no, qty, bal_qty) from tbl_stockcard where ris = @p0 order by stock_no", Month & "-0000").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(6, CInt(Db.Scalar("Select qty from tbl_items where stock_no = 'S-001'")))
-        Assert.Equal({"CHR-0001 " & Month & "-MS2 5 years", "LAP-0001 " & Month & "-MS1 "},
+        Assert.Equal({"CHR-0001 ICS-" & Month & "-MS2 5 years", "LAP-0001 PAR-" & Month & "-MS1 "},
                      Db.Query("Select concat_ws(' ', t.property_no, t.par_no, p.life_span) from tbl_transfer t join tbl_property p on p.property_no = t.property_no where t.ris_no = @p0 order by 1", Month & "-0000").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(Month & "-0001", UI.Run(Function() f.txtRIS.Text))
         Assert.Equal(0, UI.Run(Function() f.dgRecord.RowCount))
@@ -74,7 +82,7 @@ Public Class IssuanceTests
         UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
         Dim pcard = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
         UI.Answer(Sub() pcard.cbProperty.SelectedItem = "LAP-0001")
-        Assert.Equal(Month & "-MS1", UI.Run(Function() pcard.DGPropertyCard.Rows(0).Cells("Reference/ PAR No.").Value))
+        Assert.Equal("PAR-" & Month & "-MS1", UI.Run(Function() pcard.DGPropertyCard.Rows(0).Cells("Reference/ PAR No.").Value))
     End Sub
 
     <Fact>
@@ -158,6 +166,30 @@ Public Class IssuanceTests
         Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_stockcard where ris = @p0", Month & "-0000"))
         Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_transfer"))
         Assert.Equal(10, CInt(Db.Scalar("Select qty from tbl_items where stock_no = 'S-001'")))
+        ' The delivery's line, before the RIS, keeps its balance.
+        Assert.Equal(10, CInt(Db.Scalar("Select bal_qty from tbl_stockcard where stock_no = 'S-001' and ris is null")))
         Assert.Equal(20, RISList().Length)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnRISWhoseDetailsAreNotShownReturnsItsLines()
+        UI.Fresh()
+        Deliver()
+        Dim f = OpenIssuance()
+        UI.Run(Sub() f.DTReceived.Value = Date.Now.AddHours(-1))
+        IssuePO1(f)
+        ' A second RIS of 3 reams, an hour after the first.
+        UI.Answer(Sub()
+                      f.DTReceived.Value = Date.Now
+                      f.cbPO.SelectedItem = "PO-1"
+                      f.dgRecord.Rows(0).Cells("clmQTY").Value = 3
+                      f.cbReceived.Text = "Maria Santos"
+                      f.btnSave.PerformClick()
+                  End Sub)
+        UI.Answer(Sub() Forms.frmMain.SummaryOfRISToolStripMenuItem.PerformClick())
+        Dim s = CType(UI.FindForm("frmSummaryRIS"), frmSummaryRIS)
+        Assert.Equal("RIS details successfully deleted.", UI.Answer(Sub() ClickCell(s.DGSummary, 1, 0), "Yes").Last())
+        Assert.Equal({"S-001 7", "S-002 5"}, Db.Query("Select concat_ws(' ', stock_no, qty) from tbl_items where stock_no <> '' order by stock_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal(7, CInt(Db.Scalar("Select bal_qty from tbl_stockcard where ris = @p0", Month & "-0001")))
     End Sub
 End Class
