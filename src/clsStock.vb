@@ -1160,8 +1160,8 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
             strQuery = ("Select qty as 'Available QTY',  unit as 'Unit', stock_no as 'Stock No.', " &
                                          " items as 'Items', description as 'Description'," &
                                          " type as 'Supply/ PPE Type',reorder_qty as 'Reorder Point'" &
-                                         " from tbl_items where items like '%" & StrText & "%' or description LIKE '%" & StrText & "%' or type like '%" & StrText & "%'" &
-                                         " or qty like '%" & StrText & "%' and stock_no <> '' and is_deleted = 0")
+                                         " from tbl_items where (items like '%" & StrText & "%' or description LIKE '%" & StrText & "%' or type like '%" & StrText & "%'" &
+                                         " or qty like '%" & StrText & "%') and stock_no <> '' and is_deleted = 0")
 
 
             Return strQuery

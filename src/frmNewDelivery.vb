@@ -271,6 +271,7 @@ Public Class frmNewDelivery
             frmStock.txtTotalPrice.Text = TotalPrice
             frmStock.txtUnitPrice.Text = UnitPrice
             frmStock.txtremarks.Text = Remarks
+            frmStock.txtReOrderQTY.Text = dgDelivery.Item(10, e.RowIndex).Value
 
             ' Property-only rows leave the fund cluster editable; any row with a stock number
             ' locks it.
@@ -291,7 +292,7 @@ Public Class frmNewDelivery
                 frmStock.txtStockNo.Text = StockNo
                 frmStock.txtPropertyNo.Text = ""
                 frmStock.txtAddDesc.Text = ""
-                frmStock.cbPropertyType.Text = ""
+                frmStock.cbPropertyType.Text = StockType
                 frmStock.txtQty.Enabled = True
                 frmStock.cbPropertyType.Enabled = True
                 txtFund.Enabled = False

@@ -27,6 +27,7 @@ Public Class DeliveryTests
         s.cbPropertyType.Text = type
         If addDesc Is Nothing Then
             s.cbSupply.Checked = True
+            s.txtReOrderQTY.Text = "5"
         Else
             s.cbProperty.Checked = True
             s.txtAddDesc.Text = addDesc
@@ -115,7 +116,7 @@ Public Class DeliveryTests
                      UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 1, 2), "Yes"))
         Assert.Equal({"New stock/s record saved."}, UI.Answer(Sub() f.btnSave.PerformClick()))
         Assert.Equal({"PO-1|2026-01-05 09:00|01|ACME TRADING|ADMIN|JUAN CRUZ|IAR-PO-1"}, Rows("Select po_num, date_format(del_date, '%Y-%m-%d %H:%i'), fund_cluster, supplier, req_office, req_officer, iar_num from tbl_po_details"))
-        Assert.Equal({"4010-1|BOND PAPER|12|PO-1", "4010-2|BALLPEN|20|PO-1", "|LAPTOP|1|PO-1"}, Rows("Select stock_no, items, qty, po_num from tbl_items order by id"))
+        Assert.Equal({"4010-1|BOND PAPER|12|PO-1|OFFICE SUPPLIES|5", "4010-2|BALLPEN|20|PO-1|OFFICE SUPPLIES|5", "|LAPTOP|1|PO-1|OFFICE EQUIPMENT|0"}, Rows("Select stock_no, items, qty, po_num, type, reorder_qty from tbl_items order by id"))
         Assert.Equal({"4010-1|12|12|250.00|PO-1", "4010-2|20|20|10.00|PO-1"}, Rows("Select stock_no, qty, bal_qty, unit_price, po_num from tbl_stockcard order by id"))
         Assert.Equal({"026-5030-1|LAPTOP|SN-1|OFFICE EQUIPMENT|20000.00|PO-1|1"}, Rows("Select property_no, ppe, add_desc, pro_type, amount, po_num, is_deleted + 0 from tbl_property"))
     End Sub
@@ -312,10 +313,11 @@ Public Class DeliveryTests
         Assert.Equal({"10|4010-1|BOND PAPER", "20|4010-2|BALLPEN"}, GridRows(l.dgStock, 0, 2, 3))
         Assert.Equal({"1", "10", "BOND PAPER", "2", "BALLPEN"}, PropertyData.Cells(PropertyData.Export(l.btnExport), "A8", "B8", "E8", "A9", "E9"))
         UI.Run(Sub()
-                   l.txtSearch.Text = "BALL"
+                   ' Matches the bond paper, and the stapler, which is a property.
+                   l.txtSearch.Text = "ER"
                    l.btnSearch.PerformClick()
                End Sub)
-        Assert.Equal({"4010-2"}, GridRows(l.dgStock, 2))
+        Assert.Equal({"4010-1"}, GridRows(l.dgStock, 2))
         UI.Run(Sub() l.cbType.SelectedItem = "Property, Plant and Equipments")
         Assert.Equal({"026-5030-1|LAPTOP|20000.00", "SPO26-5030-1|STAPLER|500.00", "SPO26-5030-2|STAPLER|500.00"}, GridRows(l.dgStock, 2, 3, 6))
         Assert.Equal({"026-5030-1", "LAPTOP", "SPO26-5030-2"}, PropertyData.Cells(PropertyData.Export(l.btnExport), "D8", "E8", "D10"))
