@@ -276,9 +276,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                     command.Parameters.AddWithValue("@qty", "1")
                                     command.Parameters.AddWithValue("@amount", Val(Amount))
                                     command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                    command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                    command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                    command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                    command.Parameters.AddWithValue("@pro_type", propertyType)
+                                    command.Parameters.AddWithValue("@office", endUserOffice)
+                                    command.Parameters.AddWithValue("@officer", endUserOfficer)
                                     command.ExecuteNonQuery()
                                 End Using
 
@@ -289,9 +289,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                     command.Parameters.AddWithValue("@unit", unit)
                                     command.Parameters.AddWithValue("@qty", "1")
                                     command.Parameters.AddWithValue("@amount", Val(Amount))
-                                    command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                    command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                    command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                    command.Parameters.AddWithValue("@pro_type", propertyType)
+                                    command.Parameters.AddWithValue("@office", endUserOffice)
+                                    command.Parameters.AddWithValue("@officer", endUserOfficer)
                                     command.ExecuteNonQuery()
                                 End Using
                             ElseIf requiredLength - 1 = 9 And Convert.ToDecimal(qty) > 1 Then
@@ -328,9 +328,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
                                                 command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
                                             End Using
 
@@ -341,9 +341,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@unit", unit)
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
                                             End Using
                                         Next
@@ -386,9 +386,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
                                                 command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
 
 
@@ -400,9 +400,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@unit", unit)
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
 
 
@@ -441,9 +441,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
                                                 command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
 
 
@@ -456,9 +456,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                 command.Parameters.AddWithValue("@unit", unit)
                                                 command.Parameters.AddWithValue("@qty", "1")
                                                 command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
-                                                command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                                command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                                command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                                command.Parameters.AddWithValue("@pro_type", propertyType)
+                                                command.Parameters.AddWithValue("@office", endUserOffice)
+                                                command.Parameters.AddWithValue("@officer", endUserOfficer)
                                                 command.ExecuteNonQuery()
 
 
@@ -494,9 +494,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                             command.Parameters.AddWithValue("@qty", "1")
                                             command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
                                             command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                            command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                            command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                            command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                            command.Parameters.AddWithValue("@pro_type", propertyType)
+                                            command.Parameters.AddWithValue("@office", endUserOffice)
+                                            command.Parameters.AddWithValue("@officer", endUserOfficer)
                                             command.ExecuteNonQuery()
 
 
@@ -509,9 +509,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                             command.Parameters.AddWithValue("@unit", unit)
                                             command.Parameters.AddWithValue("@qty", "1")
                                             command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
-                                            command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                            command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                            command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                            command.Parameters.AddWithValue("@pro_type", propertyType)
+                                            command.Parameters.AddWithValue("@office", endUserOffice)
+                                            command.Parameters.AddWithValue("@officer", endUserOfficer)
                                             command.ExecuteNonQuery()
 
 
@@ -526,9 +526,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                         command.Parameters.AddWithValue("@qty", qty)
                                         command.Parameters.AddWithValue("@amount", Amount)
                                         command.Parameters.AddWithValue("@fund", Val(fundCluster))
-                                        command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                        command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                        command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                        command.Parameters.AddWithValue("@pro_type", propertyType)
+                                        command.Parameters.AddWithValue("@office", endUserOffice)
+                                        command.Parameters.AddWithValue("@officer", endUserOfficer)
                                         command.ExecuteNonQuery()
 
 
@@ -541,9 +541,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                         command.Parameters.AddWithValue("@unit", unit)
                                         command.Parameters.AddWithValue("@qty", "1")
                                         command.Parameters.AddWithValue("@amount", CInt(Val(Amount)) / CInt(Val(qty)))
-                                        command.Parameters.AddWithValue("@pro_type", Val(propertyType))
-                                        command.Parameters.AddWithValue("@office", Val(endUserOffice))
-                                        command.Parameters.AddWithValue("@officer", Val(endUserOfficer))
+                                        command.Parameters.AddWithValue("@pro_type", propertyType)
+                                        command.Parameters.AddWithValue("@office", endUserOffice)
+                                        command.Parameters.AddWithValue("@officer", endUserOfficer)
                                         command.ExecuteNonQuery()
 
                                     End Using
