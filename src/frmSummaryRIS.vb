@@ -435,9 +435,7 @@ Public Class frmSummaryRIS
                 MsgBox("Item/s under this RIS no. already transfered to other employee. Please contact system administrator for assistance. This RIS details cannot be deleted", vbExclamation, "Information")
             Else
                 ' Loads this RIS's lines into dgRISDetails, as a click on its number does; the
-                ' delete below returns the stock of the rows loaded there. The grid is unbound
-                ' first, as Mono's DataGridView throws when DataMember changes while it is bound.
-                dgRISDetails.DataSource = Nothing
+                ' delete below returns the stock of the rows loaded there.
                 DGSummary_CellContentClick(sender, New DataGridViewCellEventArgs(2, e.RowIndex))
                 ' Supply Officer and Client accounts need a login that frmAuthorization reports as
                 ' Administrator or Supervisor. Other roles go straight to the confirmation.
