@@ -522,6 +522,8 @@ Public Class frmPODetails
                 DGList.Rows(i).Cells(1).Value = "Delete"
             Next
         End If
+        ' Mono's grid does not size its columns again when their values change.
+        DGList.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         Timer1.Stop()
     End Sub
 

@@ -553,6 +553,8 @@ Public Class frmPTR
                 dgSummary.Rows(i).Cells(0).Value = "Delete"
             Next
         End If
+        ' Mono's grid does not size its columns again when their values change.
+        dgSummary.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         Timer1.Stop()
     End Sub
 

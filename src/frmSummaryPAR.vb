@@ -142,6 +142,8 @@ Public Class frmSummaryPAR
             DGList.Rows(i).Cells(0).Value = "Edit"
             DGList.Rows(i).Cells(1).Value = "Delete"
         Next
+        ' Mono's grid does not size its columns again when their values change.
+        DGList.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         Timer1.Stop()
     End Sub
 

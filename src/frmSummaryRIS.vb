@@ -654,6 +654,8 @@ Public Class frmSummaryRIS
                 DGSummary.Rows(x).Cells(1).Value = "Delete"
             Next
         End If
+        ' Mono's grid does not size its columns again when their values change.
+        DGSummary.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         Timer1.Stop()
     End Sub
 

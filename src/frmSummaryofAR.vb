@@ -58,6 +58,8 @@ Public Class frmSummaryofAR
             Next
         End If
 
+        ' Mono's grid does not size its columns again when their values change.
+        DGList.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         Timer1.Stop()
 
     End Sub
