@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports SupplyOffice_IS
 
 Public Class IssuanceTests
@@ -43,7 +42,7 @@ Public Class IssuanceTests
 
     Private Shared Sub ClickCell(Grid As DataGridView, Column As Integer, Row As Integer)
         Grid.CurrentCell = Grid(Column, Row)
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Column, Row)})
+        PropertyData.Raise(Grid, "CellContentClick", Column, Row)
     End Sub
 
     <Fact>
