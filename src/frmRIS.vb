@@ -294,6 +294,7 @@ Public Class frmRIS
             Me.Text = "Supply and Property Issuance"
             If dgRecord.ColumnCount > 6 Then
                 dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
+                dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
             End If
             txtRIS.Text = ""
             txtFund.Text = ""
@@ -583,8 +584,8 @@ Public Class frmRIS
                         Else
                             .cells(row3, j + 3) = "x"
                         End If
-                    ElseIf j = 7 Then
-                        ' Column 7 is the Delete button column and is not exported.
+                    ElseIf j > 5 Then
+                        ' Columns 6 and 7 are the Edit and Delete button columns and are not exported.
                         Continue For
                     ElseIf j > 4 Then
                         .cells(row3, j + 4) = dgRecord.Rows(i).Cells(j).Value
@@ -653,7 +654,7 @@ Public Class frmRIS
                     Dim strQTY As String = dgRecord.Rows(e.RowIndex).Cells(3).Value
                     Dim strRow = dgRecord.Rows(e.RowIndex).Cells(4).Value.ToString
                     Try
-                        Stock.UpdateRIS(txtRIS.Text, DTReceived.Text, strStock, Val(strRow), stritem, Val(strQTY), frmMain.lblUsername.Text)
+                        Stock.UpdateRIS(txtRIS.Text, DTReceived.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture), strStock, Val(strRow), stritem, Val(strQTY), frmMain.lblUsername.Text)
                     Catch ex As Exception
                     End Try
                 End If
@@ -714,6 +715,8 @@ Public Class frmRIS
                         Dim strRIS As String = txtRIS.Text.Trim
                         Dim Strdate = DTReceived.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
                         Issuance.DeleteIssuance(strStock, stritem, Strdate, strRIS)
+                        ' DeleteIssuance only returns the stock; the line itself leaves the slip here.
+                        EditDatabase("Delete from tbl_stockcard where ris = @p0 and stock_no = @p1", strRIS, strStock)
                         dgRecord.Rows.Remove(dgRecord.Rows(e.RowIndex))
                         MsgBox("Issuance of Stock No. '" & strStock & "' has been deleted under the RIS No. '" & strRIS & "'.", MsgBoxStyle.Information, "Delete Success")
                     Else
@@ -896,7 +899,6 @@ Public Class frmRIS
                 ' An enabled txtRIS means the slip is in locked view, so the click unlocks
                 ' editing. Otherwise it locks the slip again.
                 If Me.Text = "Edit Supply and Property Issuance" And txtRIS.Enabled = True Then
-                    dgRecord.AllowUserToAddRows = True
                     btnEdit.Image = My.Resources.Resources.Cancel_48px
                     Dim Str = "Select "
                     txtRIS.Enabled = False
@@ -909,11 +911,20 @@ Public Class frmRIS
                     DTReceived.Enabled = True
                     dgRecord.Enabled = True
                     cbIssuedBy.Enabled = True
-                    ' The Delete column is added once. More than 6 columns means it is already
-                    ' present.
+                    ' The Edit and Delete columns (6 and 7) are added once. More than 6 columns means
+                    ' they are already present.
                     If dgRecord.ColumnCount > 6 Then
 
                     Else
+                        Dim edit As New DataGridViewButtonColumn
+                        With edit
+                            .UseColumnTextForButtonValue = True
+                            .HeaderText = "Edit Values"
+                            .Text = "Edit"
+                            .Width = 100
+                            .Name = "clmEdit"
+                        End With
+                        dgRecord.Columns.Add(edit)
                         Dim delete As New DataGridViewButtonColumn
                         With delete
                             .UseColumnTextForButtonValue = True
@@ -924,6 +935,9 @@ Public Class frmRIS
                         End With
                         dgRecord.Columns.Add(delete)
                     End If
+                    ' The new row comes after the columns: under Mono, adding a column to an
+                    ' AllCells grid that shows its new row throws.
+                    dgRecord.AllowUserToAddRows = True
                 Else
                     btnEdit.Image = My.Resources.Resources.Edit_File_48px
                     txtRIS.Enabled = True
@@ -938,7 +952,9 @@ Public Class frmRIS
                     cbIssuedBy.Enabled = False
                     If dgRecord.ColumnCount > 6 Then
                         dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
+                        dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
                     End If
+                    dgRecord.AllowUserToAddRows = False
                 End If
             Else
                 MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -960,6 +976,15 @@ Public Class frmRIS
                 If dgRecord.ColumnCount > 6 Then
 
                 Else
+                    Dim edit As New DataGridViewButtonColumn
+                    With edit
+                        .UseColumnTextForButtonValue = True
+                        .HeaderText = "Edit Values"
+                        .Text = "Edit"
+                        .Width = 100
+                        .Name = "clmEdit"
+                    End With
+                    dgRecord.Columns.Add(edit)
                     Dim delete As New DataGridViewButtonColumn
                     With delete
                         .UseColumnTextForButtonValue = True
@@ -985,7 +1010,9 @@ Public Class frmRIS
                 cbIssuedBy.Enabled = False
                 If dgRecord.ColumnCount > 6 Then
                     dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
+                    dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
                 End If
+                dgRecord.AllowUserToAddRows = False
             End If
         End If
 

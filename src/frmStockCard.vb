@@ -254,6 +254,10 @@ Public Class frmStockCard
             frmRIS.btnSave.Visible = False
             frmRIS.dgRecord.DataSource = Nothing
             frmRIS.dgRecord.Rows.Clear()
+            ' The slip opens without its new row: under Mono, a grid shown again with the current
+            ' cell on its new row takes that row as begun, and the RIS's last line is then drawn
+            ' and edited as the new row.
+            frmRIS.dgRecord.AllowUserToAddRows = False
 
             frmRIS.Text = "Edit Supply and Property Issuance"
             For Each drow As DataRow In Issuance.DisplayRIS(StrIssuance).Rows

@@ -264,7 +264,7 @@ Public Class DeliveryTests
         UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
         Dim c = CType(UI.FindForm("frmStockCard"), frmStockCard)
         UI.Run(Sub() c.cbStock.SelectedItem = "4010-1")
-        Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing, exported As String() = Nothing
+        Dim shown As String = Nothing, opened As String() = Nothing, loaded As String() = Nothing, exported As String() = Nothing, updated As String() = Nothing
         Dim msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
                              CType(Sub(f As Form)
                                        Dim r = CType(f, frmRIS)
@@ -276,6 +276,10 @@ Public Class DeliveryTests
                                        Console.SetOut(out)
                                        exported = PropertyData.Cells(New ClosedXML.Excel.XLWorkbook(printed.ToString.Trim).Worksheet(1), "G11", "C12", "C15", "E15", "H15")
                                        r.btnEdit.PerformClick()
+                                       PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
+                                       r.dgRecord.Rows(0).Cells("clmQTY").Value = 4
+                                       PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
+                                       updated = Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date").Append(Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'").ToString).ToArray
                                        r.btnSave.PerformClick()
                                        r.DTReceived.Value = New Date(2026, 1, 8, 11, 0, 0)
                                        r.txtPO.SelectedItem = "PO-1"
@@ -289,11 +293,12 @@ Public Class DeliveryTests
         Assert.Equal("2026-01-0000|PO-1|ADMIN|JUAN CRUZ|2026-01-07 10:00", shown)
         Assert.Equal({"4010-1|BOND PAPER, A4 WHITE|7|3"}, opened)
         Assert.Equal({"2026-01-0000", "PO-1 / ACME TRADING", "BOND PAPER, A4 WHITE", "7", "3"}, exported)
-        Assert.Equal({"4010-1|7|10", "026-5030-1|1|1"}, loaded)
+        Assert.Equal({"PO-1|10|10", "2026-01-0000|4|6", "PO-2|5|11", "6"}, updated)
+        Assert.Equal({"4010-1|6|10", "026-5030-1|1|1"}, loaded)
         Assert.Equal({"Items successfully updated and saved.", "Items successfully updated and saved."}, msgs)
         Assert.Equal({"2026-01-0000|PO-1|JUAN CRUZ", "2026-01-0001|PO-1|JUAN CRUZ"}, Rows("Select ris_no, po, received_by from tbl_ris order by id"))
-        Assert.Equal({"PO-1|10|10", "2026-01-0000|3|7", "2026-01-0001|2|5", "PO-2|5|10"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
-        Assert.Equal(5L, Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'"))
+        Assert.Equal({"PO-1|10|10", "2026-01-0000|4|6", "2026-01-0001|2|4", "PO-2|5|9"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
+        Assert.Equal(4L, Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'"))
     End Sub
 
     <Fact>
