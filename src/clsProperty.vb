@@ -633,7 +633,7 @@ Public Class clsProperty
     End Function
 
     Public Function SummaryPAR(StrName As String) As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select tbl_transfer.qty as 'QTY', tbl_property.unit as 'Unit' , CONCAT_WS(tbl_property.ppe,', ', tbl_property.desc,', ', tbl_property.add_desc) as 'Description', tbl_transfer.property_no as 'Property Number', tbl_transfer.par_no as 'PAR/ Reference Number', tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price' from tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no where 
+        Dim db As DataTable = ModConn.LocalConnect("Select tbl_transfer.qty as 'QTY', tbl_property.unit as 'Unit' , CONCAT_WS(', ', tbl_property.ppe, tbl_property.desc, tbl_property.add_desc) as 'Description', tbl_transfer.property_no as 'Property Number', tbl_transfer.par_no as 'PAR/ Reference Number', tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price' from tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no where 
                                                      from_officer = '" & StrName & "' and tbl_transfer.par_no is not null and tbl_property.RLSDDP_no is null and tbl_transfer.to_officer is null")
         Return db
     End Function
@@ -701,13 +701,13 @@ Public Class clsProperty
 
     Public Function ListPropertyNoOnPAR(StrFormName As String) As DataTable
         If StrFormName = "Inventory Custodian Slip" Or StrFormName = "ICS Details" Then
-            Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', 
+            Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', 
                                                            tbl_property.amount as 'Price' from tbl_property left join tbl_transfer on 
                                                            tbl_property.property_no = tbl_transfer.property_no where 
                                                            tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '' and tbl_property.amount < 14999.99")
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description', 
+            Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', 
                                                            tbl_property.amount as 'Price' from tbl_property left join tbl_transfer on 
                                                            tbl_property.property_no = tbl_transfer.property_no where 
                                                            tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '' and tbl_property.amount >= 15000")
@@ -741,13 +741,13 @@ Public Class clsProperty
         Return db
     End Function
     Public Function ListPropertyOnTransfer() As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select distinct tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description'
+        Dim db As DataTable = ModConn.LocalConnect("Select distinct tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description'
                                                         from tbl_property left join tbl_transfer on tbl_property.property_no = tbl_transfer.property_no 
                                                         where tbl_transfer.from_officer is not null and tbl_property.RLSDDP_no is null")
         Return db
     End Function
     Public Function ListForDisposal() As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.date_acq as 'Date Acquired', CONCAT_WS(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_lsddp.report_as as 'Remarks' from tbl_lsddp left join tbl_property on tbl_lsddp.property_no = tbl_property.property_no")
+        Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.date_acq as 'Date Acquired', CONCAT_WS(', ', tbl_property.ppe, tbl_property.desc, tbl_property.add_desc) as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_lsddp.report_as as 'Remarks' from tbl_lsddp left join tbl_property on tbl_lsddp.property_no = tbl_property.property_no")
         Return db
     End Function
     Public Function ListFundCluster() As DataTable
@@ -809,7 +809,7 @@ Public Class clsProperty
 
     Public Function SearchPAR(StrPAR As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_transfer.qty as 'QTY', tbl_property.unit as 'Unit' , tbl_property.ppe,
-                                                      CONCAT_WS(tbl_property.desc,', ', tbl_property.add_desc) as 'Description', 
+                                                      CONCAT_WS(', ', tbl_property.desc, tbl_property.add_desc) as 'Description', 
                                                       tbl_transfer.property_no as 'Property Number', tbl_transfer.par_no as 'PAR/ Reference Number', 
                                                       tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price', 
                                                       tbl_property.life_span as 'Estimated Time of Use', tbl_transfer.office, tbl_transfer.received_by, 
@@ -828,7 +828,7 @@ Public Class clsProperty
 
     Public Function SelectPTRnoDetails(StrPTRNo As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_transfer.ptr_no, tbl_property.date_acq, tbl_property.property_no, 
-                                                    CONCAT_WS(ppe, ', ', tbl_property.desc ,', ', add_desc) as 'Description',tbl_transfer.qty, 
+                                                    CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) as 'Description',tbl_transfer.qty, 
                                                     tbl_property.unit, tbl_transfer.total_cost / tbl_transfer.qty as 'Unit Price', tbl_transfer.total_cost, 
                                                     tbl_transfer.remarks, tbl_transfer.transfer_type, tbl_transfer.reason, tbl_property.fund_cluster, 
                                                     tbl_transfer.from_officer, tbl_transfer.office, tbl_transfer.issued_by, tbl_transfer.date, 
@@ -956,7 +956,7 @@ Public Class clsProperty
 
 
     Public Function ListPPEForIssuance() As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select distinct tbl_property.property_no, ppe, CONCAT_WS(tbl_property.desc ,', ', add_desc) as 'Description'
+        Dim db As DataTable = ModConn.LocalConnect("Select distinct tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description'
                                                         from tbl_property left join tbl_transfer on tbl_property.property_no = tbl_transfer.property_no 
                                                         where tbl_transfer.from_officer is null and tbl_property.RLSDDP_no is null")
         Return db

@@ -241,12 +241,12 @@ Public Class PropertyTests
         Dim shown = UI.Answer(Sub() PropertyData.Raise(c.DGPropertyCard, "CellDoubleClick", 1, 0),
                               New Action(Of Form)(Sub(form)
                                                       Dim r = CType(form, frmPAR)
-                                                      title = r.Text & " " & r.dgProperty.Rows(0).Cells("clmPropertyNo").Value
+                                                      title = r.Text & " " & r.dgProperty.Rows(0).Cells("clmPropertyNo").Value & " " & r.dgProperty.Rows(0).Cells("clmDesc").Value
                                                       r.cbIssName.Text = "Maria Santos"
                                                       r.btnSave.PerformClick()
                                                       r.Close()
                                                   End Sub))
-        Assert.Equal("ICS Details " & Chair, title)
+        Assert.Equal("ICS Details " & Chair & " Swivel, SN-1", title)
         Assert.Equal({"ICS details successfully updated"}, shown)
         Assert.Equal("Maria Santos", Db.Scalar("Select issued_by from tbl_transfer where property_no = @p0", Chair))
     End Sub
