@@ -245,6 +245,7 @@ Public Class frmIssuance
         txtOffice.Text = ""
         cbReceived.Text = ""
         ListPO()
+        DTReceived.Value = Now
         txtRIS.Text = Issuance.NewRIS(DTReceived.Value)
     End Sub
 

@@ -55,6 +55,8 @@ Public Class IssuanceTests
                    Call New clsProperty().SaveNewProperty("Printer", "Laser", "ICT Equipment", "PRN-0001", "", "1", "unit", Date.Now.ToString("yyyy-MM-dd"), "Mono", 20000, "PO-2", "", "Fund 101", "")
                End Sub)
         Dim f = OpenIssuance()
+        ' The slip was opened a minute before it is saved.
+        UI.Run(Sub() f.DTReceived.Value = Date.Now.AddMinutes(-1))
         Assert.Equal({"PO-1", "PO-2"}, UI.Run(Function() f.cbPO.Items.Cast(Of String).ToArray()))
         UI.Run(Sub() f.cbPO.SelectedItem = "PO-2")
         Assert.Equal("PRN-0001", UI.Run(Function() f.dgPAR.Rows(0).Cells(5).Value))
@@ -72,6 +74,14 @@ Public Class IssuanceTests
                      Db.Query("Select concat_ws(' ', t.property_no, t.par_no, p.life_span) from tbl_transfer t join tbl_property p on p.property_no = t.property_no where t.ris_no = @p0 order by 1", Month & "-0000").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(Month & "-0001", UI.Run(Function() f.txtRIS.Text))
         Assert.Equal(0, UI.Run(Function() f.dgRecord.RowCount))
+        ' A second RIS from the same window starts from the current time, after the first.
+        UI.Answer(Sub()
+                      f.cbPO.SelectedItem = "PO-1"
+                      f.dgRecord.Rows(0).Cells("clmQTY").Value = 4
+                      f.cbReceived.Text = "Maria Santos"
+                      f.btnSave.PerformClick()
+                  End Sub)
+        Assert.Equal({"S-001 4 2"}, Db.Query("Select concat_ws(' ', stock_no, qty, bal_qty) from tbl_stockcard where ris = @p0", Month & "-0001").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
 
         ' The stock card and the property card show the issuance.
         UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
