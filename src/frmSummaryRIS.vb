@@ -42,8 +42,8 @@ Public Class frmSummaryRIS
             Else
                 Query = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
-                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_ris.office Like @Search or
-                                                tbl_items.type Like @Search or tbl_stockcard.ris like @Search and tbl_stockcard.ris is not null and tbl_stockcard.date 
+                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where (tbl_ris.office Like @Search or
+                                                tbl_items.type Like @Search or tbl_stockcard.ris like @Search) and tbl_stockcard.ris is not null and tbl_stockcard.date 
                                                 BETWEEN @StartDate and @EndDate group by tbl_stockcard.ris"
             End If
             Dim cnn As MySqlConnection = New MySqlConnection(StrConnection)
@@ -163,8 +163,8 @@ Public Class frmSummaryRIS
 
             Query = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
-                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_ris.office Like @Search or
-                                                tbl_items.type Like @Search or tbl_stockcard.ris like @Search and tbl_stockcard.ris is not null and tbl_stockcard.date 
+                                                Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where (tbl_ris.office Like @Search or
+                                                tbl_items.type Like @Search or tbl_stockcard.ris like @Search) and tbl_stockcard.ris is not null and tbl_stockcard.date 
                                                 BETWEEN @StartDate and @EndDate group by tbl_stockcard.ris"
         End If
         Dim cnn As MySqlConnection = New MySqlConnection(StrConnection)

@@ -166,6 +166,12 @@ Public Class IssuanceTests
                    s.Button1.PerformClick()
                End Sub)
         Assert.Equal({Month & "-0000"}, RISList())
+        ' The search keeps to the date range, on a To change and on a click.
+        UI.Run(Sub() s.DTTo.Value = Date.Now.AddDays(-1))
+        Assert.Empty(RISList())
+        UI.Run(Sub() s.Button1.PerformClick())
+        Assert.Empty(RISList())
+        UI.Run(Sub() s.DTTo.Value = Date.Now.AddDays(2))
         ' A second click on the RIS No., after a line of its details was picked, loads them again.
         For Each i In {1, 2}
             UI.Run(Sub()
