@@ -186,6 +186,7 @@ Public Class frmPTR
                             txtReason.Text = ""
                             txtToOfficer.Text = ""
                             txtTransferType.Text = ""
+                            Timer1.Start()
                         Else
                             MsgBox("Entered user account does not enough permission to continue the operation", vbInformation + vbOKOnly, "Authorization Failed")
                             Return
@@ -205,6 +206,8 @@ Public Class frmPTR
             ' GroupBox1.Text carries the selected PTR number. btnEdit reads it back, and the value
             ' "PTR Details" means nothing is selected.
             GroupBox1.Text = PTR_No
+            ' The list row's Fund Cluster fills the box that btnEdit hands on to the edit.
+            txtFund.Text = dgSummary.Rows(e.RowIndex).Cells(4).Value.ToString
 
             Dim dt As DataTable
             dt = LocalConnect("Select distinct ptr_no, issued_by, from_officer, office, tbl_transfer.date, transfer_type, reason from 

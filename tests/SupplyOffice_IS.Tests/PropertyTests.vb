@@ -204,7 +204,7 @@ Public Class PropertyTests
                                                       t.btnSave.PerformClick()
                                                   End Sub))
         Assert.Contains("PTR No. 2024-03-2.", shown.Single())
-        Assert.Equal({"Relocation", "Office moved", "Maria Santos"}, Db.Query("Select transfer_type, reason, from_officer from tbl_transfer where ptr_no = '2024-03-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Assert.Equal({"Relocation", "Office moved", "Maria Santos", "101"}, Db.Query("Select transfer_type, reason, from_officer, fund_cluster from tbl_transfer where ptr_no = '2024-03-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
         Assert.Equal("Maria Santos", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
 
         UI.Run(Sub() p.dgSummary.Rows(0).Cells(0).Value = "Delete")
