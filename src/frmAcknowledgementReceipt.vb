@@ -466,8 +466,10 @@ Public Class frmAcknowledgementReceipt
             ' An empty label marks an item already returned, and such items cannot be removed.
             If Me.Text = "Edit AR Details" And dgList.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "" Then
                 MsgBox("Unable to process operation. Property already returned/issued to the accountable officer.")
-            Else
-
+            ElseIf Not dgList.Rows(e.RowIndex).IsNewRow Then
+                ' Removed once the click is handled: Mono's grid reads the clicked row again after
+                ' this handler returns.
+                BeginInvoke(New MethodInvoker(Sub() dgList.Rows.RemoveAt(e.RowIndex)))
             End If
 
         ElseIf e.ColumnIndex = 1 Then

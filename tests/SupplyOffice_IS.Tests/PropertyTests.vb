@@ -287,16 +287,18 @@ Public Class PropertyTests
                        a.CBOfficer.SelectedItem = "Juan Dela Cruz"
                        a.CBOffice.Text = "Accounting"
                        a.txtReason.Text = "Returned"
-                       For Each p In If(no = 1, {Laptop, "124-0601-2"}, {Chair})
+                       For Each p In If(no = 1, {Laptop, "124-0601-2", Chair}, {Chair})
                            Dim r = a.dgList.Rows.Add()
                            a.dgList.Rows(r).Cells("clmPropertyNo").Value = p
                            PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, r)
                        Next
+                       If no = 1 Then PropertyData.Raise(a.dgList, "CellMouseClick", 0, 2)
                    End Sub)
             Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
             Assert.Equal({"Record saved."}, UI.Answer(Sub() a.btnSave.PerformClick()))
             UI.Run(Sub() a.Close())
         Next
+        Assert.Equal(3L, Db.Scalar("Select count(*) from tbl_aritems"))
         Assert.Equal({month & "1", Laptop, "101"}, Db.Query("Select ar_no, pro_no, fund_cluster from tbl_aritems order by id").Rows(0).ItemArray.Select(Function(o) o.ToString))
 
         UI.Answer(Sub() Forms.frmMain.SummaryOfAcknowledmentReceiptToolStripMenuItem.PerformClick())
