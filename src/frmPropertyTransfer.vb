@@ -177,6 +177,9 @@ Public Class frmPropertyTransfer
     Private Sub dgTransfer_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgTransfer.CellValueChanged
         If Not loaded Or filling Or e.RowIndex < 0 Then Exit Sub
         Dim value As String = CStr(dgTransfer.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+        ' Mono raises this for a pick on the new row before it commits the row, and the cell reads
+        ' empty until then: the pick is still in the editing control.
+        If value = "" AndAlso dgTransfer.EditingControl IsNot Nothing Then value = dgTransfer.EditingControl.Text
         If value = "" Then Exit Sub
         If e.ColumnIndex = clmPropertyNo.Index Then
             BeginInvoke(New Action(Sub() SetProperty(e.RowIndex, value)))
