@@ -50,6 +50,12 @@ Public Class frmAccountability
         End If
     End Sub
 
+    ''' <summary>Mono's grid applies AutoSizeColumnsMode only to the rows it has when the columns
+    ''' are made, so the columns are sized again to the rows that binding adds.</summary>
+    Private Sub Grids_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DGSummary.DataBindingComplete, DGList.DataBindingComplete
+        CType(sender, DataGridView).AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+    End Sub
+
     Private Sub DGList_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGList.CellContentClick
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Exit Sub
