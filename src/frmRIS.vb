@@ -885,6 +885,29 @@ Public Class frmRIS
 
         End If
     End Sub
+
+    ''' <summary>Adds the row-level Edit (column 6) and Delete (column 7) buttons of the edit mode.</summary>
+    Private Sub AddRowButtons()
+        Dim edit As New DataGridViewButtonColumn
+        With edit
+            .UseColumnTextForButtonValue = True
+            .HeaderText = "Edit Values"
+            .Text = "Edit"
+            .Width = 100
+            .Name = "clmEdit"
+        End With
+        dgRecord.Columns.Add(edit)
+        Dim delete As New DataGridViewButtonColumn
+        With delete
+            .UseColumnTextForButtonValue = True
+            .HeaderText = "Delete Values"
+            .Text = "Delete"
+            .Width = 100
+            .Name = "clmDelete"
+        End With
+        dgRecord.Columns.Add(delete)
+    End Sub
+
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         ' These two roles must confirm with an Administrator or Supervisor account. Other roles
         ' toggle editing directly.
@@ -916,24 +939,7 @@ Public Class frmRIS
                     If dgRecord.ColumnCount > 6 Then
 
                     Else
-                        Dim edit As New DataGridViewButtonColumn
-                        With edit
-                            .UseColumnTextForButtonValue = True
-                            .HeaderText = "Edit Values"
-                            .Text = "Edit"
-                            .Width = 100
-                            .Name = "clmEdit"
-                        End With
-                        dgRecord.Columns.Add(edit)
-                        Dim delete As New DataGridViewButtonColumn
-                        With delete
-                            .UseColumnTextForButtonValue = True
-                            .HeaderText = "Delete Values"
-                            .Text = "Delete"
-                            .Width = 100
-                            .Name = "clmDelete"
-                        End With
-                        dgRecord.Columns.Add(delete)
+                        AddRowButtons()
                     End If
                     ' The new row comes after the columns: under Mono, adding a column to an
                     ' AllCells grid that shows its new row throws.
@@ -976,24 +982,7 @@ Public Class frmRIS
                 If dgRecord.ColumnCount > 6 Then
 
                 Else
-                    Dim edit As New DataGridViewButtonColumn
-                    With edit
-                        .UseColumnTextForButtonValue = True
-                        .HeaderText = "Edit Values"
-                        .Text = "Edit"
-                        .Width = 100
-                        .Name = "clmEdit"
-                    End With
-                    dgRecord.Columns.Add(edit)
-                    Dim delete As New DataGridViewButtonColumn
-                    With delete
-                        .UseColumnTextForButtonValue = True
-                        .HeaderText = "Delete Values"
-                        .Text = "Delete"
-                        .Width = 100
-                        .Name = "clmDelete"
-                    End With
-                    dgRecord.Columns.Add(delete)
+                    AddRowButtons()
                 End If
                 dgRecord.AllowUserToAddRows = True
             Else
