@@ -779,6 +779,7 @@ Public Class frmRIS
                         Dim strRIS As String = txtRIS.Text.Trim
                         Dim Strdate = DTReceived.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
                         Issuance.DeleteIssuance(strStock, stritem, Strdate, strRIS)
+                        EditDatabase("Delete from tbl_stockcard where ris = @p0 and stock_no = @p1", strRIS, strStock)
                     Next
                     For Each dr As DataRow In Stock.SelectPOSupplier(txtPO.Text, "").Rows
                         cbSupplier.Text = dr(1).ToString
@@ -908,6 +909,18 @@ Public Class frmRIS
         dgRecord.Columns.Add(delete)
     End Sub
 
+    ''' <summary>Takes the edit mode's row buttons and new row away, as a Cancel of the edit does.</summary>
+    Public Sub RemoveRowButtons()
+        ' Under Mono, a new row turned off while begun (the current row) stays begun, and the
+        ' grid then takes the slip's last line as its new row. CancelEdit ends it first.
+        dgRecord.CancelEdit()
+        If dgRecord.ColumnCount > 6 Then
+            dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
+            dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
+        End If
+        dgRecord.AllowUserToAddRows = False
+    End Sub
+
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         ' These two roles must confirm with an Administrator or Supervisor account. Other roles
         ' toggle editing directly.
@@ -956,11 +969,7 @@ Public Class frmRIS
                     DTReceived.Enabled = False
                     dgRecord.Enabled = False
                     cbIssuedBy.Enabled = False
-                    If dgRecord.ColumnCount > 6 Then
-                        dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
-                        dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
-                    End If
-                    dgRecord.AllowUserToAddRows = False
+                    RemoveRowButtons()
                 End If
             Else
                 MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -997,11 +1006,7 @@ Public Class frmRIS
                 DTReceived.Enabled = False
                 dgRecord.Enabled = False
                 cbIssuedBy.Enabled = False
-                If dgRecord.ColumnCount > 6 Then
-                    dgRecord.Columns.Remove(dgRecord.Columns("clmDelete"))
-                    dgRecord.Columns.Remove(dgRecord.Columns("clmEdit"))
-                End If
-                dgRecord.AllowUserToAddRows = False
+                RemoveRowButtons()
             End If
         End If
 

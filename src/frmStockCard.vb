@@ -240,6 +240,11 @@ Public Class frmStockCard
         ' event that Mono's grid raises on a double-click (it never raises CellContentDoubleClick).
         Dim StrIssuance As String = DGStockCard.CurrentCell.Value.ToString
         If Issuance.DisplayDTRIS(StrIssuance).Rows.Count <> 0 Then
+            ' The slip opens in view mode even if it was closed in edit mode, and without its new
+            ' row: under Mono, a grid shown again with the current cell on its new row takes that
+            ' row as begun, and the RIS's last line is then drawn and edited as the new row.
+            frmRIS.RemoveRowButtons()
+            frmRIS.btnEdit.Image = My.Resources.Resources.Edit_File_48px
             frmRIS.txtRequested.Text = ""
             frmRIS.cbOffice.Text = ""
             frmRIS.txtReceived.Text = ""
@@ -254,10 +259,6 @@ Public Class frmStockCard
             frmRIS.btnSave.Visible = False
             frmRIS.dgRecord.DataSource = Nothing
             frmRIS.dgRecord.Rows.Clear()
-            ' The slip opens without its new row: under Mono, a grid shown again with the current
-            ' cell on its new row takes that row as begun, and the RIS's last line is then drawn
-            ' and edited as the new row.
-            frmRIS.dgRecord.AllowUserToAddRows = False
 
             frmRIS.Text = "Edit Supply and Property Issuance"
             For Each drow As DataRow In Issuance.DisplayRIS(StrIssuance).Rows

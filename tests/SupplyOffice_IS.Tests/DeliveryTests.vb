@@ -299,6 +299,37 @@ Public Class DeliveryTests
         Assert.Equal({"2026-01-0000|PO-1|JUAN CRUZ", "2026-01-0001|PO-1|JUAN CRUZ"}, Rows("Select ris_no, po, received_by from tbl_ris order by id"))
         Assert.Equal({"PO-1|10|10", "2026-01-0000|4|6", "2026-01-0001|2|4", "PO-2|5|9"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
         Assert.Equal(4L, Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'"))
+        ' Closed in edit mode with its new row begun, the slip opens again in view mode, and its Edit
+        ' shows its line. A change of PO takes the old PO's line off the slip and returns its stock.
+        UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
+                  CType(Sub(f As Form)
+                            Dim r = CType(f, frmRIS)
+                            r.btnEdit.PerformClick()
+                            r.dgRecord.CurrentCell = r.dgRecord(5, 1)
+                            r.Close()
+                        End Sub, Action(Of Form)))
+        Dim columns As Integer, changed As String() = Nothing
+        UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
+                  CType(Sub(f As Form)
+                            Dim r = CType(f, frmRIS)
+                            columns = r.dgRecord.ColumnCount
+                            r.btnEdit.PerformClick()
+                            r.dgRecord.CurrentCell = r.dgRecord(5, 1)
+                            r.btnEdit.PerformClick()
+                            r.btnEdit.PerformClick()
+                            loaded = GridRows(r.dgRecord, 0, 4)
+                            GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.txtPO, {EventArgs.Empty})
+                            r.txtPO.SelectedItem = "PO-2"
+                            changed = Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date").Append(Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'").ToString).ToArray
+                            r.dgRecord.Rows(0).Cells("clmQTY").Value = 1
+                            r.btnSave.PerformClick()
+                            r.Close()
+                        End Sub, Action(Of Form)), "Yes")
+        Assert.Equal(6, columns)
+        Assert.Equal({"4010-1|4"}, loaded)
+        Assert.Equal({"PO-1|10|10", "2026-01-0001|2|8", "PO-2|5|13", "8"}, changed)
+        Assert.Equal({"PO-1|10|10", "2026-01-0000|1|9", "2026-01-0001|2|7", "PO-2|5|12"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
+        Assert.Equal("PO-2", Db.Scalar("Select po from tbl_ris where ris_no = '2026-01-0000'"))
     End Sub
 
     <Fact>
