@@ -703,14 +703,14 @@ Public Class clsProperty
         If StrFormName = "Inventory Custodian Slip" Or StrFormName = "ICS Details" Then
             Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', 
                                                            tbl_property.amount as 'Price' from tbl_property left join tbl_transfer on 
-                                                           tbl_property.property_no = tbl_transfer.property_no where 
-                                                           tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '' and tbl_property.amount < 14999.99")
+                                                           tbl_property.property_no = tbl_transfer.property_no where (
+                                                           tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '') and tbl_property.amount < 14999.99")
             Return db
         Else
             Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', 
                                                            tbl_property.amount as 'Price' from tbl_property left join tbl_transfer on 
-                                                           tbl_property.property_no = tbl_transfer.property_no where 
-                                                           tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '' and tbl_property.amount >= 15000")
+                                                           tbl_property.property_no = tbl_transfer.property_no where (
+                                                           tbl_property.RLSDDP_no is null or tbl_property.RLSDDP_no = '') and tbl_property.amount >= 15000")
             Return db
         End If
     End Function

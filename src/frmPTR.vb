@@ -149,6 +149,8 @@ Public Class frmPTR
                                 ' count as held by the previous officer again.
                                 Dim strKey As String = "Update tbl_transfer set to_officer = null WHERE  property_no = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Property_No) & "' and date = " & "'" & strDate & "'"
                                 EditDatabase(strKey)
+                                ' The previous row's from_officer is the previous officer, whose PAR/ICS the property takes back.
+                                TransProperty.DeleteAllPTR(PTR_No, Property_No, LocalConnect("Select from_officer from tbl_transfer where property_no = @p0 and date = @p1", Property_No, strDate).Rows(0)(0).ToString, dateValue)
                             Next
 
                             Dim strSql As String

@@ -99,6 +99,12 @@ Public Class frmReportOnLSDDP
 
             Dim strSelected As String
             strSelected = DGProperty.Item(1, e.RowIndex).Value
+            ' Mono ends the edit of a pick on the grid's new row before it commits the row, while the
+            ' cell still reads empty: the row is filled once the pick is committed.
+            If DGProperty.Rows(e.RowIndex).IsNewRow Then
+                BeginInvoke(New Action(Sub() If Not DGProperty.Rows(e.RowIndex).IsNewRow Then DGProperty_CellEndEdit(sender, e)))
+                Exit Sub
+            End If
 
             ' RowCount - 2 skips the empty new-row placeholder at the end of the grid.
             For x As Integer = 0 To DGProperty.RowCount - 2
@@ -127,10 +133,10 @@ Public Class frmReportOnLSDDP
                         Dim Desc = r(1).ToString
                         Dim AcqCost = r(2).ToString
 
-                        DGProperty.CurrentRow.Cells(0).Value = "Remove"
-                        DGProperty.CurrentRow.Cells(1).Value = strSelected
-                        DGProperty.CurrentRow.Cells(2).Value = Desc
-                        DGProperty.CurrentRow.Cells(3).Value = AcqCost
+                        DGProperty.Rows(e.RowIndex).Cells(0).Value = "Remove"
+                        DGProperty.Rows(e.RowIndex).Cells(1).Value = strSelected
+                        DGProperty.Rows(e.RowIndex).Cells(2).Value = Desc
+                        DGProperty.Rows(e.RowIndex).Cells(3).Value = AcqCost
                         ' Only the first returned row is used.
                         Exit For
 

@@ -63,6 +63,7 @@ Public Class DisposalTests
         Dim month = Date.Today.ToString("yyyy-MM-")
         Disposed(month & "AC1", "P-9")
         Issued("P-1", 20000, "Ana Cruz", "2024-05-AC2")
+        Issued("P-2", 18000, "Ana Cruz", "2024-05-AC2")
         UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
         Dim card = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
         Dim seen As String = ""
@@ -73,12 +74,19 @@ Public Class DisposalTests
                               New Action(Of Form)(Sub(d)
                                                       Dim r = CType(d, frmReportOnLSDDP)
                                                       seen = r.lblRLSDDP.Text & "|" & r.cbAccountable.Text & "|" & r.cbPAR.Text & "|" & r.DGProperty.Rows(0).Cells(1).Value
+                                                      ' A second item picked on the new row, as a user picks it.
+                                                      r.DGProperty.CurrentCell = r.DGProperty.Rows(1).Cells(1)
+                                                      r.DGProperty.BeginEdit(True)
+                                                      CType(r.DGProperty.EditingControl, ComboBox).SelectedItem = "P-2"
+                                                      r.DGProperty.EndEdit()
+                                                      Application.DoEvents()
+                                                      seen &= "|" & r.DGProperty.Rows(1).Cells(0).Value & "|" & r.DGProperty.Rows(1).Cells(2).Value & "|" & r.DGProperty.Rows(1).Cells(3).Value
                                                       r.checkboxDamaged.Checked = True
                                                       r.txtCircum.Text = "Water damage"
                                                       r.btnSave.PerformClick()
                                                       r.Close()
                                                   End Sub))
-        Assert.Equal(month & "AC2|Ana Cruz|2024-05-AC2|P-1", seen)
+        Assert.Equal(month & "AC2|Ana Cruz|2024-05-AC2|P-1|Remove|Chair, P-2, wooden|18000.00", seen)
         Assert.Equal(month & "AC2", Db.Scalar("Select RLSDDP_no from tbl_property where property_no = 'P-1'"))
         Assert.Equal("Damaged", Db.Scalar("Select status from tbl_rlsddp where rlsddp_no = @p0", month & "AC2"))
     End Sub

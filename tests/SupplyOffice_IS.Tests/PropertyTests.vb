@@ -211,6 +211,7 @@ Public Class PropertyTests
         UI.Answer(Sub() PropertyData.Raise(p.dgSummary, "CellContentClick", 0, 0), "Yes")
         Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_transfer where ptr_no = '2024-03-2'"))
         Assert.Equal("Juan Dela Cruz", Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0 and to_officer is null", Chair))
+        Assert.Equal("ICS-2024-02-JDC1", Db.Scalar("Select par_no from tbl_property where property_no = @p0", Chair))
     End Sub
     <Fact>
     Public Sub NewPARIsSavedUnderItsNumber()
@@ -237,16 +238,18 @@ Public Class PropertyTests
         UI.Answer(Sub() Forms.frmMain.PropertyCardToolStripMenuItem1.PerformClick())
         Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
         UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
-        Dim title As String = Nothing
+        Dim title As String = Nothing, offered As String() = Nothing
         Dim shown = UI.Answer(Sub() PropertyData.Raise(c.DGPropertyCard, "CellDoubleClick", 1, 0),
                               New Action(Of Form)(Sub(form)
                                                       Dim r = CType(form, frmPAR)
                                                       title = r.Text & " " & r.dgProperty.Rows(0).Cells("clmPropertyNo").Value & " " & r.dgProperty.Rows(0).Cells("clmDesc").Value
+                                                      offered = r.clmPropertyNo.Items.Cast(Of String).Distinct().ToArray()
                                                       r.cbIssName.Text = "Maria Santos"
                                                       r.btnSave.PerformClick()
                                                       r.Close()
                                                   End Sub))
         Assert.Equal("ICS Details " & Chair & " Swivel, SN-1", title)
+        Assert.Equal({Chair}, offered)
         Assert.Equal({"ICS details successfully updated"}, shown)
         Assert.Equal("Maria Santos", Db.Scalar("Select issued_by from tbl_transfer where property_no = @p0", Chair))
     End Sub
