@@ -369,6 +369,12 @@ Public Class frmRIS
         Me.Close()
     End Sub
 
+    Private Sub frmRIS_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' The PO captured at a drop-down belongs to this slip: the next slip opened is not
+        ' compared with it.
+        selectedPO = ""
+    End Sub
+
     Private Sub ComboboxDesc_SelectionChangeCommitted(sender As Object, e As EventArgs)
 
     End Sub
@@ -578,7 +584,8 @@ Public Class frmRIS
                 .cells(row3, 1) = dgRecord.Rows(i).Cells(0).Value
                 For j As Integer = 1 To dgRecord.Columns.Count - 1
                     If j = 4 Then
-                        If dgRecord.Rows(i).Cells(j).Value = True Then
+                        ' QTY holds an Integer after a refused entry; VB compares a number with True as -1.
+                        If CBool(dgRecord.Rows(i).Cells(j).Value) Then
                             .cells(row3, j + 2) = "x"
                             .cells(row3, j + 4) = dgRecord.Rows(i).Cells(j).Value
                         Else
@@ -763,8 +770,8 @@ Public Class frmRIS
 
     Private Sub txtPO_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtPO.SelectedIndexChanged
         If Me.Text = "Edit Supply and Property Issuance" Then
-            ' selectedPO is captured when the list drops down. Before the first drop-down it is
-            ' Nothing, which VB compares equal to "", so no prompt is shown.
+            ' selectedPO is captured when the list drops down. Before the first drop-down on the
+            ' open slip it is Nothing or "", so no prompt is shown.
             If txtPO.Text = selectedPO Or selectedPO = "" Then
 
             Else

@@ -330,6 +330,45 @@ Public Class DeliveryTests
         Assert.Equal({"PO-1|10|10", "2026-01-0001|2|8", "PO-2|5|13", "8"}, changed)
         Assert.Equal({"PO-1|10|10", "2026-01-0000|1|9", "2026-01-0001|2|7", "PO-2|5|12"}, Rows("Select ifnull(ris, po_num), qty, bal_qty from tbl_stockcard order by date"))
         Assert.Equal("PO-2", Db.Scalar("Select po from tbl_ris where ris_no = '2026-01-0000'"))
+        ' A slip opened after a PO drop-down, or a PO change answered No, on another slip shows its
+        ' own PO unasked, and its Save keeps it. A QTY corrected after a refused one exports as issued.
+        UI.Run(Sub() c.btnRefresh.PerformClick())
+        Dim pos As New List(Of String)
+        msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
+                         CType(Sub(f As Form)
+                                   Dim r = CType(f, frmRIS)
+                                   pos.Add(r.txtPO.Text)
+                                   r.btnEdit.PerformClick()
+                                   GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.txtPO, {EventArgs.Empty})
+                                   r.txtPO.SelectedItem = "PO-1"
+                                   pos.Add(r.txtPO.Text)
+                                   r.btnSave.PerformClick()
+                                   r.Close()
+                               End Sub, Action(Of Form)), "No")
+        msgs.AddRange(UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 2),
+                                CType(Sub(f As Form)
+                                          Dim r = CType(f, frmRIS)
+                                          pos.Add(r.txtPO.Text)
+                                          r.btnEdit.PerformClick()
+                                          PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
+                                          For Each qty In {"500", "3"}
+                                              r.dgRecord.CurrentCell = r.dgRecord(4, 0)
+                                              r.dgRecord.BeginEdit(True)
+                                              r.dgRecord.EditingControl.Text = qty
+                                              r.dgRecord.EndEdit()
+                                          Next
+                                          PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
+                                          Dim out = Console.Out, printed As New IO.StringWriter
+                                          Console.SetOut(printed)
+                                          r.btnExport.PerformClick()
+                                          Console.SetOut(out)
+                                          exported = PropertyData.Cells(New ClosedXML.Excel.XLWorkbook(printed.ToString.Trim).Worksheet(1), "E15", "F15", "G15", "H15")
+                                          r.Close()
+                                      End Sub, Action(Of Form))))
+        Assert.Equal({"PO-2", "PO-2", "PO-1"}, pos)
+        Assert.Equal({"Are you sure you want to change the PO number under this RIS number? Supplies and properties under this RIS number will be removed and replaced. Do you want to continue?", "Items successfully updated and saved.", "Value not valid. Entered value will result negative value in available quantity."}, msgs)
+        Assert.Equal({"2026-01-0000|PO-2", "2026-01-0001|PO-1"}, Rows("Select ris_no, po from tbl_ris order by id"))
+        Assert.Equal({"6", "x", "", "3"}, exported)
     End Sub
 
     <Fact>
