@@ -896,24 +896,9 @@ Public Class frmRIS
 
     ''' <summary>Adds the row-level Edit (column 6) and Delete (column 7) buttons of the edit mode.</summary>
     Private Sub AddRowButtons()
-        Dim edit As New DataGridViewButtonColumn
-        With edit
-            .UseColumnTextForButtonValue = True
-            .HeaderText = "Edit Values"
-            .Text = "Edit"
-            .Width = 100
-            .Name = "clmEdit"
-        End With
-        dgRecord.Columns.Add(edit)
-        Dim delete As New DataGridViewButtonColumn
-        With delete
-            .UseColumnTextForButtonValue = True
-            .HeaderText = "Delete Values"
-            .Text = "Delete"
-            .Width = 100
-            .Name = "clmDelete"
-        End With
-        dgRecord.Columns.Add(delete)
+        For Each caption In {"Edit", "Delete"}
+            dgRecord.Columns.Add(New DataGridViewButtonColumn With {.UseColumnTextForButtonValue = True, .HeaderText = caption & " Values", .Text = caption, .Width = 100, .Name = "clm" & caption})
+        Next
     End Sub
 
     ''' <summary>Takes the edit mode's row buttons and new row away, as a Cancel of the edit does.</summary>
