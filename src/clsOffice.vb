@@ -1,3 +1,4 @@
+Imports MySql.Data.MySqlClient
 Public Class clsOffice
 
     Function DisplayOffice() As DataTable
@@ -12,7 +13,7 @@ Public Class clsOffice
             Exit Sub
         Else
             Dim strSQL As String
-            strSQL = "Insert into tbl_office (division, office, is_deleted) Values (""" & StrDiv & """, """ & StrOffice & """, 0)"
+            strSQL = "Insert into tbl_office (division, office, is_deleted) Values (""" & MySqlHelper.EscapeString(StrDiv) & """, """ & MySqlHelper.EscapeString(StrOffice) & """, 0)"
             EditDatabase(strSQL)
             MsgBox("Office information successfully saved", MsgBoxStyle.Information, "Info Saved")
         End If
@@ -21,7 +22,7 @@ Public Class clsOffice
     Sub UpdateOffice(StrDiv As String, StrOffice As String, StrNo As String) 'update office
         Try
             Dim strSQL As String
-            strSQL = "Update tbl_office set division = """ & StrDiv & """, office = """ & StrOffice & """ where no = '" & StrNo & "'"
+            strSQL = "Update tbl_office set division = """ & MySqlHelper.EscapeString(StrDiv) & """, office = """ & MySqlHelper.EscapeString(StrOffice) & """ where no = '" & MySqlHelper.EscapeString(StrNo) & "'"
             EditDatabase(strSQL)
             MsgBox("Record updated successfully.", MsgBoxStyle.Information, "Info. Edited")
         Catch
