@@ -48,7 +48,7 @@ Public Class clsReports
                             .cells(x, j + 2) = "x"
                         End If
                     Else
-                        .cells(x, j + 1) = frmRIS.dgRecord.Rows(i - 1).Cells(j).Value.ToString
+                        .cells(x, If(j > 4, j + 2, j + 1)) = frmRIS.dgRecord.Rows(i - 1).Cells(j).Value.ToString
                     End If
                 Next
             Next
@@ -107,6 +107,9 @@ Public Class clsReports
                 xlApp.Visible = True
             Catch ex As Exception
                 MsgBox("An error occurred: " & ex.Message, MsgBoxStyle.Information, "Export to Excel Failed.")
+                If (xlApp IsNot Nothing) Then
+                    xlApp.Quit()
+                End If
             Finally
                 ' The sheet, then the workbook, then the application are released; the workbook
                 ' stays open for review.
@@ -142,6 +145,9 @@ Public Class clsReports
                 xlApp.Visible = True
             Catch ex As Exception
                 MsgBox("An error occurred: " & ex.Message, MsgBoxStyle.Information, "Export to Excel Failed.")
+                If (xlApp IsNot Nothing) Then
+                    xlApp.Quit()
+                End If
             Finally
                 If (xlApp IsNot Nothing) Then
                     ReleaseObject(xlWorkSheet)
