@@ -14,6 +14,9 @@ Public Class frmAccountability
     Dim pagingAdapter As MySqlDataAdapter
     Dim pagingDS As DataSet
     Dim scrollVal As Integer
+    Dim listAdapter As MySqlDataAdapter
+    Dim listDS As DataSet
+    Dim listScrollVal As Integer
     Dim Stock As New clsStock
     Dim Issuance As New clsIssuance
 
@@ -29,16 +32,16 @@ Public Class frmAccountability
                                                    and TT.date = GroupedTT.MaxDate"
         Dim SQLConnection As New MySqlConnection(StrConnection)
 
-        pagingAdapter = New MySqlDataAdapter(SQL, SQLConnection)
-        pagingDS = New DataSet()
+        listAdapter = New MySqlDataAdapter(SQL, SQLConnection)
+        listDS = New DataSet()
         SQLConnection.Open()
-        ' Fill keeps at most 20 rows, starting at record scrollVal. For example, scrollVal 40
+        ' Fill keeps at most 20 rows, starting at record listScrollVal. For example, 40
         ' shows records 41 to 60. The query still runs in full, and the earlier rows are read and
         ' skipped.
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "EMP_list")
+        listAdapter.Fill(listDS, listScrollVal, 20, "EMP_list")
         SQLConnection.Close()
 
-        DGList.DataSource = pagingDS
+        DGList.DataSource = listDS
         DGList.DataMember = "EMP_list"
 
         btnPrev2.Enabled = False
@@ -82,11 +85,11 @@ Public Class frmAccountability
 
         Dim SQLConnectionTMvar As New MySqlConnection(StrConnection)
 
-        ' This replaces the shared adapter and dataset, so Next and Prev then page whichever query
-        ' ran last.
+        ' The items have their own adapter and dataset, so the officer list keeps its page.
         Me.pagingAdapter = New MySqlDataAdapter(treemodel, SQLConnectionTMvar)
         ' The name goes in as a parameter, so quotes in a name cannot break the SQL.
         Me.pagingAdapter.SelectCommand.Parameters.AddWithValue("@officer", Name)
+        scrollVal = 0
         Me.pagingDS = New DataSet()
         SQLConnectionTMvar.Open()
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "item_list")
@@ -120,6 +123,7 @@ Public Class frmAccountability
         Dim crCell As Integer = 8 'where the records start
 
         app = CreateObject("Excel.Application") 'CREATE EXCEL APPLICATION
+        Try
         wBook = app.workbooks.open(reportPath & "\Summary of Accountability.xltx") 'OPEN EXCEL TEMPLATE
         wSheet = wBook.worksheets(1) 'SELECT SHEET
         With wSheet
@@ -129,7 +133,7 @@ Public Class frmAccountability
             For i = 0 To DGSummary.RowCount - 1
                 crCell = crCell + 1
                 .cells(crCell, 1) = DGSummary.Rows(i).Cells(0).Value
-                For c = 1 To DGSummary.Columns.Count - 1
+                For c = 1 To DGSummary.Columns.Count
                     ' From c = 10 on, one sheet column is skipped. For example, grid column 9 is
                     ' written to sheet column 11 (K), so column J is left as the template has it.
                     If c >= 10 Then
@@ -140,6 +144,10 @@ Public Class frmAccountability
                 Next
             Next
         End With
+        Catch
+            app.Quit()
+            Throw
+        End Try
         ' Excel is shown only after every cell is filled, and the workbook is left open and
         ' unsaved for the user.
         app.visible = True
@@ -154,15 +162,16 @@ Public Class frmAccountability
 
         Dim SQLConnection As New MySqlConnection(StrConnection)
 
-        pagingAdapter = New MySqlDataAdapter(SQL, SQLConnection)
+        listAdapter = New MySqlDataAdapter(SQL, SQLConnection)
         ' Wrapping the term in % matches it anywhere in the name. An empty box matches every name.
-        pagingAdapter.SelectCommand.Parameters.AddWithValue("@search", "%" & txtSearch.Text.Trim() & "%")
-        pagingDS = New DataSet()
+        listAdapter.SelectCommand.Parameters.AddWithValue("@search", "%" & txtSearch.Text.Trim() & "%")
+        listDS = New DataSet()
         SQLConnection.Open()
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "EMP_list")
+        listScrollVal = 0
+        listAdapter.Fill(listDS, listScrollVal, 20, "EMP_list")
         SQLConnection.Close()
 
-        DGList.DataSource = pagingDS
+        DGList.DataSource = listDS
         DGList.DataMember = "EMP_list"
 
         btnPrev2.Enabled = False
@@ -200,6 +209,7 @@ Public Class frmAccountability
 
         Me.pagingAdapter = New MySqlDataAdapter(treemodel, SQLConnectionTMvar)
         Me.pagingAdapter.SelectCommand.Parameters.AddWithValue("@officer", Name)
+        scrollVal = 0
         Me.pagingDS = New DataSet()
         SQLConnectionTMvar.Open()
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "item_list")
@@ -219,9 +229,9 @@ Public Class frmAccountability
     Private Sub btnPrev2_Click(sender As Object, e As EventArgs) Handles btnPrev2.Click
         btnNext2.Enabled = True
         ' The offset is clamped so that Prev on the first page reloads page one.
-        scrollVal = scrollVal - 20
-        If scrollVal < 0 Then
-            scrollVal = 0
+        listScrollVal = listScrollVal - 20
+        If listScrollVal < 0 Then
+            listScrollVal = 0
         End If
         ' RowCount here is still the page shown before the refill.
         If DGList.RowCount < 1 Then
@@ -229,10 +239,10 @@ Public Class frmAccountability
         Else
             ' Fill adds to an existing table, so the old page is cleared first so the new one
             ' replaces it.
-            Me.pagingDS.Clear()
+            listDS.Clear()
             ' The stored adapter keeps its parameters, so a search filter stays in force while
             ' paging.
-            pagingAdapter.Fill(pagingDS, scrollVal, 20, "EMP_list")
+            listAdapter.Fill(listDS, listScrollVal, 20, "EMP_list")
 
             If DGList.Rows.Count = 0 Then
                 btnPrev2.Enabled = False
@@ -244,12 +254,12 @@ Public Class frmAccountability
         btnPrev2.Enabled = True
         ' There is no upper bound here. Past the end, Fill returns zero rows, and the checks below
         ' turn Next off.
-        scrollVal = scrollVal + 20
+        listScrollVal = listScrollVal + 20
         If DGList.RowCount < 1 Then
             btnNext2.Enabled = False
         Else
-            Me.pagingDS.Clear()
-            pagingAdapter.Fill(pagingDS, scrollVal, 20, "EMP_list")
+            listDS.Clear()
+            listAdapter.Fill(listDS, listScrollVal, 20, "EMP_list")
             If DGList.Rows.Count = 0 Then
                 btnNext2.Enabled = False
             End If
