@@ -74,6 +74,7 @@ Public Class frmEmpList
                 If (MsgBox("Are you sure you want to deleted selected row?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Delete Employee Details")) = vbYes Then
                     ' The record is deleted by the ID in column 0.
                     Employee.DeleteEmployee(DGEmp.SelectedRows.Item(0).Cells(0).Value.ToString)
+                    DGEmp.DataSource = Employee.EmployeeList("")
                     MsgBox("Employee details deleted successfully", MsgBoxStyle.Information, "Employee Details Deleted")
                 Else
                     MsgBox("Operation canceled. No data were deleted", MsgBoxStyle.Information, "Delete Employee Details")
@@ -84,6 +85,7 @@ Public Class frmEmpList
         Else
             If (MsgBox("Are you sure you want to deleted selected row?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Delete Employee Details")) = vbYes Then
                 Employee.DeleteEmployee(DGEmp.SelectedRows.Item(0).Cells(0).Value.ToString)
+                DGEmp.DataSource = Employee.EmployeeList("")
                 MsgBox("Employee details deleted successfully", MsgBoxStyle.Information, "Employee Details Deleted")
             Else
                 MsgBox("Operation canceled. No data were deleted", MsgBoxStyle.Information, "Delete Employee Details")
