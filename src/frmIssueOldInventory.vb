@@ -62,6 +62,7 @@ Public Class frmIssueOldInventory
                 ClsProperty.UpdateIssuedEMP(txtPropertyNo.Text.Trim, CStr(selectedEmployeeId), strIssuedby, CBOffice.Text.Trim, txtFund.Text.Trim)
                 MsgBox("Property Details successfully updated.")
             Catch ex As Exception
+                MessageBox.Show("Property Details could not be updated: " & ex.Message)
 
             End Try
         Else
