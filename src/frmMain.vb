@@ -71,8 +71,8 @@ Public Class frmMain
         ' Static keeps the counter between ticks. It starts at 1, so the first network check
         ' happens on the 499th tick and every 500th tick after that.
         Static i As Integer = 1
-        ' hh is the 12-hour clock with no AM/PM marker, e.g. 14:05:09 shows as 02:05:09.
-        lblCurrentDate.Text = Format(Now, "MM/dd/yyyy hh:mm:ss")
+        ' hh is the 12-hour clock and tt adds the AM/PM marker, e.g. 14:05:09 shows as 02:05:09 PM.
+        lblCurrentDate.Text = Format(Now, "MM/dd/yyyy hh:mm:ss tt")
 
         i += 1
         If i = 500 Then

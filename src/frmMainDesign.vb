@@ -11,8 +11,8 @@ Public Class frmMainDesign
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' "hh" is a 12-hour clock with no AM/PM, so 14:05 shows as 02:05:00.
-        lblCurrentDate.Text = Format(Now, "MM/dd/yyyy hh:mm:ss")
+        ' "hh" is a 12-hour clock and "tt" adds AM/PM, so 14:05 shows as 02:05:00 PM.
+        lblCurrentDate.Text = Format(Now, "MM/dd/yyyy hh:mm:ss tt")
     End Sub
 
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
@@ -50,7 +50,7 @@ Public Class frmMainDesign
                 frmLogin.ShowDialog()
                 frmLogin.txtPass.Text = ""
                 frmLogin.txtUsername.Text = ""
-                btnLogin.Text = "Log-in"
+                btnLogin.Text = "Login"
             Else
                 Return
             End If
