@@ -294,10 +294,10 @@ Public Class frmNewProperty
 
     ''' <summary>
     ''' Total is quantity times unit price, e.g. 3 × 2500 = 7500. The Double product is rounded to
-    ''' Integer, so 1.5 × 5 shows 8.
+    ''' a whole number, so 1.5 × 5 shows 8.
     ''' </summary>
     Private Sub txtAmount_TextChanged(sender As Object, e As EventArgs) Handles txtAmount.TextChanged
-        Dim sum As Integer = Val(txtQuantity.Text) * Val(txtAmount.Text)
+        Dim sum As Double = Math.Round(Val(txtQuantity.Text) * Val(txtAmount.Text))
         txtTotal.Text = ""
         txtTotal.Text = sum.ToString
 
@@ -307,7 +307,7 @@ Public Class frmNewProperty
     ''' Same formula as txtAmount_TextChanged, so editing either field refreshes the total.
     ''' </summary>
     Private Sub txtQuantity_TextChanged(sender As Object, e As EventArgs) Handles txtQuantity.TextChanged
-        Dim sum As Integer = Val(txtQuantity.Text) * Val(txtAmount.Text)
+        Dim sum As Double = Math.Round(Val(txtQuantity.Text) * Val(txtAmount.Text))
         txtTotal.Text = ""
         txtTotal.Text = sum.ToString
     End Sub
