@@ -124,7 +124,7 @@ Public Class frmNewStocks
                     ' conversion throws.
                     Dim first_part As String = prop_no.Substring(0, 10)
                     Dim array() As String = prop_no.Split(" ")
-                    Static addText As String = array(0)
+                    Dim addText As String = array(0)
 
                     For j = 0 To Val(Qty) - 1
                         Dim strString As String
@@ -207,7 +207,6 @@ Public Class frmNewStocks
                         form1.dgDelivery.Rows.Add("Edit", "Delete", stock_no, prop_no, item, desc, add_desc, pro_type, unit, _
                                                                    reorder_qty, "1", uprice, total_price, _
                                                                    remarks)
-                        Exit For
                     Next
                 Else
                     form1.dgDelivery.Rows.Add("Edit", "Delete", stock_no, prop_no, item, desc, add_desc, pro_type, unit, _
@@ -385,7 +384,7 @@ Public Class frmNewStocks
                     ' price in the total column.
                     Dim first_part As String = prop_no.Substring(0, 10)
                     Dim array() As String = prop_no.Split(" ")
-                    Static addText As String = array(0)
+                    Dim addText As String = array(0)
 
                     For j = 0 To Val(Qty) - 1
                         Dim strString As String
@@ -448,7 +447,7 @@ Public Class frmNewStocks
             ElseIf prop_no = "" And stock_no <> "" Then
                 If OnlineServerConn() = False Then
                     Stock.SaveStockCard(stock_no, Qty, uprice, remarks, frmMain.lblUsername.Text, total_price, date1, po_num, prop_no, False)
-                    Stock.SaveTempItems(stock_no, Qty, "Add")
+                    Stock.SaveTempItems(stock_no, temp_qty, "Add")
                     MsgBox("Changes not saved online. Please check your internet connection and try uploading changes in the settings menu.", MsgBoxStyle.Information, "Item Saved Locally")
                 Else
                     Stock.SaveStockCard(stock_no, Qty, uprice, remarks, frmMain.lblUsername.Text, total_price, date1, po_num, prop_no, False)
@@ -696,7 +695,6 @@ Public Class frmNewStocks
     Private Sub cbPropertyType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPropertyType.SelectedIndexChanged
         Static sno As String
         Static pro_type As String
-        Static add_desc As String
         ' In edit mode the item identity is locked, so nothing is looked up or regenerated.
         If Me.Text = "Edit Item Details" Then
             Exit Sub
@@ -725,7 +723,6 @@ Public Class frmNewStocks
                             sno = dtRow(5).ToString
                             pro_type = dtRow(7).ToString
                             cbPropertyType.Text = pro_type
-                            txtAddDesc.Text = add_desc
                             txtStockNo.Text = sno
                             cbUnit.Text = dtRow(1).ToString
                             txtReOrderQTY.Text = dtRow(6).ToString
@@ -851,7 +848,7 @@ Public Class frmNewStocks
     End Sub
 
     Private Sub txtTotalPrice_TextChanged(sender As Object, e As EventArgs) Handles txtTotalPrice.TextChanged
-        If txtQty.Text = "" Then
+        If txtQty.Text = "" OrElse Val(txtQty.Text) * Val(txtUnitPrice.Text) = Val(txtTotalPrice.Text) Then
             Exit Sub
         Else
             ' Unit price is derived from the total: qty 4 and total 100 give 25. This handler and
@@ -865,10 +862,10 @@ Public Class frmNewStocks
 
     Private Sub txtUnitPrice_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtUnitPrice.KeyPress
         Dim UnitPriceAllowed As String = "'~`{}^¨|°¬+-[]^¨"
-        If InStr(UnitPriceAllowed, e.KeyChar) > 0 AndAlso e.KeyChar = " " Then
+        If InStr(UnitPriceAllowed, e.KeyChar) > 0 OrElse e.KeyChar = " " Then
             e.Handled = True
         End If
-        If e.KeyChar = " " AndAlso e.KeyChar = ChrW(13) Then 'Enter
+        If e.KeyChar = " " OrElse e.KeyChar = ChrW(13) Then 'Enter
             e.Handled = True
         ElseIf Char.IsLetter(e.KeyChar) Then
             e.Handled = True
@@ -876,10 +873,10 @@ Public Class frmNewStocks
     End Sub
     Private Sub txtQty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQty.KeyPress
         Dim QtyAllowed As String = "'~`{}^¨|°¬+-[]^¨"
-        If InStr(QtyAllowed, e.KeyChar) > 0 AndAlso e.KeyChar = " " Then
+        If InStr(QtyAllowed, e.KeyChar) > 0 OrElse e.KeyChar = " " Then
             e.Handled = True
         End If
-        If e.KeyChar = " " AndAlso e.KeyChar = ChrW(13) Then 'Enter
+        If e.KeyChar = " " OrElse e.KeyChar = ChrW(13) Then 'Enter
             e.Handled = True
         ElseIf Char.IsLetter(e.KeyChar) Then
             e.Handled = True
