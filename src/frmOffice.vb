@@ -28,6 +28,11 @@ Public Class frmOffice
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
 
+        If DGOffice.SelectedRows.Count = 0 Then
+            MsgBox("Please select a record first", vbInformation, "No Record Selected")
+            Exit Sub
+        End If
+
         ' Only these two role labels, colons included, need authorization; any other role edits
         ' directly.
         If frmMain.TSRole.Text = "Supply Officer:" Or frmMain.TSRole.Text = "Client:" Then
@@ -77,6 +82,11 @@ Public Class frmOffice
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+
+        If DGOffice.SelectedRows.Count = 0 Then
+            MsgBox("Please select a record first", vbInformation, "No Record Selected")
+            Exit Sub
+        End If
 
 
         ' Same role gate as editing.
