@@ -45,7 +45,17 @@ Public Class frmPAR
             If ResNam(0) = "" Then
             Else
                 For Each Str As String In ResNam
-                    Firstname = Firstname & Str(0)
+                    If Str <> "" Then Firstname = Firstname & Str(0)
+                Next
+            End If
+            If Me.Text = "Inventory Custodian Slip" Then
+                For Each dgRow As DataGridViewRow In dgProperty.Rows
+                    If dgRow.Cells(4).Value = "" Then
+                        Exit For
+                    ElseIf dgRow.Cells("clmEstimate").Value = "" Then
+                        Call MsgBox("Please fill-up the form properly", vbExclamation, "Unable To save")
+                        Exit Sub
+                    End If
                 Next
             End If
             ' The number is generated once, before the loop, so every line of this receipt is
@@ -67,8 +77,7 @@ Public Class frmPAR
                     Dim UsersNP As String = frmMain.lblUsername.Text
 
 
-                    ' The row is skipped with a message, while the remaining rows still save and
-                    ' the success message still shows.
+                    ' Rows missing an estimate are caught before any row is saved.
                     If Estimate = "" And Me.Text = "Inventory Custodian Slip" Then
                         Call MsgBox(" ThenPlease fill-up the form properly", vbExclamation, "Unable To save")
                     Else
@@ -207,10 +216,10 @@ Public Class frmPAR
                 dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmUnit").Value = row(2)
                 dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmPPE").Value = row(0)
                 dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmDesc").Value = row(1)
-                dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmUnitPrice").Value = row(6)
-                ' Val makes this Double division: 1000 over 4 gives 250, and a zero divisor gives
-                ' Infinity or NaN instead of raising an error.
-                dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmTotal").Value = Val(row(6)) / Val(row(5))
+                ' The amount is the total cost, as in the lookup by description, so the unit price is
+                ' amount over quantity: 1000 over 4 gives 250.
+                dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmUnitPrice").Value = Val(row(6)) / Val(row(5))
+                dgProperty.Rows(dgProperty.RowCount - 1).Cells("clmTotal").Value = row(6)
             Next
         End If
     End Sub
@@ -275,8 +284,8 @@ Public Class frmPAR
                 dgProperty.CurrentRow.Cells("clmUnit").Value = row(2)
                 dgProperty.CurrentRow.Cells("clmPPE").Value = row(0)
                 dgProperty.CurrentRow.Cells("clmDesc").Value = row(1)
-                dgProperty.CurrentRow.Cells("clmUnitPrice").Value = row(6)
-                dgProperty.CurrentRow.Cells("clmTotal").Value = Val(row(6)) / Val(row(5))
+                dgProperty.CurrentRow.Cells("clmUnitPrice").Value = Val(row(6)) / Val(row(5))
+                dgProperty.CurrentRow.Cells("clmTotal").Value = row(6)
                 txtFund.Text = row(3)
 
             Next
@@ -285,6 +294,7 @@ Public Class frmPAR
             ' column 4, quantity from 6 and price from 7, not the positions used for the
             ' property-number lookup.
             Dim ListItemsSearch As DataTable = PropertyDetails.DisplayItemProperty("", Desc, PPE)
+            Dim ListedCount As Integer = 0
             For Each row As DataRow In ListItemsSearch.Rows
 
                 If txtFund.Text = "" And dgProperty.RowCount < 2 Then
@@ -295,21 +305,20 @@ Public Class frmPAR
 
                         Exit Sub
                     End If
-                    ' The loop stops one short of the end so the trailing new row is not compared.
+                    ' The loop stops one short of the end so the trailing new row is not compared. A
+                    ' unit already on another row is passed over, so a free unit is taken.
+                    Dim Listed As Boolean = False
                     For i As Integer = 0 To dgProperty.RowCount - 2
                         If e.RowIndex = i Then
                             Continue For
                         End If
 
-                        If dgProperty.Rows(i).Cells("clmPropertyNo").Value = ProNum Then
-                            Call MsgBox("Item already selected. Please select other item.", vbInformation, "Cannot Select Item")
-                            ' The grid does not allow the row being edited to be removed from
-                            ' inside its own CellEndEdit, so the removal is queued to run after
-                            ' this handler returns.
-                            Me.BeginInvoke(New System.Action(Sub() dgProperty.Rows.Remove(dgProperty.CurrentRow)))
-                            Exit Sub
-                        End If
+                        If dgProperty.Rows(i).Cells("clmPropertyNo").Value = row(0).ToString Then Listed = True
                     Next
+                    If Listed Then
+                        ListedCount += 1
+                        Continue For
+                    End If
 
                     dgProperty.CurrentRow.Cells("clmQTY").Value = row(6)
                     dgProperty.CurrentRow.Cells("clmUnit").Value = row(3)
@@ -325,10 +334,16 @@ Public Class frmPAR
                 End If
 
             Next
+            If ListedCount > 0 And ListedCount = ListItemsSearch.Rows.Count Then
+                Call MsgBox("Item already selected. Please select other item.", vbInformation, "Cannot Select Item")
+                ' The grid does not allow the row being edited to be removed from inside its own
+                ' CellEndEdit, so the removal is queued to run after this handler returns.
+                Me.BeginInvoke(New System.Action(Sub() dgProperty.Rows.Remove(dgProperty.CurrentRow)))
+            End If
         End If
     End Sub
 
-    Private Sub cbRecName_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbRecName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbRecName.SelectedIndexChanged
         Dim EmpSearch As DataTable = Employee.EmployeeSearch(cbRecName.Text)
         ' Counter is Static, so if the search returns no rows, the designation from the previous
         ' lookup is shown again.
@@ -338,6 +353,7 @@ Public Class frmPAR
             Exit For
         Next
         cbRecDes.Text = Counter
+        If Me.Text = "ICS Details" Or Me.Text = "PAR Details" Then Exit Sub
         Dim ResNam() As String = cbRecName.Text.Split()
         Dim DateIss As String = dtDes.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Static Firstname As String = ""
@@ -345,14 +361,14 @@ Public Class frmPAR
         If ResNam(0) = "" Then
         Else
             For Each Str As String In ResNam
-                Firstname = Firstname & Str(0)
+                If Str <> "" Then Firstname = Firstname & Str(0)
             Next
         End If
         Dim PARnos As String = Issuance.StrPARNo(DateIss, Firstname)
         txtCode.Text = PARnos
     End Sub
 
-    Private Sub cbIssName_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbIssName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbIssName.SelectedIndexChanged
         Dim EmpSearch As DataTable = Employee.EmployeeSearch(cbIssName.Text)
         Static Counter As String
         For Each Emp As DataRow In EmpSearch.Rows
@@ -388,7 +404,7 @@ Public Class frmPAR
         If ResNam(0) = "" Then
         Else
             For Each Str As String In ResNam
-                Firstname = Firstname & Str(0)
+                If Str <> "" Then Firstname = Firstname & Str(0)
             Next
         End If
         Dim PARnos As String = Issuance.StrPARNo(DateIss, Firstname)
