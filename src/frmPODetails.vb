@@ -66,14 +66,14 @@ Public Class frmPODetails
     ''' the details panel.
     ''' </summary>
     Private Sub DGList_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DGList.CellMouseClick
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 0 Then
             'Edit
-            Dim PO As String = DGList.CurrentRow.Cells(2).Value.ToString
-            ' The edit form is opened for the PO currently shown in txtPO, which only a View click
-            ' fills. The row's PO read above is not used here.
-            frmNewDelivery.Text = "Edit PO No. " & txtPO.Text
-            frmNewDelivery.txtPO.Text = txtPO.Text
-            OpenWindowsForm("frmNewDelivery", "Edit PO No. " & txtPO.Text)
+            Dim PO As String = DGList.Rows(e.RowIndex).Cells(2).Value.ToString
+            ' The edit form is opened for the clicked row's PO read above.
+            frmNewDelivery.Text = "Edit PO No. " & PO
+            frmNewDelivery.txtPO.Text = PO
+            OpenWindowsForm("frmNewDelivery", "Edit PO No. " & PO)
         ElseIf e.ColumnIndex = 1 Then
             'Delete
             Dim PO As String = DGList.CurrentRow.Cells(2).Value.ToString
@@ -114,7 +114,7 @@ Public Class frmPODetails
                                 ' po_num), with '' in the missing number, so the loop reads
                                 ' Row(0), Row(1) and Row(2) by position. UNION drops exact
                                 ' duplicate rows.
-                                Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' union
+                                Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 union
                                                                 Select stock_no, property_no, qty, po_num from tbl_property where po_num= '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 and stock_no = ''")
                                 For Each Row As DataRow In DTDelStock.Rows
                                     Dim StockNo As String = Row(0).ToString
@@ -130,8 +130,8 @@ Public Class frmPODetails
                                 ' removed once the click is handled: Mono's grid reads the
                                 ' clicked row again after this handler returns.
                                 BeginInvoke(New MethodInvoker(Sub() DGList.Rows.Remove(DGList.Rows(e.RowIndex))))
-                            Catch
-
+                            Catch ex As Exception
+                                MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
                             End Try
                         Else
                             MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -154,8 +154,8 @@ Public Class frmPODetails
                                 Stock.DeleteStockRecord(StockNo, issueDate, Qty, PO, PropertyNo)
                             Next
                             MsgBox("PO number " & PO & " has been removed.", MsgBoxStyle.Information, "Success")
-                        Catch
-
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
                         End Try
                         ' After a direct delete, the list is rebound to the full unpaged table and
                         ' the details panel is reset. Prev/Next still page the old adapter. The
@@ -268,8 +268,9 @@ Public Class frmPODetails
                 pagingAdapter = New MySqlDataAdapter(str, con4)
                 pagingDS = New DataSet
 
+                scrollVal = 0
                 con4.Open()
-                ' The page starts at the current scrollVal, which a new search does not reset.
+                ' A new search starts from the first page.
                 pagingAdapter.Fill(pagingDS, scrollVal, 20, "PO_List")
                 con4.Close()
                 DGList.DataSource = pagingDS
@@ -300,7 +301,7 @@ Public Class frmPODetails
         ElseIf CBList.Text = "Received By" Then
             Dim DT2 As DataTable
             DT2 = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' 
-                                                from tbl_po_details where edited_by like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' and is_deleted = 0")
+                                                from tbl_po_details where req_officer like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' and is_deleted = 0")
             If DT2.Rows.Count < 1 Then
                 MsgBox("No record found related on the entered keyword. Please try again.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Search Result")
             Else
@@ -330,6 +331,7 @@ Public Class frmPODetails
         ' BETWEEN includes both ends.
         Dim sfrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         Dim sTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        scrollVal = 0
 
         If CBList.Text = "P.O. Number" Then
             Dim dtList As DataTable
@@ -394,11 +396,11 @@ Public Class frmPODetails
         ElseIf CBList.Text = "Received By" Then
             Dim DT2 As DataTable
             DT2 = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' 
-                                                from tbl_po_details where edited_by like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
+                                                from tbl_po_details where req_officer like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
                                                 and del_date BETWEEN '" & sfrom & "' AND '" & sTo & "' and is_deleted = 0")
 
             Dim str As String = "Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' 
-                                                from tbl_po_details where edited_by like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
+                                                from tbl_po_details where req_officer like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
                                                 and del_date BETWEEN '" & sfrom & "' AND '" & sTo & "' and is_deleted = 0"
             If DT2.Rows.Count < 1 Then
                 MsgBox("No record found related on the entered keyword. Please try again.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Search Result")
@@ -488,7 +490,7 @@ Public Class frmPODetails
         ElseIf CBList.Text = "Received By" Then
             Dim DT2 As DataTable
             DT2 = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' 
-                                                from tbl_po_details where edited_by like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
+                                                from tbl_po_details where req_officer like '%" & MySqlHelper.EscapeString(txtSearch.Text) & "%' 
                                                 and del_date BETWEEN '" & sfrom & "' AND '" & sTo & "' and is_deleted = 0")
             If DT2.Rows.Count < 1 Then
                 MsgBox("No record found related on the entered keyword. Please try again.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Search Result")
@@ -528,7 +530,7 @@ Public Class frmPODetails
     End Sub
 
     ''' <summary>
-    ''' Reloads the first unfiltered page at the current scrollVal and empties the details panel.
+    ''' Reloads the first unfiltered page from offset 0 and empties the details panel.
     ''' </summary>
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
         DGList.DataSource = Nothing
@@ -543,6 +545,7 @@ Public Class frmPODetails
         pagingAdapter = New MySqlDataAdapter(str, con4)
         pagingDS = New DataSet
 
+        scrollVal = 0
         con4.Open()
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "PO_List")
         con4.Close()
@@ -589,13 +592,13 @@ Public Class frmPODetails
     End Sub
 
     Private Sub btnListNext_Click(sender As Object, e As EventArgs) Handles btnListNext.Click
-        btnListPrev.Enabled = True
-        scrollVal += 20
         ' The check uses the page still on screen: a page shorter than 20 is the last one, so no
         ' fetch is made.
         If DGList.RowCount < 20 Then
             btnListNext.Enabled = False
         Else
+            btnListPrev.Enabled = True
+            scrollVal += 20
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "PO_List")
             ' The new page decides whether Next stays on. An empty page or a partly filled page
