@@ -49,7 +49,9 @@ Public Class frmPOList
                 Exit For
             Next
         Else
-            MsgBox("P.O. Number entered has no record in the system. Please select other P.O. Number to edit.")
+            If Not txtPO.Focused Then
+                MsgBox("P.O. Number entered has no record in the system. Please select other P.O. Number to edit.")
+            End If
             Me.Text = "New Stock Delivery"
             For Each dr As DataRow In dt.Rows
                 txtFund.Text = dr.Item(4)
