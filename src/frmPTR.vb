@@ -165,6 +165,7 @@ Public Class frmPTR
                                                 tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.ptr_no is not null"
 
                             Dim connection As New MySql.Data.MySqlClient.MySqlConnection(StrConnection)
+                            scrollVal = 0
                             pagingAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter(sql, connection)
                             pagingDS = New DataSet()
                             connection.Open()
@@ -238,21 +239,21 @@ Public Class frmPTR
             Dim dt1 As DataTable
             ' Unit value is amount / qty from tbl_property, so an amount of 30000 with qty 3 shows
             ' 10000. MySQL's CONCAT returns NULL if any of its parts is NULL, and a missing
-            ' tbl_property row makes every joined column NULL. Either case throws at the String
-            ' assignments below.
+            ' tbl_property row makes every joined column NULL. Either case is shown as an empty
+            ' cell below.
             dt1 = LocalConnect("Select tbl_property.date_acq, tbl_transfer.property_no, 
                                                         concat(tbl_property.ppe , ', ', tbl_property.desc, ', ', tbl_property.add_desc), tbl_transfer.qty, 
                                                         tbl_property.unit, tbl_property.amount/ tbl_property.qty, tbl_property.amount, tbl_transfer.con_ppe from 
                                                         tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no where 
                                                         ptr_no ='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(PTR_No) & "'")
             For Each row1 As DataRow In dt1.Rows
-                Dim dateAcq As String = row1(0)
+                Dim dateAcq As String = If(IsDBNull(row1(0)), "", CStr(row1(0)))
                 Dim PropertyNo As String = row1(1)
-                Dim descriptions As String = row1(2)
+                Dim descriptions As String = row1(2).ToString
                 Dim qty As String = row1(3)
-                Dim unit As String = row1(4)
-                Dim unitValue As String = row1(5)
-                Dim total As String = row1(6)
+                Dim unit As String = row1(4).ToString
+                Dim unitValue As String = row1(5).ToString
+                Dim total As String = row1(6).ToString
                 Dim condition As String = row1(7)
                 dgTransfer.Rows.Add(dateAcq, PropertyNo, descriptions, qty, unit, unitValue, total, condition)
             Next
@@ -270,6 +271,7 @@ Public Class frmPTR
         txtFund.Text = ""
         ' A blank search reloads the unfiltered list.
         If txtSearch.Text.Trim = "" Then
+            scrollVal = 0
             Dim sql1 As String
             sql1 = "Select distinct tbl_transfer.ptr_no as 'PTR No.', tbl_transfer.from_officer as 'Accountable Officer', 
                                                 tbl_transfer.date as 'Date', tbl_property.fund_cluster as 'Fund Cluster' from tbl_transfer left join tbl_property on 
@@ -308,6 +310,7 @@ Public Class frmPTR
             If dt.Rows.Count < 1 Then
                 MsgBox("No record found related on the entered keyword. Please try again.", vbInformation + vbOKOnly, "Search Result")
             Else
+                scrollVal = 0
 
                 Dim sql1 As String
                 sql1 = "Select distinct tbl_transfer.ptr_no as 'PTR No.', tbl_transfer.from_officer as 'Accountable Officer', 
@@ -347,8 +350,8 @@ Public Class frmPTR
     ''' change.
     ''' </summary>
     Private Sub DTTo_ValueChanged(sender As Object, e As EventArgs) Handles DTTo.ValueChanged
-        ' Both pickers carry a time of day as well as the date. If To was set at 09:15, rows from
-        ' 14:00 on that day fall outside the BETWEEN range.
+        ' Both pickers carry a time of day as well as the date. The To bound is taken as the end
+        ' of its day.
         If DTTo.Value < DTFrom.Value Then
             MsgBox("Invalid date value entered. Please check and enter valid dates on 'From' and 'To' date picker.", vbExclamation + vbOKOnly, "Invalid Dates")
         Else
@@ -366,7 +369,8 @@ Public Class frmPTR
             GroupBox1.Text = "PTR Details"
 
             Dim stringDTFrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-            Dim stringDTTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+            Dim stringDTTo As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+            scrollVal = 0
 
             Dim stringSearch As String = txtSearch.Text.Trim
             If stringSearch = "" Then
@@ -505,13 +509,13 @@ Public Class frmPTR
                                                         tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no where 
                                                         ptr_no ='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(PTR_num) & "'")
         For Each row1 As DataRow In dt3.Rows
-            Dim dateAcq As String = row1(0)
+            Dim dateAcq As String = If(IsDBNull(row1(0)), "", CStr(row1(0)))
             Dim PropertyNo As String = row1(1)
-            Dim descriptions As String = row1(2)
+            Dim descriptions As String = row1(2).ToString
             Dim qty As String = row1(3)
-            Dim unit As String = row1(4)
-            Dim unitValue As String = row1(5)
-            Dim total As String = row1(6)
+            Dim unit As String = row1(4).ToString
+            Dim unitValue As String = row1(5).ToString
+            Dim total As String = row1(6).ToString
 
             Dim condition As String = row1(7)
             Dim desc() = descriptions.Split(",")
@@ -575,6 +579,7 @@ Public Class frmPTR
             ' page in place.
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
+            Timer1.Start()
             If dgSummary.Rows.Count = 0 Then
                 btnListNext.Enabled = False
             End If
@@ -589,12 +594,13 @@ Public Class frmPTR
         scrollVal -= 20
         ' Clamped so the offset never goes below the first row.
         If scrollVal < 0 Then scrollVal = 0
-        If dgSummary.RowCount < 1 Then
+        If pagingDS Is Nothing Then
             btnListPrev.Enabled = False
             Return
         Else
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "PTR_List")
+            Timer1.Start()
             ' The first page has nothing before it, so Prev is disabled there.
             If dgSummary.Rows.Count = 0 Or scrollVal = 0 Then
                 btnListPrev.Enabled = False
