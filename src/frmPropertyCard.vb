@@ -70,8 +70,9 @@ Public Class frmPropertyCard
         pagingAdapter = New MySqlDataAdapter(PropertyCard.CMDPropertyDetail(cbProperty.Text.Trim, st), conn)
         pagingDS = New DataSet
         conn.Open()
-        ' This reads up to 20 rows, starting at the current scrollVal offset. scrollVal is not
-        ' reset here, so the page position carries over from earlier paging.
+        ' This reads up to 20 rows from the first page. scrollVal is reset here, so a new
+        ' selection starts at the top.
+        scrollVal = 0
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
         conn.Close()
 
@@ -108,6 +109,8 @@ Public Class frmPropertyCard
 
         cbProperty.Items.Clear()
         cbItems.Items.Clear()
+        cbProperty.AutoCompleteCustomSource.Clear()
+        cbItems.AutoCompleteCustomSource.Clear()
 
         For Each items As DataRow In PropertyCard.DisplayItemProperty(cbProperty.Text, "", "").Rows
             cq = items(0).ToString
@@ -244,6 +247,7 @@ Public Class frmPropertyCard
         pagingAdapter = New MySqlDataAdapter(PropertyCard.CMDPropertyDetailByDate(cbProperty.Text.Trim, st, datefrom, dateto), conn)
         pagingDS = New DataSet
         conn.Open()
+        scrollVal = 0
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
         conn.Close()
 
@@ -353,7 +357,7 @@ Public Class frmPropertyCard
             frmAuthorization.ShowDialog()
             If frmAuthorization.lblRole.Text = "Administrator" Or
                 frmAuthorization.lblRole.Text = "Supervisor" Then
-                ' Any failure ends silently with no message, including no current row or a date
+                ' Any failure shows its message, including no current row or a date
                 ' that won't parse.
                 Try
                     ' The row is identified by its date (cell 0) and code (cell 4) together with
@@ -368,7 +372,8 @@ Public Class frmPropertyCard
                     Else
                         MsgBox("Operation cancel. No record were deleted.", MsgBoxStyle.Information, "Delete Info.")
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Delete Property Card Detail")
                 End Try
             Else
                 MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -384,7 +389,8 @@ Public Class frmPropertyCard
                 Else
                     MsgBox("Operation cancel. No record were deleted.", MsgBoxStyle.Information, "Delete Info.")
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Delete Property Card Detail")
             End Try
         End If
     End Sub
@@ -464,7 +470,7 @@ Public Class frmPropertyCard
         dtProduct = LocalConnect(Product)
         For Each drow As DataRow In dtProduct.Rows
             Dim ppe, desc, amount As String
-            ppe = drow(0)
+            ppe = drow(0).ToString
             amount = drow(1)
             ' The first cell is the "Remove" text for the report grid's first column.
             frmReportOnLSDDP.DGProperty.Rows.Add("Remove", StrPropertyNo, ppe, amount)
@@ -486,14 +492,15 @@ Public Class frmPropertyCard
         ' Pages are 20 rows. A full page of 20 means more rows may follow, and a shorter page is
         ' taken as the last one. With 45 rows the pages start at 0, 20 and 40, and the third page
         ' shows 5 rows.
-        scrollVal = scrollVal + 20
         If (Me.DGPropertyCard.RowCount) < 20 Then
             btnNext.Enabled = False
         Else
+            scrollVal = scrollVal + 20
             ' Fill adds rows to the existing table, so without Clear the grid would show the old
             ' page and the new one together.
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
+            If (Me.DGPropertyCard.RowCount) < 20 Then btnNext.Enabled = False
         End If
     End Sub
 
@@ -501,6 +508,7 @@ Public Class frmPropertyCard
 
         ' Column 1 holds the PAR number and column 8 the received-by value. Double-clicks on other
         ' columns do nothing.
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 1 Then
             Dim StrPARNo As String = CStr(DGPropertyCard(e.ColumnIndex, e.RowIndex).Value)
             frmPAR.txtCode.Text = StrPARNo
