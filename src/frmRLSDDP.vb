@@ -37,7 +37,7 @@ Public Class frmRLSDDP
 
 
     Private Sub dtDateRec_ValueChanged(sender As Object, e As EventArgs) Handles dtDateRet.ValueChanged
-        txtRLSDDP.Text = UnserviceablePro.StrRLSDDPNo(dtDateRet.Value, cbUser.Text)
+        txtRLSDDP.Text = UnserviceablePro.StrRLSDDPNo(dtDate.Value, "R")
     End Sub
 
     Private Sub DGItems_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGItems.CellContentClick
@@ -96,6 +96,9 @@ Public Class frmRLSDDP
 
         'getting the first letter of each name
         For Each substring As String In arregloDeDatos
+            If substring = "" Then
+                Exit Sub
+            End If
             Last = Last & substring(0)
         Next
 
@@ -155,6 +158,7 @@ Public Class frmRLSDDP
             MsgBox("RLSDDP details saved. Properties availability updated.", MsgBoxStyle.Information, "RLSDDP Form")
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "RLSDDP Form")
 
         End Try
     End Sub
@@ -168,6 +172,7 @@ Public Class frmRLSDDP
 
         Dim path As String = IO.Path.Combine({My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports"})
         ApplExcel = CreateObject("Excel.Application")
+        Try
 
         ' The RLSDDP.xlsx template must already exist in the reports folder under My Documents.
         WBook = ApplExcel.Workbooks.Open(path + "\RLSDDP.xlsx")
@@ -261,6 +266,10 @@ Public Class frmRLSDDP
         ' The workbook is not saved here. Excel is shown so the user can review and save the
         ' filled template.
         ApplExcel.Visible = True
+        Catch
+            ApplExcel.Quit()
+            Throw
+        End Try
 
     End Sub
 
