@@ -106,10 +106,14 @@ Public Class frmRPCI
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@fundCluster", cbFund.Text)
         pagingDS = New DataSet
 
+        scrollVal = 0
         con.Open()
-        ' Loads at most 15 rows starting at offset scrollVal, which a new search does not reset.
-        pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
-        con.Close()
+        ' Loads at most 15 rows starting at offset scrollVal, which a new search resets to 0.
+        Try
+            pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
+        Finally
+            con.Close()
+        End Try
         DGSummary.DataSource = Nothing
         DGSummary.DataSource = pagingDS
         DGSummary.DataMember = "property_list"
@@ -121,6 +125,7 @@ Public Class frmRPCI
             btnExport.Enabled = True
             Button2.Enabled = False
         Else
+            Button2.Enabled = True
         End If
     End Sub
 
