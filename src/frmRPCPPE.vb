@@ -7,8 +7,8 @@ Public Class frmRPCPPE
     Dim Properties As New clsProperty
     Dim ProType As New clsPropertyType
     Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
-        ' Static keeps the last label, so a type with no match reuses the previous label.
-        Static cl As String
+        ' The label stays empty when the type has no match.
+        Dim cl As String = ""
         Dim excel_app, workbooks, worksheets
         ' The row number is raised before each write, so data starts at sheet row 10; the third
         ' grid row goes to row 12.
@@ -111,13 +111,17 @@ Public Class frmRPCPPE
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@proType", cbSearch.Text)
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@fund", cbFund.Text)
         pagingDS = New DataSet()
+        scrollVal = 0
 
 
         connection.Open()
-        ' The adapter skips scrollVal rows of the full result and keeps at most the next 15, so
-        ' each page re-runs the whole query.
-        pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
-        connection.Close()
+        Try
+            ' The adapter skips scrollVal rows of the full result and keeps at most the next 15, so
+            ' each page re-runs the whole query.
+            pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
+        Finally
+            connection.Close()
+        End Try
         DGSummary.DataSource = Nothing
         DGSummary.DataSource = pagingDS
         DGSummary.DataMember = "property_list"
@@ -130,7 +134,8 @@ Public Class frmRPCPPE
             btnExport.Enabled = True
             Button2.Enabled = False
         Else
-
+            btnExport.Enabled = False
+            Button2.Enabled = True
         End If
     End Sub
 
@@ -140,11 +145,11 @@ Public Class frmRPCPPE
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Button3.Enabled = True
-        scrollVal = scrollVal + 15
         ' A page shorter than 15 rows is the last one, so nothing more is fetched.
         If DGSummary.RowCount < 15 Then
             Button2.Enabled = False
         Else
+            scrollVal = scrollVal + 15
             pagingDS.Clear()
             ' The connection is closed here; Fill opens and closes it itself and reuses the
             ' parameters bound in the last search.
@@ -159,12 +164,13 @@ Public Class frmRPCPPE
         scrollVal = scrollVal - 15
         ' The offset never goes below 0; on the first page Prev is disabled and nothing is
         ' fetched.
-        If scrollVal <= 0 Then
+        If scrollVal < 0 Then
             scrollVal = 0
             Button3.Enabled = False
         Else
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
+            Button3.Enabled = scrollVal > 0
         End If
 
     End Sub
