@@ -87,7 +87,7 @@ Public Class frmReportOnLSDDP
         Next
     End Sub
     Public Sub DGProperty_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGProperty.CellContentClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 AndAlso Not DGProperty.Rows(e.RowIndex).IsNewRow Then
             DGProperty.Rows.RemoveAt(e.RowIndex)
         Else
 
@@ -112,7 +112,7 @@ Public Class frmReportOnLSDDP
 
                 Else
                     Dim strTable As String
-                    strTable = DGProperty.Item(1, x).Value.ToString
+                    strTable = Convert.ToString(DGProperty.Item(1, x).Value)
                     If strTable = strSelected Then
                         MsgBox("Selected item already exist in the table.", MsgBoxStyle.Information, "Unable to add item.")
                         DGProperty.Item(1, e.RowIndex).Value = ""
@@ -157,11 +157,10 @@ Public Class frmReportOnLSDDP
     ''' </summary>
     Sub CheckBoxes_CheckedChanged(sender As Object, e As EventArgs) Handles checkboxYes.CheckedChanged, checkboxNo.CheckedChanged, checkboxStolen.CheckedChanged,
         checkboxDestroyed.CheckedChanged, checkboxDamaged.CheckedChanged, checkboxLost.CheckedChanged
-        ' Every change disables and clears the police fields, including a status change. They are
-        ' enabled again at the end only if Yes is checked.
+        ' Every change disables the police fields, including a status change. They are
+        ' enabled again at the end only if Yes is checked, and the text is cleared otherwise.
         txtPolice.Enabled = False
         DTdate.Enabled = False
-        txtPolice.Text = ""
 
         ' Each list holds the box currently checked in its group, at most one entry after
         ' trimming.
@@ -253,6 +252,8 @@ Public Class frmReportOnLSDDP
         If checkboxYes.Checked = True Then
             txtPolice.Enabled = True
             DTdate.Enabled = True
+        Else
+            txtPolice.Text = ""
         End If
     End Sub
 
@@ -277,13 +278,10 @@ Public Class frmReportOnLSDDP
         End If
 
         'Checks empty textboxes
-        If checkboxYes.Checked = True Then
-            ' The required fields are checked only when police were notified. With No, an empty
-            ' officer, PAR or circumstances still saves.
-            If txtPolice.Text.Trim = "" Or txtCircum.Text.Trim = "" Or cbAccountable.Text.Trim = "" Or cbPAR.Text.Trim = "" Then
-                MsgBox("Please fill up the form properly. Textboxes with ""***"" must be filled up.", MsgBoxStyle.Information, "Saving Failed")
-                Exit Sub
-            End If
+        ' The police details are required only when police were notified.
+        If txtCircum.Text.Trim = "" Or cbAccountable.Text.Trim = "" Or cbPAR.Text.Trim = "" Or (checkboxYes.Checked = True And txtPolice.Text.Trim = "") Then
+            MsgBox("Please fill up the form properly. Textboxes with ""***"" must be filled up.", MsgBoxStyle.Information, "Saving Failed")
+            Exit Sub
         End If
 
         If checkboxDamaged.Checked = False And checkboxDestroyed.Checked = False And checkboxLost.Checked = False And
