@@ -75,6 +75,10 @@ Public Class frmServer
                 frm.Text = "User Log-In"
                 frm.Show()
                 Me.Close()
+            Else
+                _configuration.AppSettings.Settings("campus").Value = frmMain.tssCampus.Text
+                _configuration.Save(ConfigurationSaveMode.Modified)
+                ConfigurationManager.RefreshSection("appSettings")
             End If
         Else
             frmMain.tssCampus.Text = (_configuration.AppSettings.Settings("campus").Value)
@@ -158,8 +162,8 @@ Public Class frmServer
     End Sub
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
-        ' A label of "Username" or an empty label is treated as nobody logged in.
-        If frmMain.lblUsername.Text = "Username" Or frmMain.lblUsername.Text = "" Then
+        ' A label of "Username", "User" or an empty label is treated as nobody logged in.
+        If frmMain.lblUsername.Text = "Username" Or frmMain.lblUsername.Text = "User" Or frmMain.lblUsername.Text = "" Then
             MsgBox("Please log in first to change campus settings")
         Else
             ' While the box is enabled, this button acts as Cancel and locks the box again.
