@@ -42,8 +42,8 @@ Public Class frmStockCard
             Me.cbItems.Items.Add(drow(0).ToString)
             cbItems.AutoCompleteCustomSource.Add(drow(0).ToString)
         Next
-        ' The custom sources are set after they are filled. Refresh clears Items but not these
-        ' sources, so entries repeat on each refresh.
+        ' The custom sources are set after they are filled. Refresh clears Items and these
+        ' sources before refilling them.
         cbItems.AutoCompleteSource = AutoCompleteSource.CustomSource
         cbStock.AutoCompleteSource = AutoCompleteSource.CustomSource
         btnAdd.Enabled = False
@@ -204,6 +204,8 @@ Public Class frmStockCard
         '// reload stock no. 
         Me.cbStock.Items.Clear()
         Me.cbItems.Items.Clear()
+        cbStock.AutoCompleteCustomSource.Clear()
+        cbItems.AutoCompleteCustomSource.Clear()
         Dim dtRec As DataTable = LocalConnect(Stock.DisplayRecord("Supply"))
         Dim dtRecS As DataTable = Stock.DisplayItem()
         For Each drow As DataRow In dtRec.Rows
@@ -386,9 +388,8 @@ Public Class frmStockCard
         End If
     End Sub
     Public Function UserRole(ByVal StrUserName As String, ByVal StrPass As String) As String
-        ' Static keeps the role between calls. When no user matches, the role from the previous
-        ' call is returned, and Nothing on the first call.
-        Static StrRole As String
+        ' When no user matches, Nothing is returned.
+        Dim StrRole As String = Nothing
         Dim dtRole As New DataTable
         Using conRole As New MySqlConnection(StrConnection)
             ' BINARY makes the user name match case-sensitive. If several rows match, the last one
