@@ -242,8 +242,9 @@ Public Class frmSummaryofAR
         Dim theOffice_inner As String
         Dim accOfficer_inner As String
 
-        ' This needs a current row in DGList. It reloads whichever receipt row is current, which
-        ' can differ from LblARNo if another row was clicked since.
+        ' The items are reloaded only when DGList has a current row. It reloads whichever receipt
+        ' row is current, which can differ from LblARNo if another row was clicked since.
+        If DGList.CurrentRow IsNot Nothing Then
         ARNo_inner = DGList.CurrentRow.Cells(2).Value.ToString()
         RR_inner = DGList.CurrentRow.Cells(6).Value.ToString()
         From_inner = DGList.CurrentRow.Cells(3).Value.ToString()
@@ -279,6 +280,7 @@ Public Class frmSummaryofAR
             DGItems.Rows.Add("Claim", itemQty, itemUnit, PPEDescription, PPEAmount, itemFundCluster, property_no, itemStatus)
 
         Next row
+        End If
 
         'Update the List
         Dim LoadQuery As String = "Select ar_no as 'AR Number', date_returned as 'Date Returned', office as 'Office', 
@@ -295,7 +297,7 @@ Public Class frmSummaryofAR
         DGList.DataSource = pagingDS
         DGList.DataMember = "AR_List1"
 
-        btnListPrev.Enabled = False
+        btnListPrev.Enabled = scrollVal > 0
         DGList.Columns("Status").Visible = False
 
         If DGList.RowCount < 20 Then
@@ -485,8 +487,8 @@ Public Class frmSummaryofAR
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@search", "%" & searchVal & "%")
         pagingDS = New DataSet
         sqlconn.Open()
-        ' The current scrollVal is kept, so the result opens at that offset and not at the first
-        ' record.
+        ' The offset is reset, so the result opens at the first record.
+        scrollVal = 0
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "AR_List2")
         sqlconn.Close()
         DGList.DataSource = Nothing
@@ -526,6 +528,7 @@ Public Class frmSummaryofAR
         ' includes both end dates, and a From later than To returns no rows.
         from = DTFrom.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
         [to] = DTTo.Value.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
+        scrollVal = 0
 
         ' An empty search box uses the date-only query. Otherwise the search term and the date
         ' range must both match.
