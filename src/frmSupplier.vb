@@ -128,7 +128,8 @@ Public Class frmSupplier
                         Dim No As String = DGSupplier.SelectedRows(0).Cells(2).Value
                         Supplier.DeleteSupplier(No)
                         DGSupplier.DataSource = Supplier.DisplaySupplier
-                    Catch
+                    Catch ex As Exception
+                        MsgBox("Unable to delete. Please select a row to delete and try again." & vbCrLf & ex.Message, vbInformation, "Delete Supplier")
                     End Try
                 Else
                     MsgBox("Entered user account does not enough permission to continue the operation", vbInformation, "Authorization Failed")
@@ -136,11 +137,12 @@ Public Class frmSupplier
             End With
         Else
             Try
-                ' With no row selected this throws, and the empty Catch ignores it silently.
+                ' With no row selected this throws, and the Catch tells the user.
                 Dim No As String = DGSupplier.SelectedRows(0).Cells(2).Value
                 Supplier.DeleteSupplier(No)
                 DGSupplier.DataSource = Supplier.DisplaySupplier
-            Catch
+            Catch ex As Exception
+                MsgBox("Unable to delete. Please select a row to delete and try again." & vbCrLf & ex.Message, vbInformation, "Delete Supplier")
             End Try
         End If
 
