@@ -33,8 +33,7 @@ Public Class frmSupplyType
             If frmAuthorization.lblRole.Text = "Administrator" Or frmAuthorization.lblRole.Text = "Supervisor" Then
                 frmNewPropertyType.Text = "Edit Supply/ PPE Clasification"
 
-                ' With no row selected, SelectedRows(0) throws and the empty Catch ends the edit
-                ' silently.
+                ' With no row selected, SelectedRows(0) throws and the Catch tells the user.
                 Try
                     frmNewPropertyType.txtCode.Text = DGType.SelectedRows(0).Cells(0).Value
                     frmNewPropertyType.txtType.Text = DGType.SelectedRows(0).Cells(1).Value.ToString
@@ -45,7 +44,8 @@ Public Class frmSupplyType
                     frmNewPropertyType.ShowDialog()
                     ' ShowDialog blocks, so the grid reloads only after the edit form closes.
                     DGType.DataSource = PropertyType.DisplayPropertyType
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "Edit Supply/ PPE Clasification")
                 End Try
             Else
                 MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -60,7 +60,8 @@ Public Class frmSupplyType
 
                 frmNewPropertyType.ShowDialog()
                 DGType.DataSource = PropertyType.DisplayPropertyType
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information, "Edit Supply/ PPE Clasification")
             End Try
         End If
 
@@ -85,6 +86,10 @@ Public Class frmSupplyType
             If frmAuthorization.lblRole.Text = "Administrator" Or frmAuthorization.lblRole.Text = "Supervisor" Then
                 Dim StrType As String
                 ' The type name in column 1 is what gets deleted, not the code in column 0.
+                If DGType.SelectedRows.Count = 0 Then
+                    MsgBox("Please select a record to delete", MsgBoxStyle.Information, "Delete")
+                    Exit Sub
+                End If
                 StrType = DGType.SelectedRows(0).Cells(1).Value.ToString
 
                 PropertyType.DeleteType(StrType)
@@ -94,6 +99,10 @@ Public Class frmSupplyType
             End If
         Else
             Dim StrType As String
+            If DGType.SelectedRows.Count = 0 Then
+                MsgBox("Please select a record to delete", MsgBoxStyle.Information, "Delete")
+                Exit Sub
+            End If
             StrType = DGType.SelectedRows(0).Cells(1).Value.ToString
 
             PropertyType.DeleteType(StrType)
