@@ -146,7 +146,8 @@ Public Class frmUsers
       Else
         MsgBox("Insufficient administrative privileges. You can only edit your own account.", MsgBoxStyle.Information, "Unable to Edit Selected User.")
       End If
-    Catch
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Unable to Edit Selected User.")
     End Try
     
   End Sub
@@ -161,7 +162,7 @@ Public Class frmUsers
       If role2 = "Administrator" Then
         MsgBox("Unable to delete administrator account. Please contact your IT department.", MsgBoxStyle.Information, "Delete Failed")
       Else
-        Dim user As String = DGUsers.SelectedRows(0).Cells(0).Value
+        Dim user As String = DGUsers.CurrentRow.Cells(0).Value
         Users.DeleteUser(user)
 
         ' Refresh datagrid
