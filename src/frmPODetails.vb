@@ -330,7 +330,7 @@ Public Class frmPODetails
         ' Invariant "yyyy-MM-dd HH:mm:ss" lets MySQL read the bounds whatever the Windows culture.
         ' BETWEEN includes both ends.
         Dim sfrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim sTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim sTo As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         scrollVal = 0
 
         If CBList.Text = "P.O. Number" Then
@@ -467,7 +467,7 @@ Public Class frmPODetails
     Private Sub DTTo_ValueChanged(sender As Object, e As EventArgs) Handles DTTo.ValueChanged
         DGList.DataSource = Nothing
         Dim sfrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim sTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim sTo As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         If CBList.Text = "P.O. Number" Then
             Dim dtList As DataTable
             dtList = LocalConnect("Select po_num as 'P.O. Number', del_date as 'Date Accepted', req_officer as 'Received by', iar_num as 'I.A.R. Number' 

@@ -242,7 +242,7 @@ Public Class frmPropertyCard
         ' Invariant culture with "HH" gives a 24-hour string the query can use whatever the user's
         ' locale is. The picker shows 2:30 PM, and this becomes "14:30:00".
         Dim datefrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim dateto As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim dateto As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         Dim conn As New MySqlConnection(StrConnection)
         pagingAdapter = New MySqlDataAdapter(PropertyCard.CMDPropertyDetailByDate(cbProperty.Text.Trim, st, datefrom, dateto), conn)
         pagingDS = New DataSet

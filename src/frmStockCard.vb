@@ -303,9 +303,9 @@ Public Class frmStockCard
         If cbStock.Text <> "" Then
 
             ' The invariant culture keeps the date separators fixed whatever the machine's locale.
-            ' The picker's time of day is included in the bound.
+            ' The To bound is taken as the end of its day.
             Dim DateFrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
-            Dim DateTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            Dim DateTo As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
             Dim conPaging As MySqlConnection
             conPaging = New MySqlConnection(StrConnection)
             pagingAdapter = New MySqlDataAdapter(Stock.DisplayRecordByDate(DateFrom,

@@ -18,10 +18,9 @@ Public Class frmSummaryRIS
     ''' </summary>
     Private Sub DTTo_ValueChanged(sender As Object, e As EventArgs) Handles DTTo.ValueChanged
         ' The invariant culture keeps the text in the yyyy-MM-dd HH:mm:ss form whatever the
-        ' Windows locale. The pickers keep their time of day, so a To value at 14:30 leaves out
-        ' stock card rows later that same day.
+        ' Windows locale. The To bound is taken as the end of its day.
         Dim StartDate As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim EndDate As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim EndDate As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         ' The grid is cleared before the range check, so an invalid range leaves the list empty
         ' instead of showing old rows.
         DGSummary.DataSource = Nothing
@@ -143,7 +142,7 @@ Public Class frmSummaryRIS
         DGSummary.DataMember = Nothing
         DGSummary.Refresh()
         Dim StartDate As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim EndDate As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim EndDate As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
 
         Dim Search As String = txtSearch.Text.Trim
         Dim SafeSearch As String = MySqlHelper.EscapeString(Search)
