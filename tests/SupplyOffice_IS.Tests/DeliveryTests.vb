@@ -118,6 +118,19 @@ Public Class DeliveryTests
         Assert.Equal({"4010-1|BOND PAPER|12|PO-1|OFFICE SUPPLIES|5", "4010-2|BALLPEN|20|PO-1|OFFICE SUPPLIES|5", "|LAPTOP|1|PO-1|OFFICE EQUIPMENT|0"}, Rows("Select stock_no, items, qty, po_num, type, reorder_qty from tbl_items order by id"))
         Assert.Equal({"4010-1|12|12|250.00|PO-1", "4010-2|20|20|10.00|PO-1"}, Rows("Select stock_no, qty, bal_qty, unit_price, po_num from tbl_stockcard order by id"))
         Assert.Equal({"026-5030-1|LAPTOP|SN-1|OFFICE EQUIPMENT|20000.00|PO-1|1"}, Rows("Select property_no, ppe, add_desc, pro_type, amount, po_num, is_deleted + 0 from tbl_property"))
+
+        ' Saved while connected, with the online server refusing the PO, it is stored once.
+        Db.QueryOn(Configuration.ConfigurationManager.AppSettings("onlineconn"), "Drop table tbl_po_details")
+        UI.Run(Sub()
+                   Dim status = Forms.frmMain.tssNetStatus.Text
+                   Forms.frmMain.tssNetStatus.Text = "Connected"
+                   Try
+                       Call New clsPO().SaveNewPODetails("PO-2", "2026-01-06 09:00:00", "ACME TRADING", "JUAN CRUZ", "ADMIN", "01", "admin", "IAR-PO-2", "OR-2", "Main")
+                   Finally
+                       Forms.frmMain.tssNetStatus.Text = status
+                   End Try
+               End Sub)
+        Assert.Equal(1L, Db.Scalar("Select count(*) from tbl_po_details where po_num = 'PO-2'"))
     End Sub
 
     <Fact>
@@ -213,6 +226,9 @@ Public Class DeliveryTests
         Assert.Equal("Edit PO No. PO-1|IAR-PO-1|ACME TRADING", UI.Run(Function() String.Join("|", d.Text, d.txtIAR.Text, d.cbSupplier.Text)))
         Assert.Equal({"|026-5030-1|LAPTOP", "4010-1||BOND PAPER"}, GridRows(d.dgDelivery, 2, 3, 4))
         UI.Run(Sub() d.Close())
+        UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 0, 1))
+        Assert.Equal("Edit PO No. PO-2", UI.Run(Function() UI.FindForm("frmNewDelivery").Text))
+        UI.Run(Sub() UI.FindForm("frmNewDelivery").Close())
         Assert.Equal({"You cannot delete this PO details because it has already a issuance record in the system."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 0)))
         Assert.Equal({"Are you sure you want to delete this PO Number?", "PO number PO-2 has been removed."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 1), "Yes"))
         Assert.Equal({"PO-1"}, GridRows(p.DGList, 2))

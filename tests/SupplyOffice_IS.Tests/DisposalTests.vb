@@ -41,6 +41,12 @@ Public Class DisposalTests
                             Return f.lblRLSDDP.Text & "|" & f.DGProperty.RowCount
                         End Function)
         Assert.Equal("2024-06-JDC1|4", no)
+        Assert.Equal({"Please fill up the form properly. Textboxes with ""***"" must be filled up."}, UI.Answer(Sub()
+                                                                                                                    f.checkboxLost.Checked = True
+                                                                                                                    f.checkboxNo.Checked = True
+                                                                                                                    f.btnSave.PerformClick()
+                                                                                                                End Sub))
+        Assert.Equal(0L, Db.Scalar("Select count(*) from tbl_rlsddp"))
         Dim shown = UI.Answer(Sub()
                                   f.DGProperty_CellContentClick(f.DGProperty, New DataGridViewCellEventArgs(0, 2))
                                   f.checkboxStolen.Checked = True

@@ -194,6 +194,8 @@ Public Class PropertyTests
                End Sub)
         Assert.Equal("2024-03-2", UI.Run(Function() CStr(p.dgSummary.Rows(0).Cells(1).Value)))
 
+        ' A property with no additional description is shown and edited all the same.
+        Db.Exec("Update tbl_property set add_desc = NULL where property_no = @p0", Chair)
         UI.Run(Sub() PropertyData.Raise(p.dgSummary, "CellContentClick", 1, 0))
         Assert.Equal({"Maria Santos", "Juan Dela Cruz", "1"}, UI.Run(Function() {p.txtToOfficer.Text, p.txtFromOfficer.Text, CStr(p.dgTransfer.RowCount)}))
         Dim shown = UI.Answer(Sub() p.btnEdit.PerformClick(),
@@ -217,6 +219,8 @@ Public Class PropertyTests
     Public Sub NewPARIsSavedUnderItsNumber()
         PropertyData.Setup()
         PropertyData.Deliver("124-0601-2", "Printer", "Laser", 20000)
+        PropertyData.Deliver("124-0601-3", "Desk", "Steel", 6000)
+        Db.Exec("Update tbl_property set qty = 2 where property_no = '124-0601-3'")
         UI.Answer(Sub() Forms.frmMain.PropertyAcknowledgementReceiptToolStripMenuItem1.PerformClick())
         Dim f = CType(UI.FindForm("frmPAR"), frmPAR)
         UI.Run(Sub()
@@ -230,6 +234,19 @@ Public Class PropertyTests
         Assert.Equal({"Printer", "101"}, UI.Run(Function() {CStr(f.dgProperty.Rows(0).Cells("clmPPE").Value), f.txtFund.Text}))
         Assert.Equal({"New Property Acknowledgement Receipt saved under Mr./Ms./Mrs. Maria Santos."}, UI.Answer(Sub() f.btnSave.PerformClick()))
         Assert.Equal({"Maria Santos", Date.Now.ToString("yyyy-MM-") & "MS1", "101"}, Db.Query("Select from_officer, par_no, fund_cluster from tbl_transfer where property_no = '124-0601-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
+
+        ' A property's amount is the total of its units, and a receiver typed with a trailing space
+        ' still gives the initials.
+        UI.Run(Sub()
+                   f.cbRecName.Text = "Juan Dela Cruz "
+                   f.dgProperty.Rows.Add()
+                   f.dgProperty.CurrentCell = f.dgProperty.Rows(0).Cells(4)
+                   f.dgProperty.Rows(0).Cells(4).Value = "124-0601-3"
+                   PropertyData.Raise(f.dgProperty, "CellEndEdit", 4, 0)
+               End Sub)
+        Assert.Equal({"3000", "6000.00"}, UI.Run(Function() {CStr(f.dgProperty.Rows(0).Cells("clmUnitPrice").Value), CStr(f.dgProperty.Rows(0).Cells("clmTotal").Value)}))
+        UI.Answer(Sub() f.btnSave.PerformClick())
+        Assert.Equal({Date.Now.ToString("yyyy-MM-") & "JDC1", "6000.00"}, Db.Query("Select par_no, total_cost from tbl_transfer where property_no = '124-0601-3'").Rows(0).ItemArray.Select(Function(o) o.ToString))
     End Sub
 
     <Fact>
@@ -420,12 +437,13 @@ Public Class PropertyTests
     Public Sub AccountabilityExportListsWhatTheOfficerHolds()
         PropertyData.Setup()
         PropertyData.Transfer("Juan Dela Cruz", "Maria Santos", #3/5/2024#, Laptop)
+        Db.Exec("Update tbl_transfer set remarks = 'For repair' where property_no = @p0 and to_officer is null", Laptop)
         UI.Answer(Sub() Forms.frmMain.SummaryOfAccountabilityToolStripMenuItem.PerformClick())
         Dim f = CType(UI.FindForm("frmAccountability"), frmAccountability)
         UI.Run(Sub() PropertyData.Raise(f.DGList, "CellContentClick", 0, PropertyData.RowOf(f.DGList, 0, "Juan Dela Cruz")))
         UI.Run(Sub() PropertyData.Raise(f.DGList, "CellContentClick", 0, PropertyData.RowOf(f.DGList, 0, "Maria Santos")))
         Dim sheet = PropertyData.Export(f.btnExport)
-        Assert.Equal({"MR/MS/MRS. Maria Santos", Laptop, "PAR-2024-03-MS1", "Registrar", ""}, PropertyData.Cells(sheet, "D3", "E9", "F9", "K9", "E10"))
+        Assert.Equal({"MR/MS/MRS. Maria Santos", Laptop, "PAR-2024-03-MS1", "Registrar", "For repair", ""}, PropertyData.Cells(sheet, "D3", "E9", "F9", "K9", "L9", "E10"))
     End Sub
 
     <Fact>
@@ -446,6 +464,10 @@ Public Class PropertyTests
                    s.btnSearch.PerformClick()
                End Sub)
         Assert.Equal("2024-07-2", listed())
+        UI.Run(Sub() s.txtSearch.Text = "nobody")
+        UI.Answer(Sub() s.btnSearch.PerformClick())
+        UI.Answer(Sub() s.btnRefresh.PerformClick())
+        Assert.Equal(2, UI.Run(Function() s.DGList.RowCount))
         UI.Run(Sub()
                    s.txtSearch.Text = ""
                    s.DTFrom.Value = #6/1/2024#

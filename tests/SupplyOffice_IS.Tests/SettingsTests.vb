@@ -92,6 +92,7 @@ Public Class SettingsTests
         UI.Fresh()
         UI.Answer(Sub() Forms.frmMain.OfficeToolStripMenuItem.PerformClick())
         Dim list = CType(UI.FindForm("frmOffice"), frmOffice)
+        Assert.Equal({"Please select a record first"}, UI.Answer(Sub() list.btnEdit.PerformClick()))
         For Each office In {"Registrar", "Accounting"}
             Assert.Equal({"Office information successfully saved"}, UI.Answer(Sub() list.btnNew.PerformClick(), Dialog(Of frmNewOffice)(Sub(d)
                 d.txtDiv.Text = "Administration"
