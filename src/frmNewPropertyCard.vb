@@ -363,7 +363,7 @@ Public Class frmNewPropertyCard
 
     Private Sub txtQuantity_TextChanged(sender As Object, e As EventArgs) Handles txtQuantity.TextChanged
         ' Worked example: 3 × 333 gives 999, and 2.5 × 3 gives 7.5, which rounds to 8.
-        Dim total As Integer = CInt(Val(txtQuantity.Text) * Val(txtAmount.Text))
+        Dim total As Double = Math.Round(Val(txtQuantity.Text) * Val(txtAmount.Text))
         ' Clearing first makes txtTotal raise TextChanged even when the new total equals the old
         ' one. That event re-runs the property-number logic.
         txtTotal.Text = ""
@@ -371,7 +371,7 @@ Public Class frmNewPropertyCard
     End Sub
 
     Private Sub txtAmount_TextChanged(sender As Object, e As EventArgs) Handles txtAmount.TextChanged
-        Dim total As Integer = CInt(Val(txtQuantity.Text) * Val(txtAmount.Text))
+        Dim total As Double = Math.Round(Val(txtQuantity.Text) * Val(txtAmount.Text))
         txtTotal.Text = ""
         txtTotal.Text = total.ToString
     End Sub
