@@ -312,7 +312,7 @@ Public Class frmSummaryRIS
                         If PARNo(0) = "" Then
                         Else
                             For Each par As String In PARNo
-                                PropertyNo += par(0)
+                                If par <> "" Then PropertyNo += par(0)
                             Next
                         End If
                     Else
@@ -360,7 +360,7 @@ Public Class frmSummaryRIS
                         If ICSNo(0) = "" Then
                         Else
                             For Each par As String In ICSNo
-                                PropertyNo += par(0)
+                                If par <> "" Then PropertyNo += par(0)
                             Next
                         End If
                     Else
