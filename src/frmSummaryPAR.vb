@@ -10,6 +10,9 @@ Public Class frmSummaryPAR
     Dim scrollVal As Integer
     Dim pagingAdapter As MySqlDataAdapter
     Dim pagingDS As DataSet
+    Dim listAdapter As MySqlDataAdapter
+    Dim listDS As DataSet
+    Dim listScrollVal As Integer
 
     Private Sub CBName_SelectedIndexChanged(sender As Object, e As EventArgs)
 
@@ -156,20 +159,22 @@ Public Class frmSummaryPAR
     End Sub
 
     ''' <summary>
-    ''' scrollVal, pagingAdapter and pagingDS are shared by both grids, so the most recent
-    ''' SelectQuery call decides which query and table the paging buttons refill.
+    ''' The list pages through listAdapter from listScrollVal, and the details grid through
+    ''' pagingAdapter from scrollVal, so each grid's buttons refill its own query. Each new query
+    ''' starts at the first page.
     ''' </summary>
     Public Sub SelectQueryDGList(ByVal StrCommand As String)
         Dim connection As New MySqlConnection(StrConnection)
-        pagingAdapter = New MySqlDataAdapter(StrCommand, connection)
-        pagingDS = New DataSet
+        listAdapter = New MySqlDataAdapter(StrCommand, connection)
+        listDS = New DataSet
+        listScrollVal = 0
         connection.Open()
-        ' This is a page of at most 20 rows starting at record scrollVal, and the page size 20 is
+        ' This is a page of at most 20 rows starting at record listScrollVal, and the page size 20 is
         ' repeated in every paging handler.
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "PAR_Summary")
+        listAdapter.Fill(listDS, listScrollVal, 20, "PAR_Summary")
         connection.Close()
         DGList.DataSource = Nothing
-        DGList.DataSource = pagingDS
+        DGList.DataSource = listDS
         DGList.DataMember = "PAR_Summary"
         btnPrev2.Enabled = False
 
@@ -187,6 +192,7 @@ Public Class frmSummaryPAR
         Dim connection As New MySqlConnection(StrConnection)
         pagingAdapter = New MySqlDataAdapter(StrCommand, connection)
         pagingDS = New DataSet
+        scrollVal = 0
         connection.Open()
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "PAR_Details")
         connection.Close()
@@ -203,6 +209,7 @@ Public Class frmSummaryPAR
     End Sub
 
     Private Sub DGList_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DGList.CellMouseClick
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 0 Then
 
         ElseIf e.ColumnIndex = 1 Then
@@ -265,12 +272,12 @@ Public Class frmSummaryPAR
 
     Private Sub btnNext2_Click(sender As Object, e As EventArgs) Handles btnNext2.Click
         btnPrev2.Enabled = True
-        scrollVal = scrollVal + 20
+        listScrollVal = listScrollVal + 20
         If DGList.RowCount < 20 Then
             btnNext2.Enabled = False
         Else
-            pagingDS.Clear()
-            pagingAdapter.Fill(pagingDS, scrollVal, 20, "PAR_Summary")
+            listDS.Clear()
+            listAdapter.Fill(listDS, listScrollVal, 20, "PAR_Summary")
             If DGList.Rows.Count = 0 Or DGList.RowCount < 20 Then
                 btnNext2.Enabled = False
             End If
@@ -292,14 +299,14 @@ Public Class frmSummaryPAR
 
     Private Sub btnPrev2_Click(sender As Object, e As EventArgs) Handles btnPrev2.Click
         btnNext2.Enabled = True
-        scrollVal = scrollVal - 20
-        pagingDS.Clear()
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "PAR_Summary")
-        If scrollVal > 0 Then
+        listScrollVal = listScrollVal - 20
+        listDS.Clear()
+        listAdapter.Fill(listDS, listScrollVal, 20, "PAR_Summary")
+        If listScrollVal > 0 Then
 
         Else
             btnPrev2.Enabled = False
-            scrollVal = 0
+            listScrollVal = 0
         End If
         Dim RowDGList As Integer = DGList.Rows.Count - 1
         For i = 0 To RowDGList

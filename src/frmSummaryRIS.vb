@@ -46,20 +46,21 @@ Public Class frmSummaryRIS
                                                 BETWEEN @StartDate and @EndDate group by tbl_stockcard.ris"
             End If
             Dim cnn As MySqlConnection = New MySqlConnection(StrConnection)
-            pagingAdapter = New MySqlDataAdapter(Query, cnn)
+            listAdapter = New MySqlDataAdapter(Query, cnn)
             ' This parameter is bound on both branches, though the empty-search query does not use
             ' it. The % wrappers make a contains match, and a % or _ typed by the user also acts
             ' as a wildcard.
-            pagingAdapter.SelectCommand.Parameters.AddWithValue("@Search", "%" & Search & "%")
-            pagingAdapter.SelectCommand.Parameters.AddWithValue("@StartDate", StartDate)
-            pagingAdapter.SelectCommand.Parameters.AddWithValue("@EndDate", EndDate)
-            pagingDS = New DataSet()
+            listAdapter.SelectCommand.Parameters.AddWithValue("@Search", "%" & Search & "%")
+            listAdapter.SelectCommand.Parameters.AddWithValue("@StartDate", StartDate)
+            listAdapter.SelectCommand.Parameters.AddWithValue("@EndDate", EndDate)
+            listDS = New DataSet()
+            listScrollVal = 0
             cnn.Open()
-            ' Fill skips scrollVal rows and keeps at most 20. For example, scrollVal 40 shows
+            ' Fill skips listScrollVal rows and keeps at most 20. For example, 40 shows
             ' result rows 41 to 60.
-            pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+            listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
             cnn.Close()
-            DGSummary.DataSource = pagingDS
+            DGSummary.DataSource = listDS
             DGSummary.DataMember = "RIS_Summary"
 
             btnListPrev.Enabled = False
@@ -81,18 +82,20 @@ Public Class frmSummaryRIS
         End If
     End Sub
     ''' <summary>
-    ''' Row offset for every paged Fill on this form, moved in steps of 20. The summary list and the
-    ''' details grid share it, so details open at whatever offset the list was on. A new search or a
-    ''' To change does not reset it.
+    ''' Row offset of the details grid's paged Fill, moved in steps of 20; the summary list has its
+    ''' own, listScrollVal. Each new load starts at the first page.
     ''' </summary>
     Dim scrollVal As Integer
 
     ''' <summary>
-    ''' Holds whichever query loaded last, summary or details. Prev and Next on either grid re-run
-    ''' this adapter, so paging acts on the query that was filled most recently.
+    ''' The details grid's query; the summary list's is listAdapter, so Prev and Next on each grid
+    ''' page its own query.
     ''' </summary>
     Dim pagingAdapter As MySqlDataAdapter
     Dim pagingDS As DataSet
+    Dim listAdapter As MySqlDataAdapter
+    Dim listDS As DataSet
+    Dim listScrollVal As Integer
     Private Sub frmSummaryRIS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Query As String
         Query = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
@@ -100,12 +103,12 @@ Public Class frmSummaryRIS
                                                 Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null
                                                 group by tbl_stockcard.ris"
         Dim cnn As MySqlConnection = New MySqlConnection(StrConnection)
-        pagingAdapter = New MySqlDataAdapter(Query, cnn)
-        pagingDS = New DataSet()
+        listAdapter = New MySqlDataAdapter(Query, cnn)
+        listDS = New DataSet()
         cnn.Open()
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+        listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
         cnn.Close()
-        DGSummary.DataSource = pagingDS
+        DGSummary.DataSource = listDS
         DGSummary.DataMember = "RIS_Summary"
 
         btnListPrev.Enabled = False
@@ -167,15 +170,16 @@ Public Class frmSummaryRIS
                                                 BETWEEN @StartDate and @EndDate group by tbl_stockcard.ris"
         End If
         Dim cnn As MySqlConnection = New MySqlConnection(StrConnection)
-        pagingAdapter = New MySqlDataAdapter(Query, cnn)
-        pagingAdapter.SelectCommand.Parameters.AddWithValue("@Search", "%" & Search & "%")
-        pagingAdapter.SelectCommand.Parameters.AddWithValue("@StartDate", StartDate)
-        pagingAdapter.SelectCommand.Parameters.AddWithValue("@EndDate", EndDate)
-        pagingDS = New DataSet()
+        listAdapter = New MySqlDataAdapter(Query, cnn)
+        listAdapter.SelectCommand.Parameters.AddWithValue("@Search", "%" & Search & "%")
+        listAdapter.SelectCommand.Parameters.AddWithValue("@StartDate", StartDate)
+        listAdapter.SelectCommand.Parameters.AddWithValue("@EndDate", EndDate)
+        listDS = New DataSet()
+        listScrollVal = 0
         cnn.Open()
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+        listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
         cnn.Close()
-        DGSummary.DataSource = pagingDS
+        DGSummary.DataSource = listDS
         DGSummary.DataMember = "RIS_Summary"
         btnListPrev.Enabled = False
         If DGSummary.RowCount < 20 Then
@@ -415,6 +419,7 @@ Public Class frmSummaryRIS
             pagingAdapter = New MySqlDataAdapter(StockQuery, cnn)
             pagingAdapter.SelectCommand.Parameters.AddWithValue("@RIS", RIS)
             pagingDS = New DataSet()
+            scrollVal = 0
             cnn.Open()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Details")
             cnn.Close()
@@ -493,20 +498,21 @@ Public Class frmSummaryRIS
                     MsgBox("RIS details successfully deleted.", vbInformation, "Delete Successful")
                 End If
 
-                ' This reloads the unfiltered list. The date and text filters are not reapplied,
-                ' and scrollVal is kept.
+                ' This reloads the unfiltered list from its first page. The date and text filters
+                ' are not reapplied.
                 Dim Query1 As String = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 Left Join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null
                                                 group by tbl_stockcard.ris"
                 Dim cnn1 As MySqlConnection = New MySqlConnection(StrConnection)
-                pagingAdapter = New MySqlDataAdapter(Query1, cnn1)
-                pagingDS = New DataSet()
+                listAdapter = New MySqlDataAdapter(Query1, cnn1)
+                listDS = New DataSet()
+                listScrollVal = 0
                 cnn1.Open()
-                pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+                listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
                 cnn1.Close()
                 DGSummary.DataSource = Nothing
-                DGSummary.DataSource = pagingDS
+                DGSummary.DataSource = listDS
                 DGSummary.DataMember = "RIS_Summary"
                 btnListPrev.Enabled = False
                 If DGSummary.RowCount < 20 Then
@@ -524,14 +530,14 @@ Public Class frmSummaryRIS
     End Sub
     Private Sub btnListPrev_Click(sender As Object, e As EventArgs) Handles btnListPrev.Click
         btnListNext.Enabled = True
-        scrollVal -= 20
-        pagingDS.Clear()
+        listScrollVal -= 20
+        listDS.Clear()
         ' The connection is closed at this point, and Fill opens and closes it itself.
-        pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+        listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
         ' The offset is clamped to 0 after the fill, and Prev stays disabled from there.
-        If scrollVal <= 0 Then
+        If listScrollVal <= 0 Then
             btnListPrev.Enabled = False
-            scrollVal = 0
+            listScrollVal = 0
         End If
         For x As Integer = 0 To DGSummary.Rows.Count - 1
             DGSummary.Rows(x).Cells(0).Value = "Edit"
@@ -541,13 +547,13 @@ Public Class frmSummaryRIS
 
     Private Sub btnListNext_Click(sender As Object, e As EventArgs) Handles btnListNext.Click
         btnListPrev.Enabled = True
-        scrollVal += 20
+        listScrollVal += 20
         ' The current page is checked before moving. An empty page disables Next without filling.
         If DGSummary.RowCount < 1 Then
             btnListNext.Enabled = False
         Else
-            pagingDS.Clear()
-            pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Summary")
+            listDS.Clear()
+            listAdapter.Fill(listDS, listScrollVal, 20, "RIS_Summary")
             If DGSummary.Rows.Count = 0 Or DGSummary.RowCount < 20 Then
                 btnListNext.Enabled = False
             End If
@@ -559,7 +565,7 @@ Public Class frmSummaryRIS
     End Sub
 
     ''' <summary>
-    ''' Same paging as the list, but on the RIS_Details table with the shared offset.
+    ''' Same paging as the list, but on the RIS_Details table with its own offset.
     ''' </summary>
     Private Sub btnDetailsNext_Click(sender As Object, e As EventArgs) Handles btnDetailsNext.Click
         btnDetailsPrev.Enabled = True
@@ -685,8 +691,8 @@ Public Class frmSummaryRIS
         pagingAdapter = New MySqlDataAdapter(StockQuery, cnn)
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@RIS", RIS)
         pagingDS = New DataSet()
+        scrollVal = 0
         cnn.Open()
-        ' The fill starts at the shared scrollVal, not at 0.
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "RIS_Details")
         cnn.Close()
         dgRISDetails.DataSource = pagingDS
