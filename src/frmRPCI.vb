@@ -125,6 +125,7 @@ Public Class frmRPCI
             btnExport.Enabled = True
             Button2.Enabled = False
         Else
+            btnExport.Enabled = False
             Button2.Enabled = True
         End If
     End Sub
@@ -137,10 +138,10 @@ Public Class frmRPCI
         Button3.Enabled = True
         ' The offset moves 5 rows while a page holds 15, so pages at offsets 0, 5 and 10 share
         ' rows.
-        scrollVal = scrollVal + 5
         If DGSummary.RowCount < 15 Then
             Button2.Enabled = False
         Else
+            scrollVal = scrollVal + 5
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
         End If
