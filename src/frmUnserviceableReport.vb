@@ -105,11 +105,11 @@ Public Class frmUnserviceableReport
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Button3.Enabled = True
-        scrollVal += 15
 
         If DGSummary.RowCount < 15 Then
             Button2.Enabled = False
         Else
+            scrollVal += 15
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
         End If
@@ -117,6 +117,7 @@ Public Class frmUnserviceableReport
     End Sub
 
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
+        scrollVal = 0
         If Text = "Report on the Physical Count of Property, Plant and Equipment" Then
             ' With no group chosen, the search does nothing in this mode.
             If CBGroup.Text = "" Then
@@ -152,6 +153,7 @@ Public Class frmUnserviceableReport
                 If DGSummary.RowCount < 15 Then
                     Button2.Enabled = False
                 Else
+                    Button2.Enabled = True
                 End If
             ElseIf CBGroup.Text = "Below 15000 Pesos" Then
                 DGSummary.DataMember = ""
@@ -181,6 +183,7 @@ Public Class frmUnserviceableReport
                 If DGSummary.RowCount < 15 Then
                     Button2.Enabled = False
                 Else
+                    Button2.Enabled = True
                 End If
             Else
                 DGSummary.DataMember = ""
@@ -206,6 +209,7 @@ Public Class frmUnserviceableReport
                 If DGSummary.RowCount < 15 Then
                     Button2.Enabled = False
                 Else
+                    Button2.Enabled = True
                 End If
             End If
         Else
@@ -366,6 +370,7 @@ Public Class frmUnserviceableReport
             If DGSummary.RowCount < 15 Then
                 Button2.Enabled = False
             Else
+                Button2.Enabled = True
             End If
         Else
             ' Only the "Below" text picks "< 15000". Every other group text runs the ">= 15000"
@@ -392,6 +397,7 @@ Public Class frmUnserviceableReport
                 If DGSummary.RowCount < 15 Then
                     Button2.Enabled = False
                 Else
+                    Button2.Enabled = True
                 End If
             Else
                 DGSummary.DataSource = Nothing
@@ -414,6 +420,7 @@ Public Class frmUnserviceableReport
                 If DGSummary.RowCount < 15 Then
                     Button2.Enabled = False
                 Else
+                    Button2.Enabled = True
                 End If
             End If
         End If
