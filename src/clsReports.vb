@@ -7,6 +7,7 @@ Public Class clsReports
         Dim x As Integer = 7
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\SummaryRIS.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         With xlWorkSheet
@@ -19,6 +20,10 @@ Public Class clsReports
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub DisplayRIS()
@@ -29,6 +34,7 @@ Public Class clsReports
         Dim x As Integer = 12
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\RIS.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         Dim count As Integer = frmRIS.dgRecord.RowCount
@@ -53,6 +59,10 @@ Public Class clsReports
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub SummaryPAR(ByVal IntRow As Integer, ByVal DTSummaryPAR As DataTable)
@@ -62,6 +72,7 @@ Public Class clsReports
         Dim x As Integer = 8
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\SummaryPAR.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         With xlWorkSheet
@@ -73,6 +84,10 @@ Public Class clsReports
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub StockSummary(ByVal IntRows As Integer, ByVal DTSupply As DataTable, ByVal StrType As String)

@@ -377,6 +377,7 @@ Public Class frmAcknowledgementReceipt
         Dim ws As Object
 
         x = CreateObject("Excel.Application")
+        Try
         y = x.Workbooks.Open(Folder & "\Acknowledgement Receipt.xltx")
 
         ws = y.WorkSheets(1)
@@ -435,6 +436,10 @@ Public Class frmAcknowledgementReceipt
 
         ' Excel is shown rather than saved, so the user prints or saves the filled sheet from
         ' there.
+        Catch
+            x.Quit()
+            Throw
+        End Try
         x.Visible = True
     End Sub
 

@@ -1261,7 +1261,8 @@ Public Class frmNewDelivery
         Dim x As Integer
 
         ' The template must be "Property Sticker.xltx" in the reports folder under My Documents.
-        ' Nothing here catches the error Workbooks.Open raises if it is missing.
+        ' If it is missing, Excel is quit and the error raised by Workbooks.Open is passed on.
+        Try
         xlWorkBk = xlApp.Workbooks.Open(userapplicationdataPath & "\Property Sticker.xltx")
 
         xlWorkSheet = xlWorkBk.Sheets(1)
@@ -1383,6 +1384,10 @@ Public Class frmNewDelivery
         Next
 
 
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
 
 

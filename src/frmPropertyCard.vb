@@ -168,6 +168,7 @@ Public Class frmPropertyCard
         ' Windows accepts both separators, so the mixed "/" here and the "\" below still resolve.
         Dim save_path As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/DORDEFEN-SupplySystemReports")
         Execp = CreateObject("Excel.Application")
+        Try
         Exwb = Execp.Workbooks.Open(save_path & "\Property Card.xltx")
         Exws = Exwb.WorkSheets(1)
         With Exws
@@ -202,6 +203,10 @@ Public Class frmPropertyCard
 
             Next
         End With
+        Catch
+            Execp.Quit()
+            Throw
+        End Try
         Execp.Visible = True
 
     End Sub

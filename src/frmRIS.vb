@@ -559,6 +559,7 @@ Public Class frmRIS
         Dim WS
 
         App = CreateObject("Excel.Application") 'create new excel application
+        Try
         ' RIS.xlsx must already exist in that Documents subfolder. Open fails otherwise.
         Sheet = App.Workbooks.Open(mydoc & "\RIS.xlsx")
         WS = Sheet.WorkSheets(1)
@@ -608,6 +609,10 @@ Public Class frmRIS
 
         ' The workbook is left open and visible. Nothing here saves it, so the template changes
         ' only if the user saves over it.
+        Catch
+            App.Quit()
+            Throw
+        End Try
         App.Visible = True
 
     End Sub

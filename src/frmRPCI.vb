@@ -15,6 +15,7 @@ Public Class frmRPCI
 
         Dim objExcel, objWB, objSheet
         objExcel = CreateObject("Excel.Application")
+        Try
         objWB = objExcel.Workbooks.Open(folderPath + "\Physical Count of Inventory Report.xltx")
         objSheet = objWB.WorkSheets(1)
 
@@ -60,6 +61,10 @@ Public Class frmRPCI
         End With
 
         ' Excel is shown only after filling, and the workbook is never saved here.
+        Catch
+            objExcel.Quit()
+            Throw
+        End Try
         objExcel.Visible = True
     End Sub
 

@@ -18,6 +18,7 @@ Public Class frmRPCPPE
 
 
         excel_app = CreateObject("Excel.Application")
+        Try
         workbooks = excel_app.Workbooks.Open(defaultPath & "\Physical Count of Property Report.xltx")
         worksheets = workbooks.WorkSheets(1)
 
@@ -71,6 +72,10 @@ Public Class frmRPCPPE
 
         End With
 
+        Catch
+            excel_app.Quit()
+            Throw
+        End Try
         excel_app.visible = True
     End Sub
 

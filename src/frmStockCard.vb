@@ -160,6 +160,7 @@ Public Class frmStockCard
         Dim strFile As String = IO.Path.Combine({My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/" & "DORDEFEN-SupplySystemReports"})
 
         objExcel = CreateObject("Excel.Application")
+        Try
         objWB = objExcel.Workbooks.Open(strFile & "\StockCard.xlsx")
         objWS = objWB.WorkSheets(1)
         With objWS
@@ -193,6 +194,10 @@ Public Class frmStockCard
         End With
 
 
+        Catch
+            objExcel.Quit()
+            Throw
+        End Try
         objExcel.Visible = True
     End Sub
 

@@ -83,6 +83,7 @@ Public Class frmSummaryPAR
         End If
 
         Dim excelApp As New Excel.Application
+        Try
         Dim excelWorkBook As Microsoft.Office.Interop.Excel.Workbook
         ' Any label containing "ICS" selects the ICS template; everything else uses the PAR
         ' template.
@@ -134,6 +135,10 @@ Public Class frmSummaryPAR
             Next
         Next
         ' The workbook is left open in a visible Excel window.
+        Catch
+            excelApp.Quit()
+            Throw
+        End Try
         excelApp.Visible = True
 
     End Sub

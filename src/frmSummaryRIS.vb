@@ -615,6 +615,7 @@ Public Class frmSummaryRIS
         ' This is late-bound Excel automation. It needs Excel installed and SummaryRIS.xltx in the
         ' reports folder under Documents.
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWB = xlApp.Workbooks.Open(File & "\SummaryRIS.xltx")
         xlWS = xlWB.WorkSheets(1)
         With xlWS
@@ -642,6 +643,10 @@ Public Class frmSummaryRIS
 
         End With
         ' The workbook is shown but not saved; saving and closing are left to the user.
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
 
 

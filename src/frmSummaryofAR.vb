@@ -347,6 +347,7 @@ Public Class frmSummaryofAR
         ' Excel is late-bound through CreateObject, so it must be installed and the calls below
         ' rely on late binding.
         Dim appExcel As Object = CreateObject("Excel.Application")
+        Try
         ' The template is read from the user's Documents folder, and Open fails if it is missing.
         Dim theDoc As Object = appExcel.Workbooks.Open(MyPath + "\Acknowledgement Receipt.xltx")
         Dim my_sheet As Object = theDoc.WorkSheets(1)
@@ -412,6 +413,10 @@ Public Class frmSummaryofAR
         End With
 
         ' The workbook is shown unsaved so the user can print or save it.
+        Catch
+            appExcel.Quit()
+            Throw
+        End Try
         appExcel.Visible = True
 
     End Sub

@@ -259,6 +259,7 @@ Public Class frmUnserviceableReport
         ' CreateObject needs Excel installed on the machine. The member calls on these Object
         ' variables are resolved at run time.
         Dim exApp As Object = CreateObject("Excel.Application")
+        Try
         Dim exBook As Object = exApp.Workbooks.Open(FilePath & "\IIRUP.xlsx")
         Dim exSheet As Object = exBook.WorkSheets(1)
 
@@ -315,6 +316,10 @@ Public Class frmUnserviceableReport
         End With
         ' Excel is shown only after the sheet is filled. Nothing is saved here, so saving from
         ' Excel writes over the template file.
+        Catch
+            exApp.Quit()
+            Throw
+        End Try
         exApp.Visible = True
     End Sub
 
