@@ -12,13 +12,13 @@ Public Class clsEmployee
 
     Sub NewEmployees(StrID As String, StrName As String, StrDesc As String, StrPos As String) 'code for adding new items
         Dim StrSQL As String
-        StrSQL = "Insert into tbl_emp (id_number, emp_name, designation, is_deleted, office) Values ('" & StrID & "','" & StrName & "','" & StrPos & "', 0,'" & StrDesc & "')"
+        StrSQL = "Insert into tbl_emp (id_number, emp_name, designation, is_deleted, office) Values ('" & StrID & "','" & StrName & "','" & StrPos & "', 0,'" & StrDesc.Replace("'", "''") & "')"
         EditDatabase(StrSQL)
     End Sub
 
     Sub EditEmployee(StrID As String, StrName As String, StrDes As String, StrInitialID As String, StrOffice As String) 'code for updating existing record
         Dim StrSQL As String
-        StrSQL = "Update tbl_emp set id_number = '" & StrID & "', emp_name = '" & StrName & "', designation = '" & StrOffice & "' , office = '" & StrDes & "' where id_number = '" & StrInitialID & "'"
+        StrSQL = "Update tbl_emp set id_number = '" & StrID & "', emp_name = '" & StrName & "', designation = '" & StrOffice & "' , office = '" & StrDes.Replace("'", "''") & "' where id_number = '" & StrInitialID & "'"
         EditDatabase(StrSQL)
     End Sub
 

@@ -176,11 +176,11 @@ Public Class clsIssuance
             DtType = LocalConnect("select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter & "' group by tbl_stockcard.ris")
+                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter.Replace("'", "''") & "' group by tbl_stockcard.ris")
             strSQL = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter & "' group by tbl_stockcard.ris"
+                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter.Replace("'", "''") & "' group by tbl_stockcard.ris"
         End If
         Return strSQL
     End Function

@@ -458,7 +458,7 @@ Public Class clsProperty
             ''NO TRANSFER
             Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, date, con_ppe, from_officer, transfer_type, reason, issued_by, received_by, qty, office, par_no, remarks, edited_by, fund_cluster)" _
             & "Values ('" & StrPropertyNo & "','" & StrDate & "', '" & StrConPPE & "', '" & StrFrom & "', '" & StrTransferType & "','" & StrReason & "', '" & StrIssuedBy & "', '" & StrReceivedBy & "', " & Val(StrQty) & ", 
-                                       """ & StrOffice & """, '" & StrPAR & "', '" & StrRemarks & "', '" & StrEditedBy & "', '" & StrFund & "')"
+                                       """ & StrOffice.Replace("""", """""") & """, '" & StrPAR & "', '" & StrRemarks & "', '" & StrEditedBy & "', '" & StrFund & "')"
             ModConn.EditDatabase(sqlTransfer)
 
 
@@ -485,7 +485,7 @@ Public Class clsProperty
             ''WITH TRANSFER TO
             Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, ptr_no, date, con_ppe, from_officer, transfer_type, reason, issued_by, received_by, qty, office, total_cost, par_no, edited_by, fund_cluster)" _
                 & "Values ('" & StrPropertyNo & "', '" & StrPTRPARNo & "','" & StrDate & "', '" & StrConPPE & "', '" & StrTo & "','" & StrTransferType & "','" & StrReason & "', '" & StrIssuedBy & "', '" & StrReceivedBy & "', " & Val(StrQty) & ", 
-                                       '" & StrOffice & "' , '" & StrTotal & "', '" & StrPAR & "' , '" & StrEditedBy & "', '" & StrFund & "')"
+                                       '" & StrOffice.Replace("'", "''") & "' , '" & StrTotal & "', '" & StrPAR & "' , '" & StrEditedBy & "', '" & StrFund & "')"
             Dim toUpdate As String = "Update tbl_transfer set to_officer = '" & StrTo & "' WHERE  property_no = '" & StrPropertyNo & "' and date = '" & sqlDate & "'"
             Dim PARtoPro As String = "Update tbl_property set par_no = '" & StrPAR & "' where property_no = '" & StrPropertyNo & "'"
             ModConn.EditDatabase(PARtoPro)
@@ -648,7 +648,7 @@ Public Class clsProperty
 
     Public Sub SavePAR(StrFund As String, StrPropertyNo As String, StrUser As String, StrDateIssued As String, IntTotalCost As Integer, IntQTY As Integer, StrOffice As String, StrPAR As String, StrLifeSpan As String, StrEditedBy As String, StrRIS As String)
         Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, date, from_officer, received_by, qty, office, par_no, total_cost, edited_by, ris_no, fund_cluster)" _
-            & "Values ('" & StrPropertyNo & "','" & StrDateIssued & "', '" & StrUser & "', '" & StrUser & "'," & IntQTY & ", '" & StrOffice & "', '" & StrPAR & "', " & IntTotalCost & ", '" & StrEditedBy & "', '" & StrRIS & "' , '" & StrFund & "')"
+            & "Values ('" & StrPropertyNo & "','" & StrDateIssued & "', '" & StrUser & "', '" & StrUser & "'," & IntQTY & ", '" & StrOffice.Replace("'", "''") & "', '" & StrPAR & "', " & IntTotalCost & ", '" & StrEditedBy & "', '" & StrRIS & "' , '" & StrFund & "')"
         Dim DBquery As String = "Update tbl_property set life_span = '" & StrLifeSpan & "',  par_no = '" & StrPAR & "' where property_no = '" & StrPropertyNo & "'"
         ModConn.EditDatabase(DBquery)
         ModConn.EditDatabase(sqlTransfer)
@@ -1176,7 +1176,7 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_ardetails (ar_no, reason, date_returned, office, tbl_ardetails.from, status, is_deleted, last_edit) Values 
-                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
+                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
 
         ModConn.EditDatabase(sql)
 
@@ -1189,7 +1189,7 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_ardetails (ar_no, reason, date_returned, office, tbl_ardetails.from, status, is_deleted, last_edit) Values 
-                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
+                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
 
         ModConn.EditDatabase(sql)
 

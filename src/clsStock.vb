@@ -1360,7 +1360,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
         Dim strUpdateRIS As String = "Update tbl_ris set po = '" & StrPO & "', tbl_ris.date = '" & StrDate & "' , 
                                       issued_by = '" & StrIssued & "' , received_by = '" & StrReceived & "' , 
-                                      last_edit_by = '" & StrEditedBy & "', office = '" & StrOffice & "' where ris_no = '" & StrRIS & "'"
+                                      last_edit_by = '" & StrEditedBy & "', office = '" & StrOffice.Replace("'", "''") & "' where ris_no = '" & StrRIS & "'"
 
         EditDatabase(strUpdateRIS)
 
