@@ -511,7 +511,7 @@ Public Class frmPropertyCard
 
     Private Sub DGPropertyCard_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGPropertyCard.CellDoubleClick
 
-        ' Column 1 holds the PAR number and column 8 the received-by value. Double-clicks on other
+        ' Column 1 holds the PAR number and column 8 the PTR number. Double-clicks on other
         ' columns do nothing.
         If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 1 Then
@@ -542,9 +542,9 @@ Public Class frmPropertyCard
 
 
         ElseIf e.ColumnIndex = 8 Then
-            Dim Received_By As String = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
-            ' An empty received-by value opens nothing.
-            If Received_By = "" Then
+            Dim PTR_No As String = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
+            ' An empty PTR number opens nothing.
+            If PTR_No = "" Then
             Else
                 frmPropertyTransfer.Text = "Update Transfer Details"
                 frmPropertyTransfer.StrProNoTransfer = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
