@@ -7,6 +7,7 @@ Public Class clsReports
         Dim x As Integer = 7
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\SummaryRIS.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         With xlWorkSheet
@@ -19,6 +20,10 @@ Public Class clsReports
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub DisplayRIS()
@@ -29,6 +34,7 @@ Public Class clsReports
         Dim x As Integer = 12
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\RIS.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         Dim count As Integer = frmRIS.dgRecord.RowCount
@@ -48,11 +54,15 @@ Public Class clsReports
                             .cells(x, j + 2) = "x"
                         End If
                     Else
-                        .cells(x, j + 1) = frmRIS.dgRecord.Rows(i - 1).Cells(j).Value.ToString
+                        .cells(x, If(j > 4, j + 2, j + 1)) = frmRIS.dgRecord.Rows(i - 1).Cells(j).Value.ToString
                     End If
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub SummaryPAR(ByVal IntRow As Integer, ByVal DTSummaryPAR As DataTable)
@@ -62,6 +72,7 @@ Public Class clsReports
         Dim x As Integer = 8
         Dim path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "/DORDEFEN-SupplySystemReports")
         xlApp = CreateObject("Excel.Application")
+        Try
         xlWorkBook = xlApp.Workbooks.Open(path & "\SummaryPAR.xlsx")
         xlWorkSheet = xlWorkBook.WorkSheets(1)
         With xlWorkSheet
@@ -73,6 +84,10 @@ Public Class clsReports
                 Next
             Next
         End With
+        Catch
+            xlApp.Quit()
+            Throw
+        End Try
         xlApp.Visible = True
     End Sub
     Sub StockSummary(ByVal IntRows As Integer, ByVal DTSupply As DataTable, ByVal StrType As String)
@@ -107,6 +122,9 @@ Public Class clsReports
                 xlApp.Visible = True
             Catch ex As Exception
                 MsgBox("An error occurred: " & ex.Message, MsgBoxStyle.Information, "Export to Excel Failed.")
+                If (xlApp IsNot Nothing) Then
+                    xlApp.Quit()
+                End If
             Finally
                 ' The sheet, then the workbook, then the application are released; the workbook
                 ' stays open for review.
@@ -142,6 +160,9 @@ Public Class clsReports
                 xlApp.Visible = True
             Catch ex As Exception
                 MsgBox("An error occurred: " & ex.Message, MsgBoxStyle.Information, "Export to Excel Failed.")
+                If (xlApp IsNot Nothing) Then
+                    xlApp.Quit()
+                End If
             Finally
                 If (xlApp IsNot Nothing) Then
                     ReleaseObject(xlWorkSheet)

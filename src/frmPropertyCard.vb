@@ -70,8 +70,9 @@ Public Class frmPropertyCard
         pagingAdapter = New MySqlDataAdapter(PropertyCard.CMDPropertyDetail(cbProperty.Text.Trim, st), conn)
         pagingDS = New DataSet
         conn.Open()
-        ' This reads up to 20 rows, starting at the current scrollVal offset. scrollVal is not
-        ' reset here, so the page position carries over from earlier paging.
+        ' This reads up to 20 rows from the first page. scrollVal is reset here, so a new
+        ' selection starts at the top.
+        scrollVal = 0
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
         conn.Close()
 
@@ -108,6 +109,8 @@ Public Class frmPropertyCard
 
         cbProperty.Items.Clear()
         cbItems.Items.Clear()
+        cbProperty.AutoCompleteCustomSource.Clear()
+        cbItems.AutoCompleteCustomSource.Clear()
 
         For Each items As DataRow In PropertyCard.DisplayItemProperty(cbProperty.Text, "", "").Rows
             cq = items(0).ToString
@@ -165,6 +168,7 @@ Public Class frmPropertyCard
         ' Windows accepts both separators, so the mixed "/" here and the "\" below still resolve.
         Dim save_path As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/DORDEFEN-SupplySystemReports")
         Execp = CreateObject("Excel.Application")
+        Try
         Exwb = Execp.Workbooks.Open(save_path & "\Property Card.xltx")
         Exws = Exwb.WorkSheets(1)
         With Exws
@@ -199,6 +203,10 @@ Public Class frmPropertyCard
 
             Next
         End With
+        Catch
+            Execp.Quit()
+            Throw
+        End Try
         Execp.Visible = True
 
     End Sub
@@ -239,11 +247,12 @@ Public Class frmPropertyCard
         ' Invariant culture with "HH" gives a 24-hour string the query can use whatever the user's
         ' locale is. The picker shows 2:30 PM, and this becomes "14:30:00".
         Dim datefrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-        Dim dateto As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+        Dim dateto As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         Dim conn As New MySqlConnection(StrConnection)
         pagingAdapter = New MySqlDataAdapter(PropertyCard.CMDPropertyDetailByDate(cbProperty.Text.Trim, st, datefrom, dateto), conn)
         pagingDS = New DataSet
         conn.Open()
+        scrollVal = 0
         pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
         conn.Close()
 
@@ -353,7 +362,7 @@ Public Class frmPropertyCard
             frmAuthorization.ShowDialog()
             If frmAuthorization.lblRole.Text = "Administrator" Or
                 frmAuthorization.lblRole.Text = "Supervisor" Then
-                ' Any failure ends silently with no message, including no current row or a date
+                ' Any failure shows its message, including no current row or a date
                 ' that won't parse.
                 Try
                     ' The row is identified by its date (cell 0) and code (cell 4) together with
@@ -368,7 +377,8 @@ Public Class frmPropertyCard
                     Else
                         MsgBox("Operation cancel. No record were deleted.", MsgBoxStyle.Information, "Delete Info.")
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Delete Property Card Detail")
                 End Try
             Else
                 MsgBox("Entered user account does not enough permission to continue the operation", MsgBoxStyle.Information, "Authorization Failed")
@@ -384,7 +394,8 @@ Public Class frmPropertyCard
                 Else
                     MsgBox("Operation cancel. No record were deleted.", MsgBoxStyle.Information, "Delete Info.")
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Delete Property Card Detail")
             End Try
         End If
     End Sub
@@ -464,7 +475,7 @@ Public Class frmPropertyCard
         dtProduct = LocalConnect(Product)
         For Each drow As DataRow In dtProduct.Rows
             Dim ppe, desc, amount As String
-            ppe = drow(0)
+            ppe = drow(0).ToString
             amount = drow(1)
             ' The first cell is the "Remove" text for the report grid's first column.
             frmReportOnLSDDP.DGProperty.Rows.Add("Remove", StrPropertyNo, ppe, amount)
@@ -486,21 +497,23 @@ Public Class frmPropertyCard
         ' Pages are 20 rows. A full page of 20 means more rows may follow, and a shorter page is
         ' taken as the last one. With 45 rows the pages start at 0, 20 and 40, and the third page
         ' shows 5 rows.
-        scrollVal = scrollVal + 20
         If (Me.DGPropertyCard.RowCount) < 20 Then
             btnNext.Enabled = False
         Else
+            scrollVal = scrollVal + 20
             ' Fill adds rows to the existing table, so without Clear the grid would show the old
             ' page and the new one together.
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 20, "property_list")
+            If (Me.DGPropertyCard.RowCount) < 20 Then btnNext.Enabled = False
         End If
     End Sub
 
     Private Sub DGPropertyCard_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGPropertyCard.CellDoubleClick
 
-        ' Column 1 holds the PAR number and column 8 the received-by value. Double-clicks on other
+        ' Column 1 holds the PAR number and column 8 the PTR number. Double-clicks on other
         ' columns do nothing.
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 1 Then
             Dim StrPARNo As String = CStr(DGPropertyCard(e.ColumnIndex, e.RowIndex).Value)
             frmPAR.txtCode.Text = StrPARNo
@@ -529,9 +542,9 @@ Public Class frmPropertyCard
 
 
         ElseIf e.ColumnIndex = 8 Then
-            Dim Received_By As String = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
-            ' An empty received-by value opens nothing.
-            If Received_By = "" Then
+            Dim PTR_No As String = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
+            ' An empty PTR number opens nothing.
+            If PTR_No = "" Then
             Else
                 frmPropertyTransfer.Text = "Update Transfer Details"
                 frmPropertyTransfer.StrProNoTransfer = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString

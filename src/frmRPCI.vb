@@ -15,6 +15,7 @@ Public Class frmRPCI
 
         Dim objExcel, objWB, objSheet
         objExcel = CreateObject("Excel.Application")
+        Try
         objWB = objExcel.Workbooks.Open(folderPath + "\Physical Count of Inventory Report.xltx")
         objSheet = objWB.WorkSheets(1)
 
@@ -60,6 +61,10 @@ Public Class frmRPCI
         End With
 
         ' Excel is shown only after filling, and the workbook is never saved here.
+        Catch
+            objExcel.Quit()
+            Throw
+        End Try
         objExcel.Visible = True
     End Sub
 
@@ -106,10 +111,14 @@ Public Class frmRPCI
         pagingAdapter.SelectCommand.Parameters.AddWithValue("@fundCluster", cbFund.Text)
         pagingDS = New DataSet
 
+        scrollVal = 0
         con.Open()
-        ' Loads at most 15 rows starting at offset scrollVal, which a new search does not reset.
-        pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
-        con.Close()
+        ' Loads at most 15 rows starting at offset scrollVal, which a new search resets to 0.
+        Try
+            pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
+        Finally
+            con.Close()
+        End Try
         DGSummary.DataSource = Nothing
         DGSummary.DataSource = pagingDS
         DGSummary.DataMember = "property_list"
@@ -121,6 +130,8 @@ Public Class frmRPCI
             btnExport.Enabled = True
             Button2.Enabled = False
         Else
+            btnExport.Enabled = False
+            Button2.Enabled = True
         End If
     End Sub
 
@@ -132,10 +143,10 @@ Public Class frmRPCI
         Button3.Enabled = True
         ' The offset moves 5 rows while a page holds 15, so pages at offsets 0, 5 and 10 share
         ' rows.
-        scrollVal = scrollVal + 5
         If DGSummary.RowCount < 15 Then
             Button2.Enabled = False
         Else
+            scrollVal = scrollVal + 5
             pagingDS.Clear()
             pagingAdapter.Fill(pagingDS, scrollVal, 15, "property_list")
         End If

@@ -42,8 +42,8 @@ Public Class frmStockCard
             Me.cbItems.Items.Add(drow(0).ToString)
             cbItems.AutoCompleteCustomSource.Add(drow(0).ToString)
         Next
-        ' The custom sources are set after they are filled. Refresh clears Items but not these
-        ' sources, so entries repeat on each refresh.
+        ' The custom sources are set after they are filled. Refresh clears Items and these
+        ' sources before refilling them.
         cbItems.AutoCompleteSource = AutoCompleteSource.CustomSource
         cbStock.AutoCompleteSource = AutoCompleteSource.CustomSource
         btnAdd.Enabled = False
@@ -160,6 +160,7 @@ Public Class frmStockCard
         Dim strFile As String = IO.Path.Combine({My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/" & "DORDEFEN-SupplySystemReports"})
 
         objExcel = CreateObject("Excel.Application")
+        Try
         objWB = objExcel.Workbooks.Open(strFile & "\StockCard.xlsx")
         objWS = objWB.WorkSheets(1)
         With objWS
@@ -193,6 +194,10 @@ Public Class frmStockCard
         End With
 
 
+        Catch
+            objExcel.Quit()
+            Throw
+        End Try
         objExcel.Visible = True
     End Sub
 
@@ -204,6 +209,8 @@ Public Class frmStockCard
         '// reload stock no. 
         Me.cbStock.Items.Clear()
         Me.cbItems.Items.Clear()
+        cbStock.AutoCompleteCustomSource.Clear()
+        cbItems.AutoCompleteCustomSource.Clear()
         Dim dtRec As DataTable = LocalConnect(Stock.DisplayRecord("Supply"))
         Dim dtRecS As DataTable = Stock.DisplayItem()
         For Each drow As DataRow In dtRec.Rows
@@ -301,9 +308,9 @@ Public Class frmStockCard
         If cbStock.Text <> "" Then
 
             ' The invariant culture keeps the date separators fixed whatever the machine's locale.
-            ' The picker's time of day is included in the bound.
+            ' The To bound is taken as the end of its day.
             Dim DateFrom As String = DTFrom.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
-            Dim DateTo As String = DTTo.Value.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            Dim DateTo As String = DTTo.Value.Date.AddDays(1).AddSeconds(-1).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
             Dim conPaging As MySqlConnection
             conPaging = New MySqlConnection(StrConnection)
             pagingAdapter = New MySqlDataAdapter(Stock.DisplayRecordByDate(DateFrom,
@@ -386,9 +393,8 @@ Public Class frmStockCard
         End If
     End Sub
     Public Function UserRole(ByVal StrUserName As String, ByVal StrPass As String) As String
-        ' Static keeps the role between calls. When no user matches, the role from the previous
-        ' call is returned, and Nothing on the first call.
-        Static StrRole As String
+        ' When no user matches, Nothing is returned.
+        Dim StrRole As String = Nothing
         Dim dtRole As New DataTable
         Using conRole As New MySqlConnection(StrConnection)
             ' BINARY makes the user name match case-sensitive. If several rows match, the last one
