@@ -48,6 +48,7 @@ Public Class frmPAR
                     If Str <> "" Then Firstname = Firstname & Str(0)
                 Next
             End If
+            ' An ICS row missing its estimate is caught before any row is saved.
             If Me.Text = "Inventory Custodian Slip" Then
                 For Each dgRow As DataGridViewRow In dgProperty.Rows
                     If dgRow.Cells(4).Value = "" Then
@@ -77,14 +78,9 @@ Public Class frmPAR
                     Dim UsersNP As String = frmMain.lblUsername.Text
 
 
-                    ' Rows missing an estimate are caught before any row is saved.
-                    If Estimate = "" And Me.Text = "Inventory Custodian Slip" Then
-                        Call MsgBox(" ThenPlease fill-up the form properly", vbExclamation, "Unable To save")
-                    Else
-                        PropertyDetails.SavePAR(txtFund.Text, ProNum,
-                                                cbRecName.Text, DateIss, Val(total), Val(QTY),
-                                                cbRecDes.Text, ITRN, Estimate, UsersNP, "")
-                    End If
+                    PropertyDetails.SavePAR(txtFund.Text, ProNum,
+                                            cbRecName.Text, DateIss, Val(total), Val(QTY),
+                                            cbRecDes.Text, ITRN, Estimate, UsersNP, "")
 
                 End If
             Next
