@@ -547,7 +547,7 @@ Public Class frmPropertyCard
             If PTR_No = "" Then
             Else
                 frmPropertyTransfer.Text = "Update Transfer Details"
-                frmPropertyTransfer.StrProNoTransfer = DGPropertyCard(e.ColumnIndex, e.RowIndex).Value.ToString
+                frmPropertyTransfer.StrProNoTransfer = PTR_No
                 frmPropertyTransfer.ShowDialog()
             End If
 
