@@ -223,27 +223,23 @@ Public Class PropertyTests
         Db.Exec("Update tbl_property set qty = 2 where property_no = '124-0601-3'")
         UI.Answer(Sub() Forms.frmMain.PropertyAcknowledgementReceiptToolStripMenuItem1.PerformClick())
         Dim f = CType(UI.FindForm("frmPAR"), frmPAR)
-        UI.Run(Sub()
-                   f.cbRecName.Text = "Maria Santos"
-                   f.cbRecDes.Text = "Registrar"
-                   f.dgProperty.Rows.Add()
-                   f.dgProperty.CurrentCell = f.dgProperty.Rows(0).Cells(4)
-                   f.dgProperty.Rows(0).Cells(4).Value = "124-0601-2"
-                   PropertyData.Raise(f.dgProperty, "CellEndEdit", 4, 0)
-               End Sub)
+        ' The receiver is typed and a property number picked on the grid's first row.
+        Dim fill = Sub(receiver As String, propertyNo As String) UI.Run(Sub()
+                                                                            f.cbRecName.Text = receiver
+                                                                            f.dgProperty.Rows.Add()
+                                                                            f.dgProperty.CurrentCell = f.dgProperty.Rows(0).Cells(4)
+                                                                            f.dgProperty.Rows(0).Cells(4).Value = propertyNo
+                                                                            PropertyData.Raise(f.dgProperty, "CellEndEdit", 4, 0)
+                                                                        End Sub)
+        fill("Maria Santos", "124-0601-2")
+        UI.Run(Sub() f.cbRecDes.Text = "Registrar")
         Assert.Equal({"Printer", "101"}, UI.Run(Function() {CStr(f.dgProperty.Rows(0).Cells("clmPPE").Value), f.txtFund.Text}))
         Assert.Equal({"New Property Acknowledgement Receipt saved under Mr./Ms./Mrs. Maria Santos."}, UI.Answer(Sub() f.btnSave.PerformClick()))
         Assert.Equal({"Maria Santos", Date.Now.ToString("yyyy-MM-") & "MS1", "101"}, Db.Query("Select from_officer, par_no, fund_cluster from tbl_transfer where property_no = '124-0601-2'").Rows(0).ItemArray.Select(Function(o) o.ToString))
 
         ' A property's amount is the total of its units, and a receiver typed with a trailing space
         ' still gives the initials.
-        UI.Run(Sub()
-                   f.cbRecName.Text = "Juan Dela Cruz "
-                   f.dgProperty.Rows.Add()
-                   f.dgProperty.CurrentCell = f.dgProperty.Rows(0).Cells(4)
-                   f.dgProperty.Rows(0).Cells(4).Value = "124-0601-3"
-                   PropertyData.Raise(f.dgProperty, "CellEndEdit", 4, 0)
-               End Sub)
+        fill("Juan Dela Cruz ", "124-0601-3")
         Assert.Equal({"3000", "6000.00"}, UI.Run(Function() {CStr(f.dgProperty.Rows(0).Cells("clmUnitPrice").Value), CStr(f.dgProperty.Rows(0).Cells("clmTotal").Value)}))
         UI.Answer(Sub() f.btnSave.PerformClick())
         Assert.Equal({Date.Now.ToString("yyyy-MM-") & "JDC1", "6000.00"}, Db.Query("Select par_no, total_cost from tbl_transfer where property_no = '124-0601-3'").Rows(0).ItemArray.Select(Function(o) o.ToString))
