@@ -21,10 +21,10 @@ Module ModConn
             If dr("InstanceName").ToString.Length > 0 Then
                 SrvName &= "\" & dr("InstanceName")
             End If
-            ServerCol.Add(SrvName, "ServerCon")
+            If Not ServerCol.Contains("ServerCon") Then ServerCol.Add(SrvName, "ServerCon")
         Next
         Dim Server As String
-        Server = ServerCol.Item("ServerCon").ToString
+        Server = If(ServerCol.Contains("ServerCon"), ServerCol.Item("ServerCon").ToString, String.Empty)
         Return Server
     End Function
     Public Sub CreateServerSettingTxt(strServer As String, strDB As String, strUser As String, strPassword As String, StrOnlineServer As String,
@@ -71,6 +71,7 @@ Module ModConn
         Dim MySQLCon As New MySqlConnection(StrConnection)
         Try
             MySQLCon.Open
+            MySQLCon.Close
             Return True
         Catch ex As Exception
             MySQLCon.Close
@@ -116,7 +117,7 @@ Module ModConn
             MsgBox(ex.Message)
         End Try
     End Sub
-    Public Sub EditOnlineDatabase(StringCommand As String)
+    Public Sub EditOnlineDatabase(StringCommand As String, ParamArray Values() As Object)
         If StrOnlineConn = "Server=;database=;Uid=;Pwd=;Convert Zero Datetime=True; ConnectionLifeTime=100;" Then
            Exit Sub
         End If
@@ -124,11 +125,17 @@ Module ModConn
         Try
             SQLCon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, SQLCon)
+            For i = 0 To Values.Length - 1
+                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
             SQLCom.ExecuteNonQuery
         Catch ex As Exception
             SQLCon.Close
             SQLCon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, SQLCon)
+            For i = 0 To Values.Length - 1
+                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
             SQLCom.ExecuteNonQuery
         End Try
         SQLCon.Close
@@ -452,7 +459,7 @@ Module ModConn
         TheGraphic.DrawString(TheText, New Font("times new roman", 12, FontStyle.Bold), New SolidBrush(Color.DarkBlue), 20, 40)
         Return TheReturnImage
     End Function
-    Public Function OnlineConnect(StringCommand As String) As DataTable
+    Public Function OnlineConnect(StringCommand As String, ParamArray Values() As Object) As DataTable
         OnlineServerConn()
         Dim dt As New DataTable
         Dim onlineCon As New MySqlConnection(StrOnlineConn)
@@ -461,6 +468,9 @@ Module ModConn
             onlineCon.Open
             Dim sdr As MySqlDataReader
             Dim SQLCMD As New MySqlCommand(StringCommand, onlineCon)
+            For i = 0 To Values.Length - 1
+                SQLCMD.Parameters.AddWithValue("@p" & i, Values(i))
+            Next
             sdr = SQLCMD.ExecuteReader
             dt.Load(sdr, LoadOption.OverwriteChanges)
             onlineCon.Close
