@@ -1,3 +1,4 @@
+Imports MySql.Data.MySqlClient
 Public Class clsIssuance
     Dim dtr As DataTable
     Dim intStockCard As Int32
@@ -9,16 +10,16 @@ Public Class clsIssuance
         Dim StrDater As String = CurrentDateNow.ToString("yyyy-MM-dd HH:mm:ss")
         Dim Dt As DataTable
         Dim strStockCard As String
-        Dt = LocalConnect("SELECT date, bal_qty FROM tbl_stockcard where stock_no = '" & StrStockNo & "' and tbl_stockcard.date < '" & StrDate & "' order by date desc limit 1")
+        Dt = LocalConnect("SELECT date, bal_qty FROM tbl_stockcard where stock_no = @p0 and tbl_stockcard.date < @p1 order by date desc limit 1", StrStockNo, StrDate)
         Dim strBalQty As Integer
         For Each Dr As DataRow In Dt.Rows
             strBalQty = CInt(Val(Dr.Item(1)) - IntQTY)
             Exit For
         Next
-        strSQL = "Insert into tbl_stockcard (ris, stock_no, qty, date, bal_qty, remarks, po_num) Values ('" & StrRIS & "', '" & StrStockNo & "', " & Val(IntQTY) & ", '" & StrDate & "', " & strBalQty & ", '" & StrRemark & "', '" & StrPO & "')"
-        strStockCard = "Update tbl_stockcard set bal_qty = bal_qty - " & Val(IntQTY) & " where stock_no = '" & StrStockNo & "' and tbl_stockcard.date BETWEEN '" & StrDate & "' AND '" & StrDater & "'"
-        EditDatabase(strStockCard)
-        EditDatabase(strSQL)
+        strSQL = "Insert into tbl_stockcard (ris, stock_no, qty, date, bal_qty, remarks, po_num) Values (@p0, @p1, " & Val(IntQTY) & ", @p2, " & strBalQty & ", @p3, @p4)"
+        strStockCard = "Update tbl_stockcard set bal_qty = bal_qty - " & Val(IntQTY) & " where stock_no = @p0 and tbl_stockcard.date BETWEEN @p1 AND @p2"
+        EditDatabase(strStockCard, StrStockNo, StrDate, StrDater)
+        EditDatabase(strSQL, StrRIS, StrStockNo, StrDate, StrRemark & "", StrPO)
     End Sub
 
     Function ListStockNo(ListedStock As ArrayList) As DataTable
@@ -27,12 +28,12 @@ Public Class clsIssuance
     End Function
 
     Sub SubtractStockRIS(StrStock As String, intQty As Integer) 'sub stocks
-        Dim StrSQL As String = "Update tbl_items set tbl_items.qty = qty - " & intQty & " Where tbl_items.stock_no = '" & StrStock & "'"
-        EditDatabase(StrSQL)
+        Dim StrSQL As String = "Update tbl_items set tbl_items.qty = qty - " & intQty & " Where tbl_items.stock_no = @p0"
+        EditDatabase(StrSQL, StrStock)
     End Sub
 
     Sub AddStockRIS(StrStock As String, intQty As Integer, StrProperty As String, StrPONum As String) 'add sum
-        dtr = LocalConnect("Select qty from tbl_items where stock_no = '" & StrStock & "' and po_num = '" & StrPONum & "'")
+        dtr = LocalConnect("Select qty from tbl_items where stock_no = @p0 and po_num = @p1", StrStock, StrPONum)
         If frmMain.tssNetStatus.Text = "Connected" Then
         End If
         For Each drTemp As DataRow In dtr.Rows()
@@ -40,8 +41,8 @@ Public Class clsIssuance
         Next
         Dim IntSumStock As Integer = intStockCard + intQty
         Dim IntNegQty As Integer = intQty * -1
-        Dim StrSQL As String = "Update tbl_items set tbl_items.qty = " & intQty & ", tbl_items.is_deleted = 0 Where tbl_items.stock_no = '" & StrStock & "' and po_num = '" & StrPONum & "'"
-        EditDatabase(StrSQL)
+        Dim StrSQL As String = "Update tbl_items set tbl_items.qty = " & IntSumStock & ", tbl_items.is_deleted = 0 Where tbl_items.stock_no = @p0 and po_num = @p1"
+        EditDatabase(StrSQL, StrStock, StrPONum)
     End Sub
 
     Function NewRIS(StrNewDate As Date) As String
@@ -83,7 +84,7 @@ Public Class clsIssuance
         Dim Dt As DataTable
         Dt = LocalConnect("Select distinct tbl_po_details.req_officer, tbl_ris.office, tbl_ris.rc_code, tbl_ris.approved_by, 
                                                 tbl_ris.issued_by, tbl_ris.received_by, tbl_po_details.supplier, tbl_ris.po, tbl_po_details.fund_cluster, tbl_ris.date from 
-                                                tbl_ris left join tbl_po_details on tbl_ris.po = tbl_po_details.po_num where ris_no = '" & StrRIS & "' and tbl_po_details.is_deleted = 0")
+                                                tbl_ris left join tbl_po_details on tbl_ris.po = tbl_po_details.po_num where ris_no = @p0 and tbl_po_details.is_deleted = 0", StrRIS)
         Return Dt
     End Function
 
@@ -92,18 +93,18 @@ Public Class clsIssuance
         Dt = LocalConnect("Select tbl_stockcard.stock_no, tbl_items.unit, concat(tbl_items.items, ', ', tbl_items.description), 
                                                 tbl_stockcard.bal_qty, tbl_stockcard.qty, tbl_stockcard.remarks from tbl_items, tbl_stockcard 
                                                 left join tbl_ris on tbl_ris.ris_no = tbl_stockcard.ris
-                                                where tbl_stockcard.ris = '" & StrRIS & "' and tbl_stockcard.stock_no = tbl_items.stock_no group by stock_no union
+                                                where tbl_stockcard.ris = @p0 and tbl_stockcard.stock_no = tbl_items.stock_no group by stock_no union
                                                 select tbl_property.property_no, tbl_property.unit, concat(tbl_property.ppe, ', ', tbl_property.desc), '0', 
                                                 tbl_property.qty, '' from tbl_property left join tbl_transfer on tbl_property.par_no = tbl_transfer.par_no
-                                                where tbl_property.stock_no = '' and tbl_transfer.ris_no = '" & StrRIS & "' and tbl_property.is_deleted = 0")
+                                                where tbl_property.stock_no = '' and tbl_transfer.ris_no = @p0 and tbl_property.is_deleted = 0", StrRIS)
         Return Dt
     End Function
 
     Sub DeleteIssuance(StrStock As String, StrQty As String, StrDate As String, StrRIS As String) 'Delete RIS and return the stocks
         Dim Dt As DataTable
-        Dt = LocalConnect("Select tbl_ris.date from tbl_ris where ris_no = '" & StrRIS & "'")
+        Dt = LocalConnect("Select tbl_ris.date from tbl_ris where ris_no = @p0", StrRIS)
         Dim DtStockCard As DataTable 'Get the balance quantity of the chosen stock no under given RIS
-        DtStockCard = LocalConnect("Select qty from tbl_stockcard where ris = '" & StrRIS & "' and stock_no = '" & StrStock & "'")
+        DtStockCard = LocalConnect("Select qty from tbl_stockcard where ris = @p0 and stock_no = @p1", StrRIS, StrStock)
         Dim intQty As Integer = If(DtStockCard.Rows.Count > 0, CInt(Val(DtStockCard.Rows(0)(0).ToString)), 0)
         If Dt.Rows.Count < 1 Then
             MsgBox("An error occured. Please contact your IT department for assistance.", MsgBoxStyle.Information, "Error")
@@ -113,10 +114,10 @@ Public Class clsIssuance
                 Try
                     Dim CurrentDateNow As Date = Date.Now
                     Dim StrDater As String = CurrentDateNow.ToString("yyyy-MM-dd HH:mm:ss")
-                    Dim strStockCardUpdate As String = "Update tbl_stockcard set bal_qty = bal_qty + " & Val(intQty) & " where stock_no = '" & StrStock & "' and tbl_stockcard.date BETWEEN '" & StrDate & "' AND '" & StrDater & "'"
-                    Dim strItemsUpdate As String = "Update tbl_items set qty = qty + " & Val(intQty) & " where stock_no = '" & StrStock & "'"
-                    EditDatabase(strStockCardUpdate)
-                    EditDatabase(strItemsUpdate)
+                    Dim strStockCardUpdate As String = "Update tbl_stockcard set bal_qty = bal_qty + " & Val(intQty) & " where stock_no = @p0 and tbl_stockcard.date BETWEEN @p1 AND @p2"
+                    Dim strItemsUpdate As String = "Update tbl_items set qty = qty + " & Val(intQty) & " where stock_no = @p0"
+                    EditDatabase(strStockCardUpdate, StrStock, StrDate, StrDater)
+                    EditDatabase(strItemsUpdate, StrStock)
                 Catch
                     MsgBox("Unable to perform the process.", MsgBoxStyle.Critical, "Error")
                     Exit Sub
@@ -125,10 +126,10 @@ Public Class clsIssuance
                 Try
                     Dim CurrentDateNow As Date = Date.Now
                     Dim StrDater As String = CurrentDateNow.ToString("yyyy-MM-dd HH:mm:ss")
-                    Dim strStockCardUpdate As String = "Update tbl_stockcard set bal_qty = bal_qty + " & Val(intQty) & " where stock_no = '" & StrStock & "' and tbl_stockcard.date BETWEEN '" & strRISDate & "' AND '" & StrDater & "'"
-                    Dim strItemsUpdate As String = "Update tbl_items set qty = qty + " & Val(intQty) & " where stock_no = '" & StrStock & "'"
-                    EditDatabase(strStockCardUpdate)
-                    EditDatabase(strItemsUpdate)
+                    Dim strStockCardUpdate As String = "Update tbl_stockcard set bal_qty = bal_qty + " & Val(intQty) & " where stock_no = @p0 and tbl_stockcard.date BETWEEN @p1 AND @p2"
+                    Dim strItemsUpdate As String = "Update tbl_items set qty = qty + " & Val(intQty) & " where stock_no = @p0"
+                    EditDatabase(strStockCardUpdate, StrStock, strRISDate, StrDater)
+                    EditDatabase(strItemsUpdate, StrStock)
                 Catch
                     MsgBox("Unable to perform the process.", MsgBoxStyle.Critical, "Error")
                     Exit Sub
@@ -138,24 +139,24 @@ Public Class clsIssuance
     End Sub
 
     Sub DeleteRISPARICS(StrRIS As String) 'Delete everything related to the RIS, and return the property transferred under the said RIS
-        Dim strSQL As String = "Delete from tbl_stockcard where ris = '" & StrRIS & "'"
+        Dim strSQL As String = "Delete from tbl_stockcard where ris = @p0"
         Dim Dt As DataTable
-        Dt = LocalConnect("Select par_no from tbl_transfer where ris_no = '" & StrRIS & "'")
+        Dt = LocalConnect("Select par_no from tbl_transfer where ris_no = @p0", StrRIS)
         For Each dr As DataRow In Dt.Rows
             Dim strTransferPAR As String = dr.Item(0).ToString
-            Dim strTODT As String = "Update tbl_property set par_no = null where par_no = '" & strTransferPAR & "'"
-            EditDatabase(strTODT)
+            Dim strTODT As String = "Update tbl_property set par_no = null where par_no = @p0"
+            EditDatabase(strTODT, strTransferPAR)
         Next
-        Dim strDelTOD As String = "Delete from tbl_transfer where ris_no = '" & StrRIS & "' and ptr_no is null"
+        Dim strDelTOD As String = "Delete from tbl_transfer where ris_no = @p0 and ptr_no is null"
         Dim DtItems As DataTable
-        DtItems = LocalConnect("Select property_no, par_no from tbl_transfer where ris_no = '" & StrRIS & "'")
-        EditDatabase(strDelTOD)
-        EditDatabase(strSQL)
+        DtItems = LocalConnect("Select property_no, par_no from tbl_transfer where ris_no = @p0", StrRIS)
+        EditDatabase(strDelTOD, StrRIS)
+        EditDatabase(strSQL, StrRIS)
     End Sub
 
     Function DisplayDateSupplier(StrStockNo As String) As DataTable
         Dim Dt As DataTable
-        Dt = LocalConnect("Select date, supplier, ris from tbl_stockcard where stock_no = '" & StrStockNo & "' and supplier is not null")
+        Dt = LocalConnect("Select date, supplier, ris from tbl_stockcard where stock_no = @p0 and supplier is not null", StrStockNo)
         Return Dt
     End Function
 
@@ -166,21 +167,21 @@ Public Class clsIssuance
             Dt = LocalConnect("select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_items.type = '" & StrFilter & "' group by tbl_stockcard.ris")
+                                                BETWEEN @p0 and @p1 and tbl_items.type = @p2 group by tbl_stockcard.ris", StrFrom, StrTo, StrFilter)
             strSQL = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_items.type = '" & StrFilter & "' group by tbl_stockcard.ris"
+                                                BETWEEN '" & MySqlHelper.EscapeString(StrFrom) & "' and '" & MySqlHelper.EscapeString(StrTo) & "' and tbl_items.type = '" & MySqlHelper.EscapeString(StrFilter) & "' group by tbl_stockcard.ris"
         Else
             Dim DtType As DataTable
             DtType = LocalConnect("select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter.Replace("'", "''") & "' group by tbl_stockcard.ris")
+                                                BETWEEN @p0 and @p1 and tbl_ris.office = @p2 group by tbl_stockcard.ris", StrFrom, StrTo, StrFilter)
             strSQL = "select tbl_stockcard.ris as 'RIS No.', tbl_ris.date as 'Date Received', tbl_ris.office as 'Requitioning Office', 
                                                 tbl_items.type as 'Supply Type' from tbl_stockcard left join tbl_ris on tbl_stockcard.ris = tbl_ris.ris_no
                                                 left join tbl_items on tbl_stockcard.stock_no = tbl_items.stock_no where tbl_stockcard.ris is not null and tbl_stockcard.date 
-                                                BETWEEN '" & StrFrom & "' and '" & StrTo & "' and tbl_ris.office = '" & StrFilter.Replace("'", "''") & "' group by tbl_stockcard.ris"
+                                                BETWEEN '" & MySqlHelper.EscapeString(StrFrom) & "' and '" & MySqlHelper.EscapeString(StrTo) & "' and tbl_ris.office = '" & MySqlHelper.EscapeString(StrFilter) & "' group by tbl_stockcard.ris"
         End If
         Return strSQL
     End Function
@@ -203,16 +204,16 @@ Public Class clsIssuance
         strMonth = String.Format("{0}", StrDate.ToString("MM"))
         strDefault = strDefault & "-" & strMonth & "-" & StrInitial
         Dim dt As DataTable
-        dt = LocalConnect("Select par_no from tbl_transfer where par_no like '%" & strDefault & "%'")
+        dt = LocalConnect("Select par_no from tbl_transfer where par_no like @p0", "%" & strDefault & "%")
         If dt.Rows.Count > 0 Then
             intPARNo = 1
             strPAR = strDefault + intPARNo.ToString
             Dim Dt1 As DataTable
-            Dt1 = LocalConnect("Select par_no from tbl_transfer where par_no like '%" & strPAR & "%'")
+            Dt1 = LocalConnect("Select par_no from tbl_transfer where par_no like @p0", "%" & strPAR & "%")
             Dim strNextPAR As String
             Do While Dt1.Rows.Count <> 0
                 strNextPAR = strDefault + intPARNo.ToString
-                Dt1 = LocalConnect("Select par_no from tbl_transfer where par_no like '%" & strNextPAR & "%'")
+                Dt1 = LocalConnect("Select par_no from tbl_transfer where par_no like @p0", "%" & strNextPAR & "%")
                 intPARNo = intPARNo + 1
                 strPAR = strNextPAR
             Loop
@@ -230,7 +231,7 @@ Public Class clsIssuance
         Dt = LocalConnect("Select tbl_transfer.par_no, tbl_transfer.property_no, tbl_property.ppe, tbl_property.desc, 
                                                    tbl_transfer.qty, tbl_transfer.total_cost, tbl_property.unit, tbl_property.amount, tbl_property.life_span
                                                    from tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no 
-                                                   where tbl_transfer.par_no = '" & StrPARno & "'")
+                                                   where tbl_transfer.par_no = @p0", StrPARno)
         Return Dt
     End Function
 
@@ -240,21 +241,21 @@ Public Class clsIssuance
             Dt = LocalConnect("Select distinct tbl_property.property_no ProNo, tbl_property.unit,tbl_property.ppe, tbl_property.desc, 
                                                     tbl_property.add_desc, 0, tbl_property.qty, tbl_property.remarks, tbl_property.stock_no, tbl_property.amount, 
                                                     tbl_property.par_no, tbl_property.life_span from tbl_property left join tbl_transfer on tbl_property.par_no = tbl_transfer.par_no where 
-                                                    tbl_transfer.ris_no = '" & StrRIS & "' and tbl_property.amount >= 15000 union 
+                                                    tbl_transfer.ris_no = @p0 and tbl_property.amount >= 15000 union 
                                                     Select distinct tbl_property.property_no ProNo, tbl_property.unit,tbl_property.ppe, tbl_property.desc, 
                                                     tbl_property.add_desc, 0, tbl_property.qty, tbl_property.remarks, tbl_property.stock_no, tbl_property.amount, 
                                                     tbl_property.par_no, tbl_property.life_span  from tbl_property left join tbl_transfer on tbl_property.par_no = tbl_transfer.par_no where 
-                                                    tbl_property.po_num = '" & StrPO & "' and tbl_property.par_no is null and tbl_property.amount >= 15000")
+                                                    tbl_property.po_num = @p1 and tbl_property.par_no is null and tbl_property.amount >= 15000", StrRIS, StrPO)
             Return Dt
         Else
             Dt = LocalConnect("Select distinct tbl_property.property_no ProNo, tbl_property.unit,tbl_property.ppe, tbl_property.desc, 
                                                     tbl_property.add_desc, 0, tbl_property.qty, tbl_property.remarks, tbl_property.stock_no, tbl_property.amount, 
                                                     tbl_property.par_no, tbl_property.life_span from tbl_property left join tbl_transfer on tbl_property.par_no = tbl_transfer.par_no where 
-                                                    tbl_transfer.ris_no = '" & StrRIS & "' and tbl_property.amount < 15000 union 
+                                                    tbl_transfer.ris_no = @p0 and tbl_property.amount < 15000 union 
                                                     Select distinct tbl_property.property_no ProNo, tbl_property.unit,tbl_property.ppe, tbl_property.desc, 
                                                     tbl_property.add_desc, 0, tbl_property.qty, tbl_property.remarks, tbl_property.stock_no, tbl_property.amount, 
                                                     tbl_property.par_no, tbl_property.life_span  from tbl_property left join tbl_transfer on tbl_property.par_no = tbl_transfer.par_no where 
-                                                    tbl_property.po_num = '" & StrPO & "' and tbl_property.par_no is null and tbl_property.amount < 15000")
+                                                    tbl_property.po_num = @p1 and tbl_property.par_no is null and tbl_property.amount < 15000", StrRIS, StrPO)
             Return Dt
         End If
     End Function

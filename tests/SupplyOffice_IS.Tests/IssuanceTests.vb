@@ -78,10 +78,11 @@ Public Class IssuanceTests
         UI.Answer(Sub()
                       f.cbPO.SelectedItem = "PO-1"
                       f.dgRecord.Rows(0).Cells("clmQTY").Value = 4
+                      f.dgRecord.Rows(0).Cells("clmRemarks").Value = "Dean's"
                       f.cbReceived.Text = "Maria Santos"
                       f.btnSave.PerformClick()
                   End Sub)
-        Assert.Equal({"S-001 4 2"}, Db.Query("Select concat_ws(' ', stock_no, qty, bal_qty) from tbl_stockcard where ris = @p0", Month & "-0001").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal({"S-001 4 2 Dean's"}, Db.Query("Select concat_ws(' ', stock_no, qty, bal_qty, remarks) from tbl_stockcard where ris = @p0", Month & "-0001").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
 
         ' The stock card and the property card show the issuance.
         UI.Answer(Sub() Forms.frmMain.StockCardToolStripMenuItem1.PerformClick())
