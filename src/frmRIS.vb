@@ -497,6 +497,7 @@ Public Class frmRIS
                     Dim userEntry As Integer = CInt(Val(dgRecord.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString))
                     If userEntry = 0 Then
                         MsgBox("Value not valid. You cannot change value to 0.", MsgBoxStyle.Information, "Information")
+                        Exit Sub
                     Else
                         If q.Rows.Count = 0 Then
 
@@ -504,7 +505,7 @@ Public Class frmRIS
                             Dim q1 As DataTable = LocalConnect("Select qty, bal_qty, supplier from tbl_stockcard where stock_no = '" & SqlText(strStock) & "' and 
                                                                      tbl_stockcard.date < '" & Strdate & "' order by date desc limit 1")
                             For Each dr As DataRow In q1.Rows
-                                RowQTY2 = Val(dr(0).ToString)
+                                RowQTY2 = Val(dr(1).ToString)
                                 RowQTY = 0
                                 QTYDiff = RowQTY - userEntry
                             Next

@@ -350,7 +350,7 @@ Public Class DeliveryTests
         ' A slip opened after a PO drop-down, or a PO change answered No, on another slip shows its
         ' own PO unasked, and its Save keeps it. A QTY corrected after a refused one exports as issued.
         UI.Run(Sub() c.btnRefresh.PerformClick())
-        Dim pos As New List(Of String)
+        Dim pos As New List(Of String), zero As String = Nothing
         msgs = UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 1),
                          CType(Sub(f As Form)
                                    Dim r = CType(f, frmRIS)
@@ -368,11 +368,12 @@ Public Class DeliveryTests
                                           pos.Add(r.txtPO.Text)
                                           r.btnEdit.PerformClick()
                                           PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
-                                          For Each qty In {"500", "3"}
+                                          For Each qty In {"0", "500", "3"}
                                               r.dgRecord.CurrentCell = r.dgRecord(4, 0)
                                               r.dgRecord.BeginEdit(True)
                                               r.dgRecord.EditingControl.Text = qty
                                               r.dgRecord.EndEdit()
+                                              If qty = "0" Then zero = r.dgRecord.Rows(0).Cells(3).Value.ToString
                                           Next
                                           PropertyData.Raise(r.dgRecord, "CellMouseClick", 6, 0)
                                           Dim out = Console.Out, printed As New IO.StringWriter
@@ -383,7 +384,8 @@ Public Class DeliveryTests
                                           r.Close()
                                       End Sub, Action(Of Form))))
         Assert.Equal({"PO-2", "PO-2", "PO-1"}, pos)
-        Assert.Equal({"Are you sure you want to change the PO number under this RIS number? Supplies and properties under this RIS number will be removed and replaced. Do you want to continue?", "Items successfully updated and saved.", "Value not valid. Entered value will result negative value in available quantity."}, msgs)
+        Assert.Equal({"Are you sure you want to change the PO number under this RIS number? Supplies and properties under this RIS number will be removed and replaced. Do you want to continue?", "Items successfully updated and saved.", "Value not valid. You cannot change value to 0.", "Value not valid. Entered value will result negative value in available quantity."}, msgs)
+        Assert.Equal("7", zero)
         Assert.Equal({"2026-01-0000|PO-2", "2026-01-0001|PO-1"}, Rows("Select ris_no, po from tbl_ris order by id"))
         Assert.Equal({"6", "x", "", "3"}, exported)
     End Sub
