@@ -600,49 +600,49 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
         Dim StrSearch As String = "SELECT * FROM tbl_items WHERE "
         If Not String.IsNullOrEmpty(StrStockNo) AndAlso String.IsNullOrEmpty(StrProNo) Then
-            StrSearch &= "stock_no = '" & StrStockNo & "'"
+            StrSearch &= "stock_no = @p0"
         ElseIf Not String.IsNullOrEmpty(StrProNo) AndAlso String.IsNullOrEmpty(StrStockNo) Then
-            StrSearch &= "property_no = '" & StrProNo & "'"
+            StrSearch &= "property_no = @p1"
         ElseIf Not String.IsNullOrEmpty(StrStockNo) AndAlso Not String.IsNullOrEmpty(StrProNo) Then
-            StrSearch &= "(stock_no = '" & StrStockNo & "' OR property_no = '" & StrProNo & "')"
+            StrSearch &= "(stock_no = @p0 OR property_no = @p1)"
         Else
             ' Handle the case when both strings are empty
             ' Modify SQL condition to return no results
             StrSearch += "1 = 0"
         End If
-        Dim TblSearch As DataTable = LocalConnect(StrSearch)
-        Dim TblSearchOnline As DataTable = OnlineConnect("Select * from tbl_items where stock_no = '" & StrStockNo & "' and campus = '" & frmMain.tssCampus.Text & "' and po_num= '" & StrPoNum & "'")
+        Dim TblSearch As DataTable = LocalConnect(StrSearch, StrStockNo, StrProNo)
+        Dim TblSearchOnline As DataTable = OnlineConnect("Select * from tbl_items where stock_no = @p0 and campus = @p1 and po_num= @p2", StrStockNo, frmMain.tssCampus.Text, StrPoNum)
 
         Dim StrWhere As String = ""
         If StrStockNo <> "" Then
-            StrWhere = StrWhere & "stock_no = '" & StrStockNo & "'"
+            StrWhere = StrWhere & "stock_no = @p0"
         End If
 
         If StrProNo <> "" Then
             If StrWhere <> "" Then
                 StrWhere = StrWhere & " or "
             End If
-            StrWhere = StrWhere & "property_no = '" & StrProNo & "'"
+            StrWhere = StrWhere & "property_no = @p1"
         End If
 
         If StrWhere <> "" Then
             StrWhere = "(" & StrWhere & ") and "
         End If
 
-        StrWhere = StrWhere & "po_num = '" & StrPoNum & "'"
+        StrWhere = StrWhere & "po_num = @p2"
 
         Dim StrSearchlocal As String = "Select * from tbl_items where " & StrWhere
 
-        Dim TblLocalItems As DataTable = LocalConnect(StrSearchlocal)
+        Dim TblLocalItems As DataTable = LocalConnect(StrSearchlocal, StrStockNo, StrProNo, StrPoNum)
 
         If TblLocalItems.Rows.Count > 0 Then
 
-            Dim StrEditSQL As String = "Update tbl_items set items = '" & StrItem & "', description = '" & StrDesc & "', stock_no = '" & StrStockNo & "', " &
-                                       "amount = '" & StrTotalPrice & "', unit = '" & StrUnit & "', reorder_qty = '" & StrReorder & "'," &
-                                       " type = '" & StrType & "', qty = '" & StrQty & "', is_deleted = 0, property_no = '" & StrProNo &
-                                       "' where " & StrWhere
+            Dim StrEditSQL As String = "Update tbl_items set items = @p3, description = @p4, stock_no = @p0, " &
+                                       "amount = @p5, unit = @p6, reorder_qty = @p7," &
+                                       " type = @p8, qty = @p9, is_deleted = 0, property_no = @p1" &
+                                       " where " & StrWhere
 
-            EditDatabase(StrEditSQL)
+            EditDatabase(StrEditSQL, StrStockNo, StrProNo, StrPoNum, StrItem, StrDesc, StrTotalPrice, StrUnit, StrReorder, StrType, StrQty)
 
         Else
 
@@ -650,10 +650,10 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
         If TblSearch.Rows.Count > 0 Then
         Else
-            Dim StrExportItems As String = "Insert into tbl_items (stock_no, items, description, unit, reorder_qty, is_deleted, type, entity, qty, property_no, po_num, amount) Values ('" & StrStockNo & "', 
-                                   '" & StrItem & "', '" & StrDesc.Replace("'", "''") & "', '" & StrUnit & "', " & Val(StrReorder) & ", 0, '" & StrType & "', '" & StrEntity & "', " & Val(StrQty) & ", '" & StrProNo & "', '" & StrPoNum & "', '" & StrTotalPrice & "')"
+            Dim StrExportItems As String = "Insert into tbl_items (stock_no, items, description, unit, reorder_qty, is_deleted, type, entity, qty, property_no, po_num, amount) Values (@p0, 
+                                   @p1, @p2, @p3, " & Val(StrReorder) & ", 0, @p4, @p5, " & Val(StrQty) & ", @p6, @p7, @p8)"
 
-            EditDatabase(StrExportItems)
+            EditDatabase(StrExportItems, StrStockNo, StrItem, StrDesc, StrUnit, StrType, StrEntity, StrProNo, StrPoNum, StrTotalPrice)
         End If
 
 
@@ -1270,7 +1270,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                    " a.type as 'Stock Type', a.unit as 'Unit', a.qty as 'QTY', b.amount as 'Total Amount'," &
                                                    " b.bal_qty as 'Available QTY', a.reorder_qty as 'Reorder QTY', b.remarks as 'Remarks', b.fund_cluster" &
                                                    " From tbl_items a Left Join (Select c.stock_no, d.bal_qty , d.date, d.amount, d.remarks, d.ris, " &
-                                                   " d.fund_cluster From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
+                                                   " d.fund_cluster, d.is_deleted From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
                                                    " Join tbl_stockcard d on c.stock_no = d.stock_no) b on a.stock_no = b.stock_no" &
                                                    " where b.ris is not null and b.is_deleted = 0")
 
@@ -1279,7 +1279,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
     Function SelectIssuedItem(ByVal StrStockNo As String, ByVal StrPPE As String, ByVal StrDesc As String) As DataTable
         If StrStockNo = "" Or StrStockNo = "--None--" Then
-            Dim StrSearchNo As DataTable = LocalConnect("Select stock_no from tbl_items where items = '" & StrPPE & "' and description = '" & StrDesc & "'And stock_no <> '' and is_deleted = 0")
+            Dim StrSearchNo As DataTable = LocalConnect("Select stock_no from tbl_items where items = @p0 and description = @p1 And stock_no <> '' and is_deleted = 0", StrPPE, StrDesc)
 
             For Each row As DataRow In StrSearchNo.Rows
                 StrStockNo = row.Item(0).ToString()
@@ -1289,9 +1289,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                    " a.type as 'Stock Type', a.unit as 'Unit', b.amount as 'Total Amount'," &
                                                    " b.qty as 'Available QTY', a.reorder_qty as 'Reorder QTY', b.remarks as 'Remarks', b.fund_cluster" &
                                                    " From tbl_items a Left Join (Select c.stock_no, d.qty , d.date, d.amount, d.remarks, d.ris, " &
-                                                   " d.fund_cluster From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
+                                                   " d.fund_cluster, d.is_deleted From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
                                                    " Join tbl_stockcard d on c.stock_no = d.stock_no) b on a.stock_no = b.stock_no" &
-                                                   " where b.fund_cluster is not null and b.stock_no = '" & StrStockNo & "' and b.is_deleted = 0")
+                                                   " where b.fund_cluster is not null and b.stock_no = @p0 and b.is_deleted = 0", StrStockNo)
 
             Return strQuery
         Else
@@ -1299,9 +1299,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                                                    " a.type as 'Stock Type', a.unit as 'Unit', b.amount as 'Total Amount'," &
                                                    " b.qty as 'Available QTY', a.reorder_qty as 'Reorder QTY', b.remarks as 'Remarks', b.fund_cluster" &
                                                    " From tbl_items a Left Join (Select c.stock_no, d.qty , d.date, d.amount, d.remarks, d.ris, " &
-                                                   " d.fund_cluster From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
+                                                   " d.fund_cluster, d.is_deleted From (Select stock_no, max(date) MaxDate from tbl_stockcard group by stock_no) c " &
                                                    " Join tbl_stockcard d on c.stock_no = d.stock_no) b on a.stock_no = b.stock_no" &
-                                                   " where b.fund_cluster is not null and b.stock_no = '" & StrStockNo & "' and b.is_deleted = 0")
+                                                   " where b.fund_cluster is not null and b.stock_no = @p0 and b.is_deleted = 0", StrStockNo)
 
             Return StrSearchFund
 

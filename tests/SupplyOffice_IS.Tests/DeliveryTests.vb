@@ -108,6 +108,7 @@ Public Class DeliveryTests
         Assert.Equal({"4010-1||10|250", "4010-2||20|10", "|026-5030-1|1|20000"}, GridRows(f.dgDelivery, 2, 3, 11, 12))
         UI.Answer(Sub() Raise(f.dgDelivery, "CellContentClick", 0, 0), Dialog(Sub(s)
                                                                                   s.txtQty.Text = "12"
+                                                                                  s.cbDesc.Text = "A4 80'S"
                                                                                   s.btnSave.PerformClick()
                                                                                   s.Close()
                                                                               End Sub))
@@ -117,6 +118,7 @@ Public Class DeliveryTests
         Assert.Equal({"New stock/s record saved."}, UI.Answer(Sub() f.btnSave.PerformClick()))
         Assert.Equal({"PO-1|2026-01-05 09:00|01|ACME TRADING|ADMIN|JUAN CRUZ|IAR-PO-1"}, Rows("Select po_num, date_format(del_date, '%Y-%m-%d %H:%i'), fund_cluster, supplier, req_office, req_officer, iar_num from tbl_po_details"))
         Assert.Equal({"4010-1|BOND PAPER|12|PO-1|OFFICE SUPPLIES|5", "4010-2|BALLPEN|0|PO-1|OFFICE SUPPLIES|5", "|LAPTOP|1|PO-1|OFFICE EQUIPMENT|0"}, Rows("Select stock_no, items, qty, po_num, type, reorder_qty from tbl_items order by id"))
+        Assert.Equal("A4 80'S", Db.Scalar("Select description from tbl_items where stock_no = '4010-1'"))
         Assert.Equal({"4010-1|12|12|250.00|PO-1", "4010-2|20|0|10.00|PO-1"}, Rows("Select stock_no, qty, bal_qty, unit_price, po_num from tbl_stockcard order by id"))
         Assert.Equal({"026-5030-1|LAPTOP|SN-1|OFFICE EQUIPMENT|20000.00|PO-1|1"}, Rows("Select property_no, ppe, add_desc, pro_type, amount, po_num, is_deleted + 0 from tbl_property"))
 
