@@ -2,8 +2,8 @@ Public Class clsProperty
     Dim clsItems As New clsStock
     Public Sub SaveNewProperty(StrItem As String, StrDesc As String, StrType As String, StrPropertyNo As String, StrStockNo As String, StrQTY As String, StrUnit As String, StrDate As String, StrAddDesc As String, StrAmount As Integer, StrPONum As String, StrRemarks As String, StrFund As String, StrCampus As String)
 
-        Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no = '" & StrPropertyNo & "'")
-        Dim onlinedb As DataTable = ModConn.OnlineConnect("Select property_no from tbl_property where property_no = '" & StrPropertyNo & "' and campus = '" & StrCampus & "'")
+        Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no = @p0", StrPropertyNo)
+        Dim onlinedb As DataTable = ModConn.OnlineConnect("Select property_no from tbl_property where property_no = @p0 and campus = @p1", StrPropertyNo, StrCampus)
 
         clsItems.SaveItem(StrStockNo, StrItem, StrDesc, StrUnit, "0", StrType, "VALVIVAN STATE UNIVERSITY", Val(StrQTY), StrPropertyNo, StrPONum, StrRemarks, StrAmount)
         'SAVING PROPERTY AS ITEM
@@ -24,23 +24,23 @@ Public Class clsProperty
                         Dim strToBeConverted = first.Remove(0, 11)
                         Dim integer1 As Integer = CInt(strToBeConverted)
                         StrPropertyNo = sta & "-" & (integer1 + i).ToString
-                        db = ModConn.LocalConnect("Select property_no from tbl_property where property_no = '" & StrPropertyNo & "'")
+                        db = ModConn.LocalConnect("Select property_no from tbl_property where property_no = @p0", StrPropertyNo)
 
                         If db.Rows.Count > 0 Then
                             MsgBox("Property Number already exist. Unable to save properties.", MsgBoxStyle.OkOnly)
                         Else
                             If ModConn.OnlineServerConn = False Then
                                 Dim sql As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
-                                   '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "', '" & StrFund & "', 1)")
-                                ModConn.EditDatabase(sql)
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
+                                   @p7, @p8, @p9, @p10, @p11, 1)")
+                                ModConn.EditDatabase(sql, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund)
                             Else
 
 
                                 Dim onlinesql As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
-                                   '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "', '" & StrFund & "', 1)")
-                                ModConn.EditDatabase(onlinesql)
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
+                                   @p7, @p8, @p9, @p10, @p11, 1)")
+                                ModConn.EditDatabase(onlinesql, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund)
 
 
                             End If
@@ -50,23 +50,23 @@ Public Class clsProperty
                 Else
 
                     Dim sql As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1, " & Val(StrAmount) / Val(StrQTY) & ", 
-                                    '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "',  '" & StrFund & "', 0)")
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1, " & Val(StrAmount) / Val(StrQTY) & ", 
+                                    @p7, @p8, @p9, @p10,  @p11, 0)")
 
 
                     Dim onlinesql As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, campus) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1, " & Val(StrAmount) / Val(StrQTY) & ", 
-                                    '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "',  '" & StrFund & "', '" & StrCampus & "')")
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, campus) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1, " & Val(StrAmount) / Val(StrQTY) & ", 
+                                    @p7, @p8, @p9, @p10,  @p11, @p12)")
 
 
-                    Dim update As String = "Update tbl_property set property_no = '" & StrPropertyNo & "',  ppe = '" & StrItem.Replace("'", "''") & "',  " _
-                            & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-                            & "unit = '" & StrUnit & "', qty = " & 1 & ", amount = " & Val(StrAmount) / Val(StrQTY) & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', is_online = 1 WHERE  property_no = '" & StrPropertyNo & "'"
-                    ModConn.EditDatabase(sql)
+                    Dim update As String = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+                            & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+                            & "unit = @p6, qty = " & 1 & ", amount = " & Val(StrAmount) / Val(StrQTY) & " , fund_cluster = @p7 , po_num = @p8, is_online = 1 WHERE  property_no = @p0"
+                    ModConn.EditDatabase(sql, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund)
                     Try
-                        ModConn.EditOnlineDatabase(onlinesql)
+                        ModConn.EditOnlineDatabase(onlinesql, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund, StrCampus)
                     Catch ex As Exception
-                        ModConn.EditDatabase(update)
+                        ModConn.EditDatabase(update, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrFund, StrPONum)
                     End Try
 
 
@@ -80,23 +80,23 @@ Public Class clsProperty
 
 
             Else
-                Dim update As String = "Update tbl_property set property_no = '" & StrPropertyNo & "',  ppe = '" & StrItem.Replace("'", "''") & "',  " _
-                            & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-                            & "unit = '" & StrUnit & "', qty = " & 1 & ", amount = " & Val(StrAmount) / Val(StrQTY) & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', is_online = 1 WHERE  property_no = '" & StrPropertyNo & "'"
+                Dim update As String = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+                            & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+                            & "unit = @p6, qty = " & 1 & ", amount = " & Val(StrAmount) / Val(StrQTY) & " , fund_cluster = @p7 , po_num = @p8, is_online = 1 WHERE  property_no = @p0"
 
                 Dim insert As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
-                                   '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "', '" & StrFund & "', 0)")
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, is_online) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
+                                   @p7, @p8, @p9, @p10, @p11, 0)")
 
                 Dim onlinesql As String = ("Insert into tbl_property (property_no, is_deleted, ppe, tbl_property.desc, add_desc, pro_type, date_acq, unit, qty, amount,
-                                    stock_no, po_num, remarks, edited_by, fund_cluster, campus) Values ('" & StrPropertyNo & "', 0, '" & StrItem.Replace("'", "''") & "', '" & StrDesc.Replace("'", "''") & "','" & StrAddDesc.Replace("'", "''") & "', '" & StrType & "', '" & StrDate & "', '" & StrUnit & "', 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
-                                   '" & StrStockNo & "', '" & StrPONum & "', '" & StrRemarks.Replace("'", "''") & "', '" & frmMain.lblUsername.Text & "', '" & StrFund & "', '" & StrCampus & "')")
+                                    stock_no, po_num, remarks, edited_by, fund_cluster, campus) Values (@p0, 0, @p1, @p2,@p3, @p4, @p5, @p6, 1 , " & Val(StrAmount) / Val(StrQTY) & ", 
+                                   @p7, @p8, @p9, @p10, @p11, @p12)")
 
-                ModConn.EditDatabase(insert)
+                ModConn.EditDatabase(insert, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund)
                 Try
-                    ModConn.EditOnlineDatabase(onlinesql)
+                    ModConn.EditOnlineDatabase(onlinesql, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrStockNo, StrPONum, StrRemarks, frmMain.lblUsername.Text, StrFund, StrCampus)
                 Catch ex As Exception
-                    ModConn.EditDatabase(update)
+                    ModConn.EditDatabase(update, StrPropertyNo, StrItem, StrDesc, StrAddDesc, StrType, StrDate, StrUnit, StrFund, StrPONum)
                 End Try
 
 
@@ -107,7 +107,7 @@ Public Class clsProperty
     Public Sub NewPropertyCard(StrProNo As String, StrAmount As String, StrDate As String, StrRemarks As String, StrQTY As String, StrSupplier As String, IsBlankProperty As Boolean, StrIssuedBy As String, StrReceivedBy As String, StrToOfficer As String, StrOffice As String, StrPAR As String, StrEditedBy As String, StrFund As String)
 
         'CHECK PROPERTY IF EXIST IN THE SYSTEM
-        Dim db As DataTable = ModConn.LocalConnect("SELECT date_acq, bal_qty FROM tbl_propertycard where property_no = '" & StrProNo & "' and date_acq < '" & StrDate & "' order by date_acq desc")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT date_acq, bal_qty FROM tbl_propertycard where property_no = @p0 and date_acq < @p1 order by date_acq desc", StrProNo, StrDate)
         Dim balQty As Integer
 
 
@@ -124,12 +124,12 @@ Public Class clsProperty
         'property tranfer
         Dim amount As Integer = Val(StrQTY) * Val(StrAmount)
 
-        Dim sql As String = "Insert into tbl_propertycard (property_no, amount, date_acq, remarks, bal_qty, qty, supplier, stock_no, po_num)Values ('" & StrProNo & "', '" & StrAmount & "','" & StrDate & "', '" & StrRemarks.Replace("'", "''") & "', " & Val(balQty) & ", " & Val(StrQTY) & " , """ & StrSupplier & """ )"
+        Dim sql As String = "Insert into tbl_propertycard (property_no, amount, date_acq, remarks, bal_qty, qty, supplier)Values (@p0, @p1,@p2, @p3, " & Val(balQty) & ", " & Val(StrQTY) & " , @p4 )"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrProNo, StrAmount, StrDate, StrRemarks, StrSupplier)
 
         If IsBlankProperty = True Then
-            NewPropertyTransfer("", StrProNo, StrDate, StrRemarks.Replace("'", "''"), StrToOfficer.Replace("'", "''"), "", "", "", StrIssuedBy, StrReceivedBy, StrQTY, amount.ToString(), StrOffice.Replace("'", "''"), StrPAR, "", StrEditedBy, StrFund)
+            NewPropertyTransfer("", StrProNo, StrDate, StrRemarks, StrToOfficer, "", "", "", StrIssuedBy, StrReceivedBy, StrQTY, amount.ToString(), StrOffice, StrPAR, "", StrEditedBy, StrFund)
         Else
             NewPropertyTransfer(PTR, StrProNo, StrDate, StrRemarks, StrToOfficer, "", "", "", StrIssuedBy, StrReceivedBy, StrQTY, amount.ToString(), StrOffice, StrPAR, "", StrEditedBy, StrFund)
         End If
@@ -144,7 +144,7 @@ Public Class clsProperty
         Dim df As New clsStock
 
         'GET PROPERTY CODE FROM tbl_property_type USING THE PROPERTY TYPE JUST SELECTED (st = PropertyCode)
-        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = '" & StrType & "'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = @p0", StrType)
         Dim po As String = frmNewDelivery.txtPO.Text
         For Each rw As DataRow In db.Rows
             st = rw(0).ToString
@@ -261,7 +261,7 @@ Public Class clsProperty
                     adder += 1
 
                     proNoFinalize = String.Format("{0}-{1}", propertyNumber, adder)
-                        Dim db3 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no like '%" & proNoFinalize & "%'")
+                        Dim db3 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no like @p0", "%" & proNoFinalize & "%")
                         If NoDGVDuplicate(proNoFinalize) = False Or db3.Rows.Count > 0 Then
                             forceExit = False
 
@@ -281,7 +281,7 @@ Public Class clsProperty
             adder += 1
 
             proNoFinalize = String.Format("{0}-{1}", propertyNumber, adder)
-            Dim db3 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no like '%" & proNoFinalize & "%'")
+            Dim db3 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no like @p0", "%" & proNoFinalize & "%")
             If NoDGVDuplicate(proNoFinalize) = False Or db3.Rows.Count > 0 Then
                 forceExit2 = False
 
@@ -304,7 +304,7 @@ Public Class clsProperty
         Dim y As String = String.Format("{0}", df.ToString("MM"))
         Dim YearMonth As String = temp + "-" + y + "-"
 
-        Dim db As DataTable = ModConn.LocalConnect("SELECT concat('" & YearMonth & "', Max(CAST(SUBSTRING(ptr_no, 9) AS UNSIGNED))) FROM tbl_transfer WHERE ptr_no LIKE '%" & YearMonth & "%'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT concat(@p0, Max(CAST(SUBSTRING(ptr_no, 9) AS UNSIGNED))) FROM tbl_transfer WHERE ptr_no LIKE @p1", YearMonth, "%" & YearMonth & "%")
         Dim reader As DataRow = db.Rows(0)
         Dim tryptr As String = reader(0).ToString
         If reader(0).ToString = "" Then
@@ -329,7 +329,7 @@ Public Class clsProperty
 
         If StrPropertyNo = "" Then
             Try
-                Dim dbparam As DataTable = ModConn.LocalConnect("Select property_no from tbl_propertycard where items =  '" & StrProperty & "' and description  =  '" & StrDesc & "' and is_deleted = 0")
+                Dim dbparam As DataTable = ModConn.LocalConnect("Select property_no from tbl_propertycard where items =  @p0 and description  =  @p1 and is_deleted = 0", StrProperty, StrDesc)
                 Dim reader As DataRow = dbparam.Rows(0)
                 StrPropertyNo = reader(0).ToString
             Catch ex As Exception
@@ -343,7 +343,7 @@ Public Class clsProperty
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 
                                     LEFT JOIN tbl_emp AS to_officer ON to_officer.id = tbl_transfer.to_officer where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null 
+                                    tbl_transfer.property_no = @p0 and tbl_property.RLSDDP_no is null 
                                     order by tbl_transfer.date asc"
         Else
             strsql = "Select tbl_transfer.Date As Date, tbl_transfer.par_no As 'Reference/ PAR No.', tbl_transfer.qty as 'QTY', 
@@ -354,11 +354,11 @@ Public Class clsProperty
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 
                                     LEFT JOIN tbl_emp AS to_officer ON to_officer.id = tbl_transfer.to_officer where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null 
+                                    tbl_transfer.property_no = @p0 and tbl_property.RLSDDP_no is null 
                                     order by tbl_transfer.date asc"
         End If
 
-        db = ModConn.LocalConnect(strsql)
+        db = ModConn.LocalConnect(strsql, StrPropertyNo)
         Return db
     End Function
 
@@ -374,7 +374,7 @@ Public Class clsProperty
             Else
                 LblDesc = StrPPE & ", " & StrDesc
             End If
-            Dim db1 As DataTable = ModConn.LocalConnect("Select property_no, CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) as 'Description', unit, entity, fund_cluster, date_acq, qty, amount from tbl_property where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0")
+            Dim db1 As DataTable = ModConn.LocalConnect("Select property_no, CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) as 'Description', unit, entity, fund_cluster, date_acq, qty, amount from tbl_property where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  @p0 and tbl_property.is_deleted = 0", LblDesc)
 
 
                 For Each rw As DataRow In db1.Rows
@@ -383,14 +383,14 @@ Public Class clsProperty
 
             db3 = ModConn.LocalConnect("Select property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
                                                     tbl_po_details.del_date, qty, amount, tbl_property.life_span, stock_no, tbl_po_details.fund_cluster from tbl_property left join tbl_po_details on 
-                                                    tbl_property.po_num = tbl_po_details.po_num where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  '" & LblDesc & "' and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0")
+                                                    tbl_property.po_num = tbl_po_details.po_num where CONCAT_WS(', ', ppe, tbl_property.desc, add_desc) =  @p0 and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0", LblDesc)
             Return db3
 
         Else
 
             db2 = ModConn.LocalConnect("Select ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', unit, tbl_po_details.fund_cluster, 
                                                     tbl_po_details.del_date, qty, amount, tbl_property.life_span, stock_no , tbl_po_details.fund_cluster from tbl_property left join tbl_po_details on 
-                                                    tbl_property.po_num = tbl_po_details.po_num where property_no =  '" & StrPropertyNo & "' and tbl_property.is_deleted = 0")
+                                                    tbl_property.po_num = tbl_po_details.po_num where property_no =  @p0 and tbl_property.is_deleted = 0", StrPropertyNo)
 
 
             Return db2
@@ -412,10 +412,10 @@ Public Class clsProperty
 
     Public Function ListItemDesc(StrPropertyNo As String, StrPropertyDesc As String) As DataTable
         If StrPropertyDesc = "" Then
-            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where property_no = '" & StrPropertyNo & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where property_no = @p0 and is_deleted = 0", StrPropertyNo)
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where is_deleted = 0 having ItemDesc = '" & StrPropertyDesc & "'")
+            Dim db As DataTable = ModConn.LocalConnect("Select qty ,unit, CONCAT_WS(' ', tbl_property.desc, add_desc) as 'Description', property_no, fund_cluster from tbl_property where is_deleted = 0 having ItemDesc = @p0", StrPropertyDesc)
             Return db
 
         End If
@@ -424,7 +424,7 @@ Public Class clsProperty
     End Function
 
     Public Function ListPropertyDetails(StrPropertyNo As String, StrDate As String) As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select date_acq, bal_qty, fund_cluster, remarks from tbl_propertycard where property_no = '" & StrPropertyNo & "'  and date_acq < '" & StrDate & "' order by date_acq desc limit 1")
+        Dim db As DataTable = ModConn.LocalConnect("Select date_acq, bal_qty, fund_cluster, remarks from tbl_propertycard where property_no = @p0  and date_acq < @p1 order by date_acq desc limit 1", StrPropertyNo, StrDate)
 
         Return db
     End Function
@@ -457,13 +457,14 @@ Public Class clsProperty
         If StrTransferType = "" Then
             ''NO TRANSFER
             Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, date, con_ppe, from_officer, transfer_type, reason, issued_by, received_by, qty, office, par_no, remarks, edited_by, fund_cluster)" _
-            & "Values ('" & StrPropertyNo & "','" & StrDate & "', '" & StrConPPE & "', '" & StrFrom & "', '" & StrTransferType & "','" & StrReason & "', '" & StrIssuedBy & "', '" & StrReceivedBy & "', " & Val(StrQty) & ", 
-                                       """ & StrOffice.Replace("""", """""") & """, '" & StrPAR & "', '" & StrRemarks & "', '" & StrEditedBy & "', '" & StrFund & "')"
-            ModConn.EditDatabase(sqlTransfer)
+            & "Values (@p0,@p1, @p2, @p3, @p4,@p5, @p6, @p7, " & Val(StrQty) & ", 
+                                       @p8, @p9, @p10, @p11, @p12)"
+            ' A condition left empty in the transfer grid comes as Nothing; & "" stores it as an empty text, which the PTR list reads.
+            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrDate, StrConPPE & "", StrFrom, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrPAR, StrRemarks, StrEditedBy, StrFund)
 
 
         Else
-            Dim StrCheckDb As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = '" & StrPropertyNo & "' and date < '" & StrDate & "' order by date desc")
+            Dim StrCheckDb As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = @p0 and date < @p1 order by date desc", StrPropertyNo, StrDate)
 
             If StrCheckDb.Rows.Count < 1 Then
                 MsgBox("Transfer failed. Please check and change the date value to a valid one. Property cannot be transfer before the date it was issued to its current owner.", MsgBoxStyle.Exclamation, "Transfer Failed")
@@ -484,13 +485,13 @@ Public Class clsProperty
 
             ''WITH TRANSFER TO
             Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, ptr_no, date, con_ppe, from_officer, transfer_type, reason, issued_by, received_by, qty, office, total_cost, par_no, edited_by, fund_cluster)" _
-                & "Values ('" & StrPropertyNo & "', '" & StrPTRPARNo & "','" & StrDate & "', '" & StrConPPE & "', '" & StrTo & "','" & StrTransferType & "','" & StrReason & "', '" & StrIssuedBy & "', '" & StrReceivedBy & "', " & Val(StrQty) & ", 
-                                       '" & StrOffice.Replace("'", "''") & "' , '" & StrTotal & "', '" & StrPAR & "' , '" & StrEditedBy & "', '" & StrFund & "')"
-            Dim toUpdate As String = "Update tbl_transfer set to_officer = '" & StrTo & "' WHERE  property_no = '" & StrPropertyNo & "' and date = '" & sqlDate & "'"
-            Dim PARtoPro As String = "Update tbl_property set par_no = '" & StrPAR & "' where property_no = '" & StrPropertyNo & "'"
-            ModConn.EditDatabase(PARtoPro)
-            ModConn.EditDatabase(toUpdate)
-            ModConn.EditDatabase(sqlTransfer)
+                & "Values (@p0, @p1,@p2, @p3, @p4,@p5,@p6, @p7, @p8, " & Val(StrQty) & ", 
+                                       @p9 , @p10, @p11 , @p12, @p13)"
+            Dim toUpdate As String = "Update tbl_transfer set to_officer = @p0 WHERE  property_no = @p1 and date = @p2"
+            Dim PARtoPro As String = "Update tbl_property set par_no = @p0 where property_no = @p1"
+            ModConn.EditDatabase(PARtoPro, StrPAR, StrPropertyNo)
+            ModConn.EditDatabase(toUpdate, StrTo, StrPropertyNo, sqlDate)
+            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrPTRPARNo, StrDate, StrConPPE & "", StrTo, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrTotal, StrPAR, StrEditedBy, StrFund)
 
         End If
 
@@ -498,27 +499,27 @@ Public Class clsProperty
     End Sub
 
     Public Function DateFilter(StrFromDate As String, StrToDate As String, StrPropertyNo As String) As DataTable
-        Dim db As DataTable = ModConn.LocalConnect("Select date_acq as Date, par_no as 'Reference/ PAR No.', tbl_propertycard.qty as 'QTY', tbl_transfer.office as 'Office',tbl_transfer.from_officer as 'Accountable Officer', tbl_transfer.to_officer as 'Transfer To', bal_qty as Balance,amount as 'Amount', remarks as 'Remarks' from tbl_propertycard left join tbl_transfer on tbl_transfer.property_no =  tbl_propertycard.property_no where tbl_transfer.property_no =  '" & StrPropertyNo & "' and tbl_propertycard.date_acq BETWEEN '" & StrFromDate & "' AND '" & StrToDate & "'")
+        Dim db As DataTable = ModConn.LocalConnect("Select date_acq as Date, par_no as 'Reference/ PAR No.', tbl_propertycard.qty as 'QTY', tbl_transfer.office as 'Office',tbl_transfer.from_officer as 'Accountable Officer', tbl_transfer.to_officer as 'Transfer To', bal_qty as Balance,amount as 'Amount', remarks as 'Remarks' from tbl_propertycard left join tbl_transfer on tbl_transfer.property_no =  tbl_propertycard.property_no where tbl_transfer.property_no =  @p0 and tbl_propertycard.date_acq BETWEEN @p1 AND @p2", StrPropertyNo, StrFromDate, StrToDate)
         Return db
     End Function
 
     Public Function ListDetail(StrPPE As String, StrPO As String) As DataTable
         If StrPO = "" Then
-            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = @p0 and is_deleted = 0", StrPPE)
 
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = '" & StrPPE & "' and po_num = '" & StrPO & "' and is_deleted = 0")
+            Dim db As DataTable = ModConn.LocalConnect("Select distinct CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.property_no from tbl_property where ppe = @p0 and po_num = @p1 and is_deleted = 0", StrPPE, StrPO)
             Return db
         End If
     End Function
 
     Public Function DisplayProNo(StrItem As String, StrDesc As String, StrAddDesc As String, StrAmount As String) As DataTable
         If Val(StrAmount) >= 15000 Then
-            Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where ppe = '" & StrItem.Replace("'", "''") & "'  and tbl_property.desc = '" & StrDesc.Replace("'", "''") & "' and is_deleted = 0 and amount >= 15000")
+            Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where ppe = @p0  and tbl_property.desc = @p1 and is_deleted = 0 and amount >= 15000", StrItem, StrDesc)
             Return db
         Else
-            Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where ppe = '" & StrItem.Replace("'", "''") & "'  and tbl_property.desc = '" & StrDesc.Replace("'", "''") & "' and is_deleted = 0 AND amount <= 15000")
+            Dim db As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where ppe = @p0  and tbl_property.desc = @p1 and is_deleted = 0 AND amount <= 15000", StrItem, StrDesc)
             Return db
         End If
 
@@ -534,7 +535,7 @@ Public Class clsProperty
 
         strYear = String.Format("{0}", StrDate.ToString("yy"))
         strMonth = String.Format("{0}", StrDate.ToString("MM"))
-        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = '" & StrProCode & "'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = @p0", StrProCode)
         For Each row As Object In db.Rows
             ssq = row(0).ToString
         Next
@@ -550,8 +551,8 @@ Public Class clsProperty
 
         strYearMonth = strYear & "-" & strMonth
 
-        Dim DBYM As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 9) = '" & strYearMonth & "' order by property_no desc")
-        Dim DBYMPPEDESC As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE ppe = '" & StrPPE & "' and tbl_property.desc = '" & StrDesc & "' and substr(property_no, 1, 9) = '" & strYearMonth & "' order by property_no desc")
+        Dim DBYM As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 9) = @p0 order by property_no desc", strYearMonth)
+        Dim DBYMPPEDESC As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE ppe = @p0 and tbl_property.desc = @p1 and substr(property_no, 1, 9) = @p2 order by property_no desc", StrPPE, StrDesc, strYearMonth)
         If Not DBYMPPEDESC.Rows.Count < 1 Then
             For Each row As DataRow In DBYM.Rows
                 property_no = row(0)
@@ -577,7 +578,7 @@ Public Class clsProperty
                 End If
                     newPA = property_no.Substring(0, 11) & "(" & NumberToLetter(Val(DBYMPPEDESC.Rows.Count + LoopAdder)) & ")"
 
-                    db1 = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE ppe = '" & StrPPE & "' and tbl_property.desc = '" & StrDesc & "' and substr(property_no, 1, 11) = '" & newPA & "' order by property_no desc")
+                    db1 = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE ppe = @p0 and tbl_property.desc = @p1 and substr(property_no, 1, 11) = @p2 order by property_no desc", StrPPE, StrDesc, newPA)
                     count = db1.Rows.Count
                 End While
 
@@ -593,7 +594,7 @@ Public Class clsProperty
                 LoopAdder1 = LoopAdder1 + 1
                 StrNewSemiProNo = strYearMonth & "-" & LoopAdder1.ToString
 
-                db1 = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 11) = '" & StrNewSemiProNo & "' order by property_no desc")
+                db1 = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 11) = @p0 order by property_no desc", StrNewSemiProNo)
                 count = db1.Rows.Count
             End While
             NewSemiProNo = StrNewSemiProNo
@@ -607,24 +608,24 @@ Public Class clsProperty
 
 
     Public Sub DeletePropertyDetails(StrDate As String, StrAccOfficer As String, StrPropertyNo As String)
-        Dim DbSql As String = "Delete from tbl_transfer where property_no = '" & StrPropertyNo & "' and date = '" & StrDate & "' and from_officer = '" & StrAccOfficer & "'"
-        Dim toUpdate As String = "Update tbl_transfer set to_officer = null where property_no = '" & StrPropertyNo & "' and date = (select max(date) from 
-                                 tbl_transfer where property_no = '" & StrPropertyNo & "')"
+        Dim DbSql As String = "Delete from tbl_transfer where property_no = @p0 and date = @p1 and from_officer = @p2"
+        Dim toUpdate As String = "Update tbl_transfer set to_officer = null where property_no = @p0 and date = (select max(date) from 
+                                 tbl_transfer where property_no = @p0)"
 
-        ModConn.EditDatabase(DbSql)
-        ModConn.EditDatabase(toUpdate)
+        ModConn.EditDatabase(DbSql, StrPropertyNo, StrDate, StrAccOfficer)
+        ModConn.EditDatabase(toUpdate, StrPropertyNo)
 
 
     End Sub
 
     Public Sub EditPropertyDetails(StrPtrNo As String, StrPropertyNo As String, StrDate As String, StrParNo As String, StrQTY As String, StrOffice As String, StrAccOfficer As String, StrTransferTo As String, StrBalance As String, StrAmount As String, StrRemarks As String)
 
-        Dim Dbsql As String = "Update tbl_transfer set date = '" & StrDate & "',  qty = " & Val(StrQTY) & ",  office = '" & StrOffice & "', " _
-            & " from_officer = '" & StrAccOfficer & "',  to_officer = '" & StrTransferTo & "',  remarks = '" & StrRemarks & "' WHERE  property_no = '" & StrPropertyNo & "' and ptr_no is null or ptr_no = '" & StrPtrNo & "'"
+        Dim Dbsql As String = "Update tbl_transfer set date = @p0,  qty = " & Val(StrQTY) & ",  office = @p1, " _
+            & " from_officer = @p2,  to_officer = @p3,  remarks = @p4 WHERE  property_no = @p5 and ptr_no is null or ptr_no = @p6"
 
-        Dim CardSql As String = "Update tbl_propertycard set par_no = '" & StrParNo & "', bal_qty = " & Val(StrBalance) & ", amount = " & Val(StrAmount) & " where property_no = '" & StrPropertyNo & "'"
-        ModConn.EditDatabase(Dbsql)
-        ModConn.EditDatabase(CardSql)
+        Dim CardSql As String = "Update tbl_propertycard set par_no = @p0, bal_qty = " & Val(StrBalance) & ", amount = " & Val(StrAmount) & " where property_no = @p1"
+        ModConn.EditDatabase(Dbsql, StrDate, StrOffice, StrAccOfficer, StrTransferTo, StrRemarks, StrPropertyNo, StrPtrNo)
+        ModConn.EditDatabase(CardSql, StrParNo, StrPropertyNo)
     End Sub
 
     Public Function TestStockNo() As DataTable
@@ -634,7 +635,7 @@ Public Class clsProperty
 
     Public Function SummaryPAR(StrName As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_transfer.qty as 'QTY', tbl_property.unit as 'Unit' , CONCAT_WS(', ', tbl_property.ppe, tbl_property.desc, tbl_property.add_desc) as 'Description', tbl_transfer.property_no as 'Property Number', tbl_transfer.par_no as 'PAR/ Reference Number', tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price' from tbl_transfer left join tbl_property on tbl_transfer.property_no = tbl_property.property_no where 
-                                                     from_officer = '" & StrName & "' and tbl_transfer.par_no is not null and tbl_property.RLSDDP_no is null and tbl_transfer.to_officer is null")
+                                                     from_officer = @p0 and tbl_transfer.par_no is not null and tbl_property.RLSDDP_no is null and tbl_transfer.to_officer is null", StrName)
         Return db
     End Function
 
@@ -648,54 +649,54 @@ Public Class clsProperty
 
     Public Sub SavePAR(StrFund As String, StrPropertyNo As String, StrUser As String, StrDateIssued As String, IntTotalCost As Integer, IntQTY As Integer, StrOffice As String, StrPAR As String, StrLifeSpan As String, StrEditedBy As String, StrRIS As String)
         Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, date, from_officer, received_by, qty, office, par_no, total_cost, edited_by, ris_no, fund_cluster)" _
-            & "Values ('" & StrPropertyNo & "','" & StrDateIssued & "', '" & StrUser & "', '" & StrUser & "'," & IntQTY & ", '" & StrOffice.Replace("'", "''") & "', '" & StrPAR & "', " & IntTotalCost & ", '" & StrEditedBy & "', '" & StrRIS & "' , '" & StrFund & "')"
-        Dim DBquery As String = "Update tbl_property set life_span = '" & StrLifeSpan & "',  par_no = '" & StrPAR & "' where property_no = '" & StrPropertyNo & "'"
-        ModConn.EditDatabase(DBquery)
-        ModConn.EditDatabase(sqlTransfer)
+            & "Values (@p0,@p1, @p2, @p2," & IntQTY & ", @p3, @p4, " & IntTotalCost & ", @p5, @p6 , @p7)"
+        Dim DBquery As String = "Update tbl_property set life_span = @p0,  par_no = @p1 where property_no = @p2"
+        ModConn.EditDatabase(DBquery, StrLifeSpan, StrPAR, StrPropertyNo)
+        ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrDateIssued, StrUser, StrOffice, StrPAR, StrEditedBy, StrRIS, StrFund)
 
     End Sub
 
     Public Sub EditProperty(StrProNo As String, StrPPE As String, StrDesc As String, StrAddDesc As String, StrProType As String, StrDate As String, StrUnit As String, IntQTY As Integer, IntPrice As Integer, IntTotal As Integer, StrPONum As String, StrFund As String, StrCampus As String)
-        Dim sql As String = "Update tbl_property set property_no = '" & StrProNo & "',  ppe = '" & StrPPE.Replace("'", "''") & "',  " _
-            & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrProType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-            & "unit = '" & StrUnit & "', qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', is_online = 1 WHERE property_no = '" & StrProNo & "'"
-        Dim undelete As String = "Update tbl_items set is_deleted = 0 where property_no = '" & StrProNo & "'"
-        ModConn.EditDatabase(sql)
+        Dim sql As String = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+            & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+            & "unit = @p6, qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = @p7 , po_num = @p8, is_online = 1 WHERE property_no = @p0"
+        Dim undelete As String = "Update tbl_items set is_deleted = 0 where property_no = @p0"
+        ModConn.EditDatabase(sql, StrProNo, StrPPE, StrDesc, StrAddDesc, StrProType, StrDate, StrUnit, StrFund, StrPONum)
 
     End Sub
 
     Public Sub UpdateIssuedEMP(StrProNo As String, StrEmp As String, StrIssuedBy As String, StrOffice As String, StrFund As String)
-        Dim sql As String = "Update tbl_transfer set property_no = '" & StrProNo & "',  from_officer = '" & StrEmp.Replace("'", "''") & "', issued_by = '" & StrIssuedBy.Replace("'", "''") & "', " _
-            & " office = '" & StrOffice.Replace("'", "''") & "',  fund_cluster = '" & StrFund & "' where property_no = '" & StrProNo & "'"
+        Dim sql As String = "Update tbl_transfer set property_no = @p0,  from_officer = @p1, issued_by = @p2, " _
+            & " office = @p3,  fund_cluster = @p4 where property_no = @p0"
         Dim FromTransfer As String = "Insert into tbl_transfer (property_no, to_officer, issued_by, office, fund_cluster, current_ao)" _
-            & "Values ('" & StrProNo & "', '" & StrEmp.Replace("'", "''") & "', '" & StrIssuedBy.Replace("'", "''") & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFund & "', 1)"
-        ModConn.EditDatabase(If(ModConn.LocalConnect("Select property_no from tbl_transfer where property_no = @p0", StrProNo).Rows.Count = 0, FromTransfer, sql))
+            & "Values (@p0, @p1, @p2, @p3, @p4, 1)"
+        ModConn.EditDatabase(If(ModConn.LocalConnect("Select property_no from tbl_transfer where property_no = @p0", StrProNo).Rows.Count = 0, FromTransfer, sql), StrProNo, StrEmp, StrIssuedBy, StrOffice, StrFund)
     End Sub
 
     Public Sub EditPropertyOnline(StrProNo As String, StrPPE As String, StrDesc As String, StrAddDesc As String, StrProType As String, StrDate As String, StrUnit As String, IntQTY As Integer, IntPrice As Integer, IntTotal As Integer, StrPONum As String, StrFund As String, StrCampus As String)
-        Dim sql As String = "Update tbl_property set property_no = '" & StrProNo & "',  ppe = '" & StrPPE.Replace("'", "''") & "',  " _
-    & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrProType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-    & "unit = '" & StrUnit & "', qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', is_online = 0 WHERE  property_no = '" & StrProNo & "'"
+        Dim sql As String = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+    & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+    & "unit = @p6, qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = @p7 , po_num = @p8, is_online = 0 WHERE  property_no = @p0"
 
-        Dim OfflineSql As String = "Update tbl_property set property_no = '" & StrProNo & "',  ppe = '" & StrPPE.Replace("'", "''") & "',  " _
-                            & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrProType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-                            & "unit = '" & StrUnit & "', qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', is_online = 1 WHERE  property_no = '" & StrProNo & "'"
+        Dim OfflineSql As String = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+                            & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+                            & "unit = @p6, qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = @p7 , po_num = @p8, is_online = 1 WHERE  property_no = @p0"
 
         Try
-            Dim realSqlOnline = "Update tbl_property set property_no = '" & StrProNo & "',  ppe = '" & StrPPE.Replace("'", "''") & "',  " _
-   & "tbl_property.desc = '" & StrDesc.Replace("'", "''") & "',  add_desc = '" & StrAddDesc.Replace("'", "''") & "',  pro_type = '" & StrProType & "', is_deleted = 0,  date_acq = '" & StrDate & "', " _
-   & "unit = '" & StrUnit & "', qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = '" & StrFund & "' , po_num = '" & StrPONum & "', campus = '" & StrCampus & "' WHERE  property_no = '" & StrProNo & "'"
+            Dim realSqlOnline = "Update tbl_property set property_no = @p0,  ppe = @p1,  " _
+   & "tbl_property.desc = @p2,  add_desc = @p3,  pro_type = @p4, is_deleted = 0,  date_acq = @p5, " _
+   & "unit = @p6, qty = " & IntQTY & ", amount = " & IntTotal & " , fund_cluster = @p7 , po_num = @p8, campus = @p9 WHERE  property_no = @p0"
 
-            ModConn.EditOnlineDatabase(realSqlOnline)
+            ModConn.EditOnlineDatabase(realSqlOnline, StrProNo, StrPPE, StrDesc, StrAddDesc, StrProType, StrDate, StrUnit, StrFund, StrPONum, StrCampus)
 
         Catch ex As Exception
-            ModConn.EditDatabase(OfflineSql)
+            ModConn.EditDatabase(OfflineSql, StrProNo, StrPPE, StrDesc, StrAddDesc, StrProType, StrDate, StrUnit, StrFund, StrPONum)
             Exit Sub
 
         End Try
 
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrProNo, StrPPE, StrDesc, StrAddDesc, StrProType, StrDate, StrUnit, StrFund, StrPONum)
 
     End Sub
 
@@ -737,7 +738,7 @@ Public Class clsProperty
     Public Function ListPropertyOnTransferPerUser(StrName As String) As DataTable
         Dim db As DataTable = ModConn.LocalConnect("Select tbl_property.property_no, ppe, CONCAT_WS(', ', tbl_property.desc, add_desc) as 'Description', tbl_property.fund_cluster 
                                                       from tbl_property left join tbl_transfer on tbl_property.property_no = tbl_transfer.property_no where 
-                                                      tbl_transfer.from_officer = '" & StrName & "' and tbl_transfer.to_officer is null")
+                                                      tbl_transfer.from_officer = @p0 and tbl_transfer.to_officer is null", StrName)
         Return db
     End Function
     Public Function ListPropertyOnTransfer() As DataTable
@@ -766,7 +767,7 @@ Public Class clsProperty
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 
                                     LEFT JOIN tbl_emp AS to_officer ON to_officer.id = tbl_transfer.to_officer where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null 
+                                    tbl_transfer.property_no = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrPropertyNo) & "' and tbl_property.RLSDDP_no is null 
                                     order by tbl_transfer.date asc"
             Return strsql
         Else
@@ -777,7 +778,7 @@ Public Class clsProperty
                                     LEFT JOIN tbl_property ON tbl_property.property_no = tbl_transfer.property_no
                                     LEFT JOIN tbl_emp AS from_officer ON from_officer.id = tbl_transfer.from_officer 
                                     LEFT JOIN tbl_emp AS to_officer ON to_officer.id = tbl_transfer.to_officer where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null 
+                                    tbl_transfer.property_no = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrPropertyNo) & "' and tbl_property.RLSDDP_no is null 
                                     order by tbl_transfer.date asc"
 
             Return strsql2
@@ -791,7 +792,7 @@ Public Class clsProperty
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.', 
                                     tbl_transfer.edited_by as 'Last Edit By', tbl_transfer.edit_date as 'Last Edit Date' from tbl_transfer 
                                     Left Join tbl_property on tbl_property.property_no =  tbl_transfer.property_no where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null and tbl_transfer.date BETWEEN '" & StrFrom & "' and '" & StrTo & "'
+                                    tbl_transfer.property_no = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrPropertyNo) & "' and tbl_property.RLSDDP_no is null and tbl_transfer.date BETWEEN '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrFrom) & "' and '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrTo) & "'
                                     order by tbl_transfer.date asc"
             Return strsql
         Else
@@ -799,7 +800,7 @@ Public Class clsProperty
                                     tbl_transfer.office as 'Office', tbl_transfer.from_officer as 'Accountable Officer', tbl_transfer.to_officer as 'Transfer To', 
                                     tbl_transfer.total_cost as 'Total Cost', tbl_transfer.remarks as 'Remarks', tbl_transfer.ptr_no as 'PTR No.' from tbl_transfer 
                                     Left Join tbl_property on tbl_property.property_no =  tbl_transfer.property_no where 
-                                    tbl_transfer.property_no = '" & StrPropertyNo & "' and tbl_property.RLSDDP_no is null and tbl_transfer.date BETWEEN '" & StrFrom & "' and '" & StrTo & "'
+                                    tbl_transfer.property_no = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrPropertyNo) & "' and tbl_property.RLSDDP_no is null and tbl_transfer.date BETWEEN '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrFrom) & "' and '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(StrTo) & "'
                                     order by tbl_transfer.date asc"
 
             Return strsql2
@@ -814,16 +815,16 @@ Public Class clsProperty
                                                       tbl_property.amount / tbl_property.qty as 'Unit Price' , tbl_property.amount as 'Total Price', 
                                                       tbl_property.life_span as 'Estimated Time of Use', tbl_transfer.office, tbl_transfer.received_by, 
 							                          tbl_transfer.issued_by, tbl_transfer.date from tbl_transfer left join tbl_property on 
-							                          tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.par_no = '" & StrPAR & "'")
+							                          tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.par_no = @p0", StrPAR)
         Return db
     End Function
     Public Sub UpdatePARICS(StrPARNo As String, StrPropertyNo As String, StrDate As String, StrReceivedBy As String, StrRecOffice As String, StrIssuedBy As String, StrCost As String, StrQTY As String, StrEditBy As String)
 
-        Dim sql As String = "Update tbl_transfer set tbl_transfer.date = '" & StrDate & "',  received_by = '" & StrReceivedBy & "',  
-                                  office = '" & StrRecOffice & "',  issued_by = '" & StrIssuedBy & "',  from_officer = '" & StrReceivedBy & "', 
-                                  total_cost = '" & StrCost & "', tbl_transfer.qty = " & StrQTY & ", tbl_transfer.edited_by = '" & StrEditBy & "' WHERE 
-                                  property_no = '" & StrPropertyNo & "' and par_no = '" & StrPARNo & "'"
-        ModConn.EditDatabase(sql)
+        Dim sql As String = "Update tbl_transfer set tbl_transfer.date = @p0,  received_by = @p1,  
+                                  office = @p2,  issued_by = @p3,  from_officer = @p1, 
+                                  total_cost = @p4, tbl_transfer.qty = @p5, tbl_transfer.edited_by = @p6 WHERE 
+                                  property_no = @p7 and par_no = @p8"
+        ModConn.EditDatabase(sql, StrDate, StrReceivedBy, StrRecOffice, StrIssuedBy, StrCost, StrQTY, StrEditBy, StrPropertyNo, StrPARNo)
     End Sub
 
     Public Function SelectPTRnoDetails(StrPTRNo As String) As DataTable
@@ -833,7 +834,7 @@ Public Class clsProperty
                                                     tbl_transfer.remarks, tbl_transfer.transfer_type, tbl_transfer.reason, tbl_property.fund_cluster, 
                                                     tbl_transfer.from_officer, tbl_transfer.office, tbl_transfer.issued_by, tbl_transfer.date, 
                                                     tbl_transfer.approved_by from tbl_transfer left join tbl_property on 
-                                                    tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.ptr_no = '" & StrPTRNo & "'")
+                                                    tbl_transfer.property_no = tbl_property.property_no where tbl_transfer.ptr_no = @p0", StrPTRNo)
         Return db
     End Function
 
@@ -844,7 +845,7 @@ Public Class clsProperty
         Dim df As DateTime = DateTime.Parse(StrDate)
         Dim sqlDate As String = df.ToString("yyyy-MM-dd HH:mm:ss")
 
-        Dim db1 As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = '" & StrPropertyNo & "' and date < '" & sqlDate & "' and date <> '" & sqlDate & "' order by date desc")
+        Dim db1 As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = @p0 and date < @p1 and date <> @p1 order by date desc", StrPropertyNo, sqlDate)
         Dim prevDate As DateTime
 
         For Each row As DataRow In db1.Rows
@@ -854,41 +855,41 @@ Public Class clsProperty
 
         Dim sqlDate2 As String = prevDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
-        Dim db2 As DataTable = ModConn.LocalConnect("Select property_no from tbl_transfer where ptr_no = '" & StrPTRNo & "'")
+        Dim db2 As DataTable = ModConn.LocalConnect("Select property_no from tbl_transfer where ptr_no = @p0", StrPTRNo)
 
         For Each row As DataRow In db2.Rows
             Dim getProNo As String = row(0)
             Dim convDate As DateTime = Convert.ToDateTime(StrDate)
             Dim sqlDate3 As String = convDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
-            Dim db3 As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = '" & getProNo & "' and date < '" & sqlDate3 & "' order by date desc")
+            Dim db3 As DataTable = ModConn.LocalConnect("Select date from tbl_transfer WHERE  property_no = @p0 and date < @p1 order by date desc", getProNo, sqlDate3)
             For Each rw As DataRow In db3.Rows
                 prevDate = DateTime.Parse(rw(0))
                 Exit For
             Next
             Dim sqlDateR As String = prevDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
-            Dim db4 As DataTable = ModConn.LocalConnect("Select from_officer from tbl_transfer where property_no = '" & getProNo & "' and date < '" & sqlDateR & "' order by date desc")
+            Dim db4 As DataTable = ModConn.LocalConnect("Select from_officer from tbl_transfer where property_no = @p0 and date < @p1 order by date desc", getProNo, sqlDateR)
 
             For Each r As DataRow In db4.Rows
                 Dim gtTo As String
             Next
-            Dim sql3 = "Update tbl_transfer set to_officer = null WHERE  property_no = '" & getProNo & "' and date = '" & sqlDateR & "'"
-            ModConn.EditDatabase(sql3)
+            Dim sql3 = "Update tbl_transfer set to_officer = null WHERE  property_no = @p0 and date = @p1"
+            ModConn.EditDatabase(sql3, getProNo, sqlDateR)
             DeleteAllPTR(StrPTRNo, getProNo, StrFromOfficer, StrDate)
         Next
-        Dim sql As String = "Delete from tbl_transfer where ptr_no = '" & StrPTRNo & "'"
-        ModConn.EditDatabase(sql)
+        Dim sql As String = "Delete from tbl_transfer where ptr_no = @p0"
+        ModConn.EditDatabase(sql, StrPTRNo)
 
     End Sub
 
     Public Sub DeleteAllPTR(StrPTR As String, StrProNo As String, StrPrevUser As String, StrDate As String)
-        Dim StrSQLupdate As String = "select par_no from tbl_transfer where tbl_transfer.date < '" & StrDate & "' and from_officer = '" & StrPrevUser & "' and property_no = '" & StrProNo & "'"
-        Dim db As DataTable = ModConn.LocalConnect(StrSQLupdate)
+        Dim StrSQLupdate As String = "select par_no from tbl_transfer where tbl_transfer.date < @p0 and from_officer = @p1 and property_no = @p2"
+        Dim db As DataTable = ModConn.LocalConnect(StrSQLupdate, StrDate, StrPrevUser, StrProNo)
         Dim reader As DataRow = db.Rows(0)
 
         Dim getPARNo As String = reader(0).ToString
-        Dim UpdateProParNo As String = "Update tbl_property set par_no = '" & getPARNo & "' where property_no = '" & StrProNo & "'"
+        Dim UpdateProParNo As String = "Update tbl_property set par_no = @p0 where property_no = @p1"
 
-        ModConn.EditDatabase(UpdateProParNo)
+        ModConn.EditDatabase(UpdateProParNo, getPARNo, StrProNo)
 
     End Sub
 
@@ -898,7 +899,7 @@ Public Class clsProperty
                                                    tbl_property.unit as 'Unit',  tbl_property.qty as 'QTY', tbl_property.amount/ tbl_property.qty 
                                                    as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_po_details.fund_cluster as 'Fund' from tbl_property
                                                    left join tbl_po_details on tbl_property.po_num = tbl_po_details.po_num where 
-                                                   tbl_property.property_no = '" & StrPropertyNo & "' and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0")
+                                                   tbl_property.property_no = @p0 and tbl_property.is_deleted = 0 and tbl_po_details.is_deleted = 0", StrPropertyNo)
         Return db
     End Function
 
@@ -971,7 +972,7 @@ Public Class clsProperty
         Dim df As New clsStock
 
         'GET PROPERTY CODE FROM tbl_property_type USING THE PROPERTY TYPE JUST SELECTED (st = PropertyCode)
-        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = '" & StrType & "'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = @p0", StrType)
         Dim po As String = frmNewDelivery.txtPO.Text
         For Each rw As DataRow In db.Rows
             st = rw(0).ToString
@@ -1081,7 +1082,7 @@ Public Class clsProperty
                         LoopAdder1 = LoopAdder1 + 1
                         y1 = String.Format("{0}{1}", strYearMonth, LoopAdder1)
                         '------------- Property Search through dgDelivery ---------------
-                        Dim db4 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no = '" & y1 & "'")
+                        Dim db4 As DataTable = ModConn.LocalConnect("Select property_no from tbl_property where property_no = @p0", y1)
                         If NoDGVDuplicate(y1) = False Or db4.Rows.Count > 0 Then
                             CheckSimilat = False
 
@@ -1114,7 +1115,7 @@ Public Class clsProperty
         Dim df As New clsStock
 
         'GET PROPERTY CODE FROM tbl_property_type USING THE PROPERTY TYPE JUST SELECTED
-        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = '" & StrType & "'")
+        Dim db As DataTable = ModConn.LocalConnect("SELECT no FROM tbl_property_type WHERE type = @p0", StrType)
         Dim po As String = frmNewDelivery.txtPO.Text
         For Each rw As DataRow In db.Rows
             copyProPrefix = rw(0).ToString
@@ -1132,7 +1133,7 @@ Public Class clsProperty
 
             Dim strYearMonth As String = "SPO" + ye + "-" + ponumberFinal + "-" ' here is the start of property number format
 
-            Dim dup As DataTable = ModConn.LocalConnect("SELECT MAX(CAST(REPLACE(property_no, '" & strYearMonth & "', '') AS UNSIGNED)) FROM tbl_property WHERE property_no LIKE '%" & strYearMonth & "%'")
+            Dim dup As DataTable = ModConn.LocalConnect("SELECT MAX(CAST(REPLACE(property_no, @p0, '') AS UNSIGNED)) FROM tbl_property WHERE property_no LIKE @p1", strYearMonth, "%" & strYearMonth & "%")
 
             For Each row As DataRow In dup.Rows
                 copyProSemiNo = strYearMonth & row(0).ToString
@@ -1176,9 +1177,9 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_ardetails (ar_no, reason, date_returned, office, tbl_ardetails.from, status, is_deleted, last_edit) Values 
-                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
+                                        (@p0, @p1, @p2, @p3, @p4, 0, 0, @p5)"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrARNo, StrReason, StrDate, StrOffice, StrFrom, StrName)
 
     End Sub
 
@@ -1189,9 +1190,9 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_ardetails (ar_no, reason, date_returned, office, tbl_ardetails.from, status, is_deleted, last_edit) Values 
-                                        ('" & StrARNo & "', '" & StrReason & "', '" & StrDate & "', '" & StrOffice.Replace("'", "''") & "', '" & StrFrom & "', 0, 0, '" & StrName & "')"
+                                        (@p0, @p1, @p2, @p3, @p4, 0, 0, @p5)"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrARNo, StrReason, StrDate, StrOffice, StrFrom, StrName)
 
     End Sub
 
@@ -1202,9 +1203,9 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_aritems ( ar_no, pro_no, fund_cluster, status, is_deleted) values 
-                                        ('" & StrARNo & "', '" & StrProNo & "', '" & StrFund & "', 0, 0)"
+                                        (@p0, @p1, @p2, 0, 0)"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrARNo, StrProNo, StrFund)
 
     End Sub
     Public Sub EditARDetails(StrARNo As String, StrReason As String, StrDate As String, StrName As String)
@@ -1213,10 +1214,10 @@ Public Class clsProperty
             Exit Sub
         End If
 
-        Dim sql As String = "Update tbl_ardetails set reason = '" & StrReason & "', date_returned = '" & StrDate & "', last_edit = '" & StrName & "' 
-                                        where ar_no = '" & StrARNo & "'"
+        Dim sql As String = "Update tbl_ardetails set reason = @p0, date_returned = @p1, last_edit = @p2 
+                                        where ar_no = @p3"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrReason, StrDate, StrName, StrARNo)
 
     End Sub
 
@@ -1227,25 +1228,25 @@ Public Class clsProperty
         End If
 
         Dim sql As String = "Insert into tbl_aritems ( ar_no, pro_no, fund_cluster, status, is_deleted) values 
-                                        ('" & StrARNo & "', '" & StrProNo & "', '" & StrFund & "', 0, 0)"
+                                        (@p0, @p1, @p2, 0, 0)"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrARNo, StrProNo, StrFund)
 
     End Sub
 
     Public Sub DeleteARItems(StrArNo As String)
 
-        Dim sql As String = "Update tbl_aritems set is_deleted = 1 where ar_no = '" & StrArNo & "'"
+        Dim sql As String = "Update tbl_aritems set is_deleted = 1 where ar_no = @p0"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrArNo)
 
     End Sub
 
     Public Sub DeleteAR(StrARNo As String, StrName As String)
 
-        Dim sql As String = "Update tbl_ardetails set is_deleted = 1, last_edit = '" & StrName & "' where ar_no = '" & StrARNo & "'"
+        Dim sql As String = "Update tbl_ardetails set is_deleted = 1, last_edit = @p0 where ar_no = @p1"
 
-        ModConn.EditDatabase(sql)
+        ModConn.EditDatabase(sql, StrName, StrARNo)
 
         DeleteARItems(StrARNo)
 
@@ -1253,14 +1254,14 @@ Public Class clsProperty
 
     Public Sub ReleaseAR(StrARNo As String, StrPropertyNo As String, StrName As String)
 
-        Dim sqlAR As String = "Update tbl_aritems set status = 1 where ar_no = '" & StrARNo & "' and pro_no = '" & StrPropertyNo & "'"
-        ModConn.EditDatabase(sqlAR)
+        Dim sqlAR As String = "Update tbl_aritems set status = 1 where ar_no = @p0 and pro_no = @p1"
+        ModConn.EditDatabase(sqlAR, StrARNo, StrPropertyNo)
 
-        Dim sql As String = "Select * from tbl_aritems where ar_no = '" & StrARNo & "' and status = 0"
-        Dim db1 As DataTable = ModConn.LocalConnect(sql)
+        Dim sql As String = "Select * from tbl_aritems where ar_no = @p0 and status = 0"
+        Dim db1 As DataTable = ModConn.LocalConnect(sql, StrARNo)
         If db1.Rows.Count = 0 Then
-            Dim sql2 As String = "Update tbl_ardetails set status = 1, last_edit = '" & StrName & "' where ar_no = '" & StrARNo & "'"
-            ModConn.EditDatabase(sql2)
+            Dim sql2 As String = "Update tbl_ardetails set status = 1, last_edit = @p0 where ar_no = @p1"
+            ModConn.EditDatabase(sql2, StrName, StrARNo)
         End If
 
     End Sub

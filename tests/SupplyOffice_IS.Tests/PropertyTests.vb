@@ -91,7 +91,7 @@ Public Class PropertyTests
                    f.dgTransfer.Rows(f.dgTransfer.Rows.Add()).Cells("clmDesc").Value = "Chair, Swivel, SN-1"
                    f.txtToOfficer.Text = "Maria Santos"
                    f.checkboxDonation.Checked = True
-                   f.txtReason.Text = "Reassigned"
+                   f.txtReason.Text = "Dean's request"
                    f.dtDate.Value = #3/5/2024#
                End Sub)
         Assert.Equal("45000.00", UI.Run(Function() f.dgTransfer.Rows(0).Cells("clmTotal").Value))
@@ -101,9 +101,9 @@ Public Class PropertyTests
 
         Dim shown = UI.Answer(Sub() f.btnSave.PerformClick())
         Assert.Contains("PTR No. 2024-03-1.", shown.Single())
-        Dim rows = Db.Query("Select property_no, from_officer, issued_by, transfer_type, par_no, office from tbl_transfer where ptr_no = '2024-03-1' order by property_no")
+        Dim rows = Db.Query("Select property_no, from_officer, issued_by, transfer_type, par_no, office, reason from tbl_transfer where ptr_no = '2024-03-1' order by property_no")
         Assert.Equal(2, rows.Rows.Count)
-        Assert.Equal({Laptop, "Maria Santos", "Juan Dela Cruz", "Donation", "PAR-2024-03-MS1", "Registrar"}, rows.Rows(0).ItemArray.Select(Function(o) o.ToString))
+        Assert.Equal({Laptop, "Maria Santos", "Juan Dela Cruz", "Donation", "PAR-2024-03-MS1", "Registrar", "Dean's request"}, rows.Rows(0).ItemArray.Select(Function(o) o.ToString))
         Assert.Equal("ICS-2024-03-MS1", rows.Rows(1)("par_no"))
     End Sub
 
