@@ -30,7 +30,8 @@ Public Class frmUsers
     Dim n As Integer = Val(frmMain.TSRole.Text.Count - 1)
     Dim role As String = frmMain.TSRole.Text.Remove(n, 1)
 
-    If role = "Supply Officer" Then
+    ' Every signed-in role sees the passwords masked; the row's Tag keeps the real one for editing.
+    If role <> "" Then
       If DGUsers.Columns(e.ColumnIndex).DataPropertyName = "user_password" And e.Value <> Nothing Then
         DGUsers.Rows(e.RowIndex).Tag = e.Value
         e.Value = New String(pwd, e.Value.ToString().Length)

@@ -76,6 +76,7 @@ Public Class SettingsTests
         Next
         Assert.Equal({"admin", "maria", "pedro"}, Column(list.DGUsers, 0))
         Assert.Equal("secret", Column(list.DGUsers, 2)(1))
+        Assert.Equal("******", UI.Run(Function() list.DGUsers.Rows(1).Cells(2).FormattedValue))
         UI.Answer(Click(list.DGUsers, 1, list.btnEdit), Dialog(Of frmAddUsers)(Sub(d)
             Assert.Equal("maria", d.txtUsername.Text)
             d.txtPass.Text = "newpass"
