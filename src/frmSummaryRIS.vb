@@ -441,6 +441,8 @@ Public Class frmSummaryRIS
                 ' Loads this RIS's lines into dgRISDetails, as a click on its number does; the
                 ' delete below returns the stock of the rows loaded there.
                 DGSummary_CellContentClick(sender, New DataGridViewCellEventArgs(2, e.RowIndex))
+                ' The lines past its first page of 20 are loaded too, so every line returns its stock.
+                pagingAdapter.Fill(pagingDS, 20, 0, "RIS_Details")
                 ' Supply Officer and Client accounts need a login that frmAuthorization reports as
                 ' Administrator or Supervisor. Other roles go straight to the confirmation.
                 If frmMain.TSRole.Text = "Supply Officer:" Or frmMain.TSRole.Text = "Client:" Then

@@ -208,10 +208,16 @@ Public Class IssuanceTests
                       f.cbReceived.Text = "Maria Santos"
                       f.btnSave.PerformClick()
                   End Sub)
+        ' Twenty more lines on the first slip, past the details grid's page of 20.
+        For i = 1 To 20
+            Db.Exec("Insert into tbl_items (stock_no, items, description, unit, qty) values (@p0, 'Folder', @p0, 'pc', 0)", "X-" & i)
+            Db.Exec("Insert into tbl_stockcard (ris, stock_no, qty, date, bal_qty, remarks) select ris_no, @p0, 1, date, 0, '' from tbl_ris where ris_no = @p1", "X-" & i, Month & "-0000")
+        Next
         UI.Answer(Sub() Forms.frmMain.SummaryOfRISToolStripMenuItem.PerformClick())
         Dim s = CType(UI.FindForm("frmSummaryRIS"), frmSummaryRIS)
         Assert.Equal("RIS details successfully deleted.", UI.Answer(Sub() ClickCell(s.DGSummary, 1, 0), "Yes").Last())
-        Assert.Equal({"S-001 7", "S-002 5"}, Db.Query("Select concat_ws(' ', stock_no, qty) from tbl_items where stock_no <> '' order by stock_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal(20, CInt(Db.Scalar("Select sum(qty) from tbl_items where stock_no like 'X-%'")))
+        Assert.Equal({"S-001 7", "S-002 5"}, Db.Query("Select concat_ws(' ', stock_no, qty) from tbl_items where stock_no like 'S-%' order by stock_no").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(7, CInt(Db.Scalar("Select bal_qty from tbl_stockcard where ris = @p0", Month & "-0001")))
     End Sub
 End Class
