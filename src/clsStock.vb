@@ -190,17 +190,17 @@ Public Class clsStock
                 excelApp.Quit()
             End If
 
-            If worksheet IsNot Nothing Then
+            If worksheet IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(worksheet) Then
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(worksheet)
                 worksheet = Nothing
             End If
 
-            If workbook IsNot Nothing Then
+            If workbook IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(workbook) Then
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(workbook)
                 workbook = Nothing
             End If
 
-            If excelApp IsNot Nothing Then
+            If excelApp IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(excelApp) Then
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
                 excelApp = Nothing
             End If

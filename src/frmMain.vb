@@ -399,11 +399,11 @@ Public Class frmMain
 
             ' If DoWork throws, BackgroundWorker catches the exception and passes it in
             ' eArgs.Error instead of rethrowing it. This handler closes the loading form and shows
-            ' the message in either case.
+            ' that error, or the success message when there is none.
             AddHandler worker.RunWorkerCompleted, Sub(senderObj, eArgs)
                                                       ' Close the loading form when the background operation is completed
                                                       frmLoading.Close()
-                                                      MessageBox.Show("Data exported successfully.")
+                                                      MessageBox.Show(If(eArgs.Error Is Nothing, "Data exported successfully.", eArgs.Error.Message))
                                                   End Sub
             ' The loading form is shown modelessly before the work starts, so it is already
             ' visible and the main window stays usable during the import.

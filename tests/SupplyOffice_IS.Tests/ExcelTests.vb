@@ -50,6 +50,16 @@ Public Class ExcelTests
         Assert.Equal({"S-001|10|10|250.00|2500.00|" & po, "S-001|5|15|250.00|1250.00|" & po},
                      Rows("Select stock_no, qty, bal_qty, unit_price, total_price, po_num from tbl_stockcard order by id"))
         Assert.Equal({"S-001|Bond paper|A4|ream|15|250.00|Office Supplies"}, Rows("Select stock_no, items, description, unit, qty, amount, type from tbl_items"))
+        ' A file that is not a workbook is not reported as imported.
+        Dim bad = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".xlsx")
+        IO.File.WriteAllText(bad, "not a workbook")
+        shown = UI.Answer(Sub()
+                              Forms.frmMain.ImportStockRecordToolStripMenuItem.PerformClick()
+                              Do While UI.FindForm("frmUploadLoading") IsNot Nothing
+                                  Application.DoEvents()
+                              Loop
+                          End Sub, OpenFile(bad))
+        Assert.NotEqual("Data exported successfully.", shown.Single())
     End Sub
 
     <Fact>
