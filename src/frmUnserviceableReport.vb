@@ -131,9 +131,9 @@ Public Class frmUnserviceableReport
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
                                 as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
-                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
+                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where (tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
-                                Like @search and tbl_property.fund_cluster = @cluster"
+                                Like @search) and tbl_property.fund_cluster = @cluster"
                 Dim conn As New MySqlConnection(connString)
 
 
@@ -165,9 +165,9 @@ Public Class frmUnserviceableReport
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
                                 as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
-                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
+                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where (tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
-                                Like @search and tbl_property.amount/tbl_property.qty < 15000"
+                                Like @search) and tbl_property.amount/tbl_property.qty < 15000"
                 Dim conn As New MySqlConnection(connString)
 
 
@@ -191,9 +191,9 @@ Public Class frmUnserviceableReport
                 Dim Query = "Select tbl_property.date_acq as 'Date Acquired', concat(tbl_property.ppe,', ',tbl_property.desc, ', ', tbl_property.add_desc) 
                                 as 'Particulars/ Articles', tbl_property.property_no as 'Property No.', tbl_property.qty as 'QTY', tbl_property.amount/tbl_property.qty 
                                 as 'Unit Cost', tbl_property.amount as 'Total Cost', tbl_rlsddp.circumtances as 'Remarks' from tbl_rlsddp join tbl_rlsddp_details on tbl_rlsddp_details.rlsddp_no = tbl_rlsddp.rlsddp_no
-                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where tbl_property.property_no LIKE @search or
+                                left join tbl_property on tbl_rlsddp_details.property_no = tbl_property.property_no where (tbl_property.property_no LIKE @search or
                                 tbl_property.ppe Like @search or tbl_property.desc Like @search or tbl_property.add_desc 
-                                Like @search and tbl_property.amount/tbl_property.qty >= 15000"
+                                Like @search) and tbl_property.amount/tbl_property.qty >= 15000"
                 Dim conn As New MySqlConnection(connString)
 
 
