@@ -86,9 +86,7 @@ Module ModConn
             Using LocalCon As New MySqlConnection(StrConnection)
                 LocalCon.Open
                 Using LocalCmd As New MySqlCommand(StringCommand, LocalCon)
-                    For i = 0 To Values.Length - 1
-                        LocalCmd.Parameters.AddWithValue("@p" & i, Values(i))
-                    Next
+                    AddValues(LocalCmd, Values)
                     Using sdr As MySqlDataReader = LocalCmd.ExecuteReader
                         dt.Load(sdr, LoadOption.OverwriteChanges)
                     End Using
@@ -104,14 +102,20 @@ Module ModConn
         Return dt
     End Function
 
+    ' Binds Values to @p0, @p1, ... in order. Nothing is bound as an empty text, as it read when
+    ' joined into the SQL.
+    Private Sub AddValues(Command As MySqlCommand, Values() As Object)
+        For i = 0 To Values.Length - 1
+            Command.Parameters.AddWithValue("@p" & i, If(Values(i), ""))
+        Next
+    End Sub
+
     Public Sub EditDatabase(StringCommand As String, ParamArray Values() As Object)
         Try
             Dim dbcon As New MySqlConnection(StrConnection)
             dbcon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, dbcon)
-            For i = 0 To Values.Length - 1
-                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
+            AddValues(SQLCom, Values)
             SQLCom.ExecuteNonQuery
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -125,17 +129,13 @@ Module ModConn
         Try
             SQLCon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, SQLCon)
-            For i = 0 To Values.Length - 1
-                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
+            AddValues(SQLCom, Values)
             SQLCom.ExecuteNonQuery
         Catch ex As Exception
             SQLCon.Close
             SQLCon.Open
             Dim SQLCom As New MySqlCommand(StringCommand, SQLCon)
-            For i = 0 To Values.Length - 1
-                SQLCom.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
+            AddValues(SQLCom, Values)
             SQLCom.ExecuteNonQuery
         End Try
         SQLCon.Close
@@ -468,9 +468,7 @@ Module ModConn
             onlineCon.Open
             Dim sdr As MySqlDataReader
             Dim SQLCMD As New MySqlCommand(StringCommand, onlineCon)
-            For i = 0 To Values.Length - 1
-                SQLCMD.Parameters.AddWithValue("@p" & i, Values(i))
-            Next
+            AddValues(SQLCMD, Values)
             sdr = SQLCMD.ExecuteReader
             dt.Load(sdr, LoadOption.OverwriteChanges)
             onlineCon.Close

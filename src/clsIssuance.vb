@@ -19,7 +19,7 @@ Public Class clsIssuance
         strSQL = "Insert into tbl_stockcard (ris, stock_no, qty, date, bal_qty, remarks, po_num) Values (@p0, @p1, " & Val(IntQTY) & ", @p2, " & strBalQty & ", @p3, @p4)"
         strStockCard = "Update tbl_stockcard set bal_qty = bal_qty - " & Val(IntQTY) & " where stock_no = @p0 and tbl_stockcard.date BETWEEN @p1 AND @p2"
         EditDatabase(strStockCard, StrStockNo, StrDate, StrDater)
-        EditDatabase(strSQL, StrRIS, StrStockNo, StrDate, StrRemark & "", StrPO)
+        EditDatabase(strSQL, StrRIS, StrStockNo, StrDate, StrRemark, StrPO)
     End Sub
 
     Function ListStockNo(ListedStock As ArrayList) As DataTable

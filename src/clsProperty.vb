@@ -459,8 +459,7 @@ Public Class clsProperty
             Dim sqlTransfer As String = "Insert into tbl_transfer (property_no, date, con_ppe, from_officer, transfer_type, reason, issued_by, received_by, qty, office, par_no, remarks, edited_by, fund_cluster)" _
             & "Values (@p0,@p1, @p2, @p3, @p4,@p5, @p6, @p7, " & Val(StrQty) & ", 
                                        @p8, @p9, @p10, @p11, @p12)"
-            ' A condition left empty in the transfer grid comes as Nothing; & "" stores it as an empty text, which the PTR list reads.
-            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrDate, StrConPPE & "", StrFrom, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrPAR, StrRemarks, StrEditedBy, StrFund)
+            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrDate, StrConPPE, StrFrom, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrPAR, StrRemarks, StrEditedBy, StrFund)
 
 
         Else
@@ -491,7 +490,7 @@ Public Class clsProperty
             Dim PARtoPro As String = "Update tbl_property set par_no = @p0 where property_no = @p1"
             ModConn.EditDatabase(PARtoPro, StrPAR, StrPropertyNo)
             ModConn.EditDatabase(toUpdate, StrTo, StrPropertyNo, sqlDate)
-            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrPTRPARNo, StrDate, StrConPPE & "", StrTo, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrTotal, StrPAR, StrEditedBy, StrFund)
+            ModConn.EditDatabase(sqlTransfer, StrPropertyNo, StrPTRPARNo, StrDate, StrConPPE, StrTo, StrTransferType, StrReason, StrIssuedBy, StrReceivedBy, StrOffice, StrTotal, StrPAR, StrEditedBy, StrFund)
 
         End If
 
