@@ -27,17 +27,10 @@ Public Class frmUsers
 
   ' Handles the UI changes when displaying masked passwords.
   Private Sub dgv_PwdFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DGUsers.CellFormatting
-    Dim n As Integer = Val(frmMain.TSRole.Text.Count - 1)
-    Dim role As String = frmMain.TSRole.Text.Remove(n, 1)
-
     ' Every signed-in role sees the passwords masked; the row's Tag keeps the real one for editing.
-    If role <> "" Then
-      If DGUsers.Columns(e.ColumnIndex).DataPropertyName = "user_password" And e.Value <> Nothing Then
-        DGUsers.Rows(e.RowIndex).Tag = e.Value
-        e.Value = New String(pwd, e.Value.ToString().Length)
-      Else
-        DGUsers.Rows(e.RowIndex).Tag = Nothing
-      End If
+    If DGUsers.Columns(e.ColumnIndex).DataPropertyName = "user_password" And e.Value <> Nothing Then
+      DGUsers.Rows(e.RowIndex).Tag = e.Value
+      e.Value = New String(pwd, e.Value.ToString().Length)
     Else
       DGUsers.Rows(e.RowIndex).Tag = Nothing
     End If
