@@ -112,11 +112,12 @@ Module ModConn
 
     Public Sub EditDatabase(StringCommand As String, ParamArray Values() As Object)
         Try
-            Dim dbcon As New MySqlConnection(StrConnection)
-            dbcon.Open
-            Dim SQLCom As New MySqlCommand(StringCommand, dbcon)
-            AddValues(SQLCom, Values)
-            SQLCom.ExecuteNonQuery
+            Using dbcon As New MySqlConnection(StrConnection)
+                dbcon.Open
+                Dim SQLCom As New MySqlCommand(StringCommand, dbcon)
+                AddValues(SQLCom, Values)
+                SQLCom.ExecuteNonQuery
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

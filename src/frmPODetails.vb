@@ -112,9 +112,9 @@ Public Class frmPODetails
 
                                 ' Both halves of the UNION return (stock_no, property_no, qty,
                                 ' po_num), with '' in the missing number, so the loop reads
-                                ' Row(0), Row(1) and Row(2) by position. UNION drops exact
-                                ' duplicate rows.
-                                Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 union
+                                ' Row(0), Row(1) and Row(2) by position. UNION ALL keeps
+                                ' identical rows, so each line is reversed.
+                                Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 union all
                                                                 Select stock_no, property_no, qty, po_num from tbl_property where po_num= '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 and stock_no = ''")
                                 For Each Row As DataRow In DTDelStock.Rows
                                     Dim StockNo As String = Row(0).ToString
@@ -145,7 +145,7 @@ Public Class frmPODetails
                             Query = "Update tbl_po_details set is_deleted = 1 where po_num = '" & MySqlHelper.EscapeString(PO) & "'"
                             EditDatabase(Query)
 
-                            Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 union
+                            Dim DTDelStock As DataTable = LocalConnect("Select stock_no, '', qty, po_num from tbl_stockcard where po_num = '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 union all
                                                                 Select '', property_no, qty, po_num from tbl_property where po_num= '" & MySqlHelper.EscapeString(PO) & "' and is_deleted = 0 ")
                             For Each Row As DataRow In DTDelStock.Rows
                                 Dim StockNo As String = Row(0).ToString

@@ -233,10 +233,12 @@ Public Class DeliveryTests
         Assert.Equal("Edit PO No. PO-2", UI.Run(Function() UI.FindForm("frmNewDelivery").Text))
         UI.Run(Sub() UI.FindForm("frmNewDelivery").Close())
         Assert.Equal({"You cannot delete this PO details because it has already a issuance record in the system."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 0)))
+        ' PO-2 holds a second line of the same stock and quantity: a later balance loses both.
+        Db.Exec("Insert into tbl_stockcard (stock_no, date, qty, bal_qty, po_num, ris) values ('4010-1', '2026-01-10 09:30:00', 5, 17, 'PO-2', null), ('4010-1', '2026-01-12 09:00:00', 3, 14, 'PO-1', 'R-2')")
         Assert.Equal({"Are you sure you want to delete this PO Number?", "PO number PO-2 has been removed."}, UI.Answer(Sub() Raise(p.DGList, "CellMouseClick", 1, 1), "Yes"))
         Assert.Equal({"PO-1"}, GridRows(p.DGList, 2))
         Assert.Equal({"PO-1|0", "PO-2|1"}, Rows("Select po_num, is_deleted + 0 from tbl_po_details order by id"))
-        Assert.Equal({"PO-1|10|0", "2026-01-0000|7|0", "PO-2|7|1"}, Rows("Select ifnull(ris, po_num), bal_qty, is_deleted + 0 from tbl_stockcard order by date"))
+        Assert.Equal({"PO-1|10|0", "2026-01-0000|7|0", "PO-2|7|1", "PO-2|12|1", "R-2|4|0"}, Rows("Select ifnull(ris, po_num), bal_qty, is_deleted + 0 from tbl_stockcard order by date"))
     End Sub
 
     <Fact>
