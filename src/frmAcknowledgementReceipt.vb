@@ -206,8 +206,8 @@ Public Class frmAcknowledgementReceipt
                     dgList.Rows(e.RowIndex).Cells("clmDesc").Value = property_ppedesc
                     dgList.Rows(e.RowIndex).Cells("clmUnit").Value = unit
                     dgList.Rows(e.RowIndex).Cells("clmQTY").Value = qty.ToString
-                    dgList.Rows(e.RowIndex).Cells("clmAmount").Value = desc
-                    dgList.Rows(e.RowIndex).Cells("clmFund").Value = ItemFund
+                    dgList.Rows(e.RowIndex).Cells("clmAmount").Value = price
+                    dgList.Rows(e.RowIndex).Cells("clmFund").Value = desc
                     dgList.Rows(e.RowIndex).Cells(0).Value = "Remove"
                     Dim currentCell2 As String = dgList.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
                 Next
@@ -340,6 +340,7 @@ Public Class frmAcknowledgementReceipt
 
                 dgList.Rows.Clear()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
             End Try
         End If
     End Sub
