@@ -488,7 +488,7 @@ Public Class frmRIS
                     ' instead.
                     q = LocalConnect("Select distinct tbl_stockcard.stock_no, tbl_items.unit, concat(tbl_items.items, ', ', tbl_items.description), 
                                                               tbl_stockcard.qty, tbl_stockcard.remarks, tbl_items.qty from tbl_items, tbl_stockcard 
-                                                              left join tbl_ris on tbl_ris.ris_no = tbl_stockcard.ris where tbl_stockcard.ris = '" & SqlText(StrRIS) & "' and 
+                                                              left join tbl_ris on tbl_ris.ris_no = tbl_stockcard.ris where tbl_stockcard.ris = '" & SqlText(txtRIS.Text.Trim) & "' and 
                                                               tbl_items.stock_no = '" & SqlText(strStock) & "' and tbl_stockcard.stock_no = tbl_items.stock_no")
                     ' Static, so these values carry over from one cell edit to the next.
                     Static QTYDiff As Integer = 0

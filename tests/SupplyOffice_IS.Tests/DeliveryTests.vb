@@ -392,6 +392,22 @@ Public Class DeliveryTests
         Assert.Equal("7", zero)
         Assert.Equal({"2026-01-0000|PO-2", "2026-01-0001|PO-1"}, Rows("Select ris_no, po from tbl_ris order by id"))
         Assert.Equal({"6", "x", "", "3"}, exported)
+        ' A slip typed into the RIS box of another is the one whose line a QTY edit reads.
+        Dim typed As String = Nothing
+        UI.Answer(Sub() Raise(c.DGStockCard, "CellDoubleClick", 6, 2),
+                  CType(Sub(f As Form)
+                            Dim r = CType(f, frmRIS)
+                            r.txtRIS.Text = "2026-01-0000"
+                            GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.txtRIS, {EventArgs.Empty})
+                            r.btnEdit.PerformClick()
+                            r.dgRecord.CurrentCell = r.dgRecord(4, 0)
+                            r.dgRecord.BeginEdit(True)
+                            r.dgRecord.EditingControl.Text = "2"
+                            r.dgRecord.EndEdit()
+                            typed = r.dgRecord.Rows(0).Cells(3).Value.ToString
+                            r.Close()
+                        End Sub, Action(Of Form)))
+        Assert.Equal((CLng(Db.Scalar("Select qty from tbl_items where stock_no = '4010-1'")) - 1).ToString, typed)
     End Sub
 
     <Fact>
