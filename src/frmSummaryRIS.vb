@@ -124,11 +124,9 @@ Public Class frmSummaryRIS
         ToolTip1.SetToolTip(Button1, "Search record.")
         ToolTip1.SetToolTip(btnListNext, "View next page.")
         ToolTip1.SetToolTip(btnListPrev, "View previous page.")
-        ' All paging buttons start disabled, which overrides the RowCount check above. A search or
-        ' a To change enables Next.
+        ' The details' paging buttons start disabled; the list's Next keeps the RowCount check above.
         btnDetailsNext.Enabled = False
         btnDetailsPrev.Enabled = False
-        btnListNext.Enabled = False
         btnListPrev.Enabled = False
 
     End Sub

@@ -145,6 +145,9 @@ Public Class IssuanceTests
         Dim s = CType(UI.FindForm("frmSummaryRIS"), frmSummaryRIS)
         Dim RISList = Function() UI.Run(Function() s.DGSummary.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value.ToString).ToArray())
         Assert.Equal(20, RISList().Length)
+        UI.Run(Sub() s.btnListNext.PerformClick())
+        Assert.Single(RISList())
+        UI.Run(Sub() s.btnListPrev.PerformClick())
 
         ' A To date after the From date lists the RIS with stock card lines in the range, 20 a page.
         UI.Run(Sub()
