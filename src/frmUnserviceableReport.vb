@@ -30,8 +30,10 @@ Public Class frmUnserviceableReport
             cbClass.Visible = True
             Dim autoCFundCluster As AutoCompleteStringCollection = New AutoCompleteStringCollection()
             For Each dr As DataRow In Properties.ListFundCluster.Rows
-                cbClass.Items.Add(dr(0).ToString)
+                autoCFundCluster.Add(dr(0).ToString)
             Next
+            cbClass.Items.Add("Fund Cluster")
+            cbClass.Items.Add("Unit Price")
 
             ' btnExport_Click also returns at once for this title, so export stays off in this
             ' mode either way.
@@ -234,6 +236,7 @@ Public Class frmUnserviceableReport
             If DGSummary.RowCount < 15 Then
                 Button2.Enabled = False
             Else
+                Button2.Enabled = True
                 DGSummary.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
             End If
         End If
@@ -281,7 +284,7 @@ Public Class frmUnserviceableReport
             For rowCounter = 1 To rowsCount
                 headerRow += 1
                 ' Grid column 0 goes to sheet column A.
-                Dim particulars As String = DGSummary.Rows(rowCounter - 1).Cells(0).Value
+                Dim particulars As String = If(IsDBNull(DGSummary.Rows(rowCounter - 1).Cells(0).Value), "", DGSummary.Rows(rowCounter - 1).Cells(0).Value)
                 .cells(headerRow, 1) = particulars
 
                 ' Other grid columns go to fixed template columns: 1 to B, 2 to F, 3 to H, 4 to I,

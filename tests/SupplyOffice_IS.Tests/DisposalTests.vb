@@ -114,13 +114,16 @@ Public Class DisposalTests
         Disposed("2024-06-AC1", "P-01", "P-02")
         Disposed("2024-06-AC2", Enumerable.Range(3, 15).Select(Function(i) "P-" & i.ToString("00")).ToArray())
         Db.Exec("Update tbl_property set amount = 9000, fund_cluster = '164' where property_no = 'P-02'")
+        ' A reported number with no property row lists, and exports, with no date.
+        Db.Exec("Insert into tbl_rlsddp_details (rlsddp_no, property_no) values ('2024-06-AC2', 'P-99')")
         UI.Answer(Sub() Forms.frmMain.InventoryAndInspectionReportOfUnserviceablePropertyToolStripMenuItem.PerformClick())
         Dim f = CType(UI.FindForm("frmUnserviceableReport"), frmUnserviceableReport)
         Dim rows = Function() UI.Run(Function() String.Join(",", f.DGSummary.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value.ToString & "/" & r.Cells(6).Value.ToString)))
         Assert.Equal("P-01/Lost in 2024-06-AC1,P-02/Lost in 2024-06-AC1,P-03/Lost in 2024-06-AC2", String.Join(",", rows().Split(","c).Take(3)))
         Assert.Equal(15, UI.Run(Function() f.DGSummary.RowCount))
         UI.Run(Sub() f.Button2.PerformClick())
-        Assert.Equal("P-16/Lost in 2024-06-AC2,P-17/Lost in 2024-06-AC2", rows())
+        Assert.Equal("P-16/Lost in 2024-06-AC2,P-17/Lost in 2024-06-AC2,/Lost in 2024-06-AC2", rows())
+        Assert.Equal({"P-16", "P-17", ""}, PropertyData.Cells(PropertyData.Export(f.btnExport), "F11", "F12", "F13"))
         UI.Run(Sub()
                    f.cbClass.SelectedItem = "Fund Cluster"
                    f.CBGroup.SelectedItem = "164"
@@ -136,6 +139,13 @@ Public Class DisposalTests
                    f.btnSearch.PerformClick()
                End Sub)
         Assert.Equal(8, UI.Run(Function() f.DGSummary.RowCount))
+        ' A full page after a short one can be paged on.
+        UI.Run(Sub()
+                   f.txtSearch.Text = ""
+                   f.btnSearch.PerformClick()
+                   f.Button2.PerformClick()
+               End Sub)
+        Assert.Equal("P-16/Lost in 2024-06-AC2,P-17/Lost in 2024-06-AC2", rows())
     End Sub
 
     <Fact>
