@@ -550,7 +550,7 @@ Public Class clsProperty
 
         strYearMonth = strYear & "-" & strMonth
 
-        Dim DBYM As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 9) = @p0 order by property_no desc", strYearMonth)
+        Dim DBYM As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE substr(property_no, 1, 5) = @p0 order by property_no desc", strYearMonth)
         Dim DBYMPPEDESC As DataTable = ModConn.LocalConnect("SELECT property_no, ppe, tbl_property.desc FROM tbl_property WHERE ppe = @p0 and tbl_property.desc = @p1 and substr(property_no, 1, 9) = @p2 order by property_no desc", StrPPE, StrDesc, strYearMonth)
         If Not DBYMPPEDESC.Rows.Count < 1 Then
             For Each row As DataRow In DBYM.Rows
@@ -620,7 +620,7 @@ Public Class clsProperty
     Public Sub EditPropertyDetails(StrPtrNo As String, StrPropertyNo As String, StrDate As String, StrParNo As String, StrQTY As String, StrOffice As String, StrAccOfficer As String, StrTransferTo As String, StrBalance As String, StrAmount As String, StrRemarks As String)
 
         Dim Dbsql As String = "Update tbl_transfer set date = @p0,  qty = " & Val(StrQTY) & ",  office = @p1, " _
-            & " from_officer = @p2,  to_officer = @p3,  remarks = @p4 WHERE  property_no = @p5 and ptr_no is null or ptr_no = @p6"
+            & " from_officer = @p2,  to_officer = @p3,  remarks = @p4 WHERE  property_no = @p5 and (ptr_no is null or ptr_no = @p6)"
 
         Dim CardSql As String = "Update tbl_propertycard set par_no = @p0, bal_qty = " & Val(StrBalance) & ", amount = " & Val(StrAmount) & " where property_no = @p1"
         ModConn.EditDatabase(Dbsql, StrDate, StrOffice, StrAccOfficer, StrTransferTo, StrRemarks, StrPropertyNo, StrPtrNo)

@@ -1138,9 +1138,9 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
     Sub UpdateDateInStock(ByVal IntDate As String, ByVal StrNewDate As String, ByVal IntQTY As Integer, ByVal StrRIS As String, ByVal StrStockNo As String)
 
-        Dim strQuery1 As String = "Update tbl_stockcard (Select bal_qty from tbl_stockcard where tbl_stockcard.date < '" & StrNewDate & "'order by date desc limit 1) as prev_bal_qty set date = '" & StrNewDate & "', bal_qty = prev_bal_qty - " & IntQTY & " where Date = '" & IntDate & "'"
+        Dim strQuery1 As String = "Update tbl_stockcard, (Select bal_qty from tbl_stockcard where stock_no = @p0 and tbl_stockcard.date < @p1 order by date desc limit 1) as prev_bal_qty set date = @p1, tbl_stockcard.bal_qty = prev_bal_qty.bal_qty - " & IntQTY & " where stock_no = @p0 and Date = @p2"
 
-        EditDatabase(strQuery1)
+        EditDatabase(strQuery1, StrStockNo, StrNewDate, IntDate)
 
         Dim strQuery2 As String = "Update tbl_stockcard set bal_qty = bal_qty - " & IntQTY & " where stock_no = '" & StrStockNo & "' and tbl_stockcard.date BETWEEN '" & IntDate & "' AND '" & StrNewDate & "'"
         EditDatabase(strQuery2)
