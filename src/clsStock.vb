@@ -252,7 +252,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
                     Dim strStockNumber As String = "S15-5030-1"
                     Dim strStockPO As String = "SPO15-5030-"
 
-                    Dim requiredLength As Integer = strStockNumber.Length
+                    Dim requiredLength As Integer = propertyNo.Split(" "c, "("c)(0).Length
 
                     Dim requiredLengthPO As Integer = strStockPO.Length
                     If propertyNo = "" Then
@@ -464,7 +464,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
                                             End Using
                                         Next
-                                    End If
+                                    Else
 
                                     For i As Integer = 1 To qty
 
@@ -517,6 +517,7 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
 
                                         End Using
                                     Next
+                                    End If
                                 Else
                                     Using command As New MySqlCommand(StrExportToPro, connection)
                                         command.Parameters.AddWithValue("@propertno", propertyNo)

@@ -67,11 +67,13 @@ Public Class ExcelTests
         UI.Fresh()
         Db.Exec("Insert into tbl_items (stock_no, items, description, unit, qty) Values ('', 'Laptop', 'Core i5', 'unit', 0)")
         Dim file = Workbook("Property No", {"2024-LP-01", "Laptop", "Core i5", "unit", 1, 45000, "ICT Equipment", "Registrar", "Maria Santos", "101"},
-                                           {"2024-LP-02 (A-C)", "Laptop", "Core i5", "unit", 3, 90000, "ICT Equipment", "Registrar", "Maria Santos", "101"})
+                                           {"2024-LP-02 (A-C)", "Laptop", "Core i5", "unit", 3, 90000, "ICT Equipment", "Registrar", "Maria Santos", "101"},
+                                           {"SPO24-0602-1 to 2", "Chair", "Plastic", "unit", 2, 2000, "Furniture", "Registrar", "Maria Santos", "101"})
         Dim shown = UI.Answer(Sub() Forms.frmMain.AddPropertyToolStripMenuItem.PerformClick(), OpenFile(file))
         Assert.Equal({"Data exported successfully."}, shown)
         Dim Holder = "|ICT Equipment|Registrar|Maria Santos"
-        Assert.Equal({"2024-LP-01|Laptop|Core i5|1|45000.00|101" & Holder, "2024-LP-02A|Laptop|Core i5|1|30000.00|101" & Holder, "2024-LP-02B|Laptop|Core i5|1|30000.00|101" & Holder, "2024-LP-02C|Laptop|Core i5|1|30000.00|101" & Holder},
+        Assert.Equal({"2024-LP-01|Laptop|Core i5|1|45000.00|101" & Holder, "2024-LP-02A|Laptop|Core i5|1|30000.00|101" & Holder, "2024-LP-02B|Laptop|Core i5|1|30000.00|101" & Holder, "2024-LP-02C|Laptop|Core i5|1|30000.00|101" & Holder,
+                      "SPO24-0602-1|Chair|Plastic|1|1000.00|101|Furniture|Registrar|Maria Santos", "SPO24-0602-2|Chair|Plastic|1|1000.00|101|Furniture|Registrar|Maria Santos"},
                      Rows("Select property_no, `desc`, add_desc, qty, amount, fund_cluster, pro_type, ini_office, ini_officer from tbl_property order by property_no"))
         Assert.Equal(4L, Db.Scalar("Select qty from tbl_items where items = 'Laptop'"))
     End Sub
