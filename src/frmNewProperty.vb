@@ -274,9 +274,12 @@ Public Class frmNewProperty
     End Sub
 
     Private Sub CBCode_LostFocus(sender As Object, e As EventArgs) Handles CBCode.LostFocus
-        ErrorProvider1.Clear()
-        ErrorProvider1.SetIconAlignment(CBCode, ErrorIconAlignment.MiddleLeft)
-        ErrorProvider1.SetError(CBCode, "Value not found in the list. Please select from the list or add new property type.")
+        If CBCode.Items.Contains(CBCode.Text) Then
+            ErrorProvider1.SetError(CBCode, "")
+        Else
+            ErrorProvider1.SetIconAlignment(CBCode, ErrorIconAlignment.MiddleLeft)
+            ErrorProvider1.SetError(CBCode, "Value not found in the list. Please select from the list or add new property type.")
+        End If
     End Sub
 
     Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click

@@ -188,12 +188,14 @@ Public Class frmNewPropertyCard
 
                 ' The logged-in user name from the main form is passed as the status argument.
                 Dim status As String = frmMain.lblUsername.Text
-                ' An employee must be picked from the list. Typed text with no SelectedItem leaves
-                ' this Nothing, and ToString throws.
-                Dim selectedEmployeeName As String = CBIssuedTo.SelectedItem.ToString()
-                ' A name that is not found yields the default key 0.
-                Dim selectedEmployeeId As Integer = employeeDictionary.FirstOrDefault(Function(pair) pair.Value = selectedEmployeeName).Key
-                PropertyCard.UpdateIssuedEMP(txtPropertyNo.Text.Trim(), CStr(selectedEmployeeId), status, CBOffice.Text.Trim(), txtFund.Text.Trim())
+                ' The holder is changed only when an employee is picked from the list; with none
+                ' picked it stays as it was.
+                If CBIssuedTo.SelectedItem IsNot Nothing Then
+                    Dim selectedEmployeeName As String = CBIssuedTo.SelectedItem.ToString()
+                    ' A name that is not found yields the default key 0.
+                    Dim selectedEmployeeId As Integer = employeeDictionary.FirstOrDefault(Function(pair) pair.Value = selectedEmployeeName).Key
+                    PropertyCard.UpdateIssuedEMP(txtPropertyNo.Text.Trim(), CStr(selectedEmployeeId), status, CBOffice.Text.Trim(), txtFund.Text.Trim())
+                End If
 
                 MsgBox("Property/Plant/Equipment successfully updated.", vbInformation, "Edit PPE Details")
             Else

@@ -350,7 +350,14 @@ Public Class PropertyTests
         Dim c = CType(UI.FindForm("frmPropertyCard"), frmPropertyCard)
         UI.Answer(Sub() c.cbProperty.SelectedItem = Chair)
         UI.Answer(Sub() c.cbProperty.SelectedItem = Laptop)
+        ' Saved without picking an employee, the card keeps its holder.
         Dim shown = UI.Answer(Sub() c.btnEdit.PerformClick(),
+                              New Action(Of Form)(Sub(form)
+                                                      CType(form, frmNewPropertyCard).btnSave.PerformClick()
+                                                      form.Close()
+                                                  End Sub), "Yes")
+        Assert.Equal({"Property/Plant/Equipment successfully updated.", "Juan Dela Cruz"}, {shown.Last(), Db.Scalar("Select from_officer from tbl_transfer where property_no = @p0", Laptop)})
+        shown = UI.Answer(Sub() c.btnEdit.PerformClick(),
                               New Action(Of Form)(Sub(form)
                                                       Dim n = CType(form, frmNewPropertyCard)
                                                       n.txtAddDesc.Text = "SN-9"
