@@ -100,14 +100,15 @@ Public Class frmSummaryPAR
         excelWorkSheet.Cells(31, 1) = PARName
         For i As Integer = 0 To DGRow - 1
             Count = Count + 1
-            ' From the 21st item on, a row is inserted at sheet row 27, taking the format of the
-            ' row below, and "---Nothing Follows---" goes in column D of row 27.
-            If i > 19 Then
+            ' At the 21st item, a row for each item past 20 and one more are inserted once below
+            ' sheet row 27, taking the format of the row below, and "---Nothing Follows---" goes
+            ' in column D of the last of them, under the last item.
+            If i = 20 Then
                 Dim DeleteRows As Integer = DGRow - 20
                 Dim DeleteRowsCount As Integer
                 DeleteRowsCount = DeleteRows + 1
+                Dim y As Integer = 27
                 For loopCtr As Integer = 1 To DeleteRowsCount
-                    Dim y As Integer = 26
                     Dim rangeAddress As String
                     y = y + 1
                     rangeAddress = "A" & y.ToString

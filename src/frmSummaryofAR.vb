@@ -371,8 +371,13 @@ Public Class frmSummaryofAR
             .cells(47, 7) = txtOfficer.Text
             'Supply Officer Name
             .cells(49, 3) = frmMain.lblUsername.Text.Trim
-            ' An eleventh item lands on rows 17 and 42. Those rows also receive the PAR numbers in
-            ' column 4, which is the Description column.
+            ' Past ten items, each copy gets a row more for each further item, inserted among its
+            ' item rows, so the items stay above its PAR number, date, office and reason.
+            For extra As Integer = 11 To DGItems.Rows.Count
+                .Range("A" & (count1 + 11)).EntireRow.Insert()
+                .Range("A17").EntireRow.Insert()
+                count1 += 1
+            Next
             For count = 0 To DGItems.Rows.Count - 1
                 numVal += 1
                 count1 += 1

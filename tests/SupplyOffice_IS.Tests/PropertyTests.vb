@@ -456,6 +456,12 @@ Public Class PropertyTests
                    Dim p As New clsProperty
                    p.SaveARDetails("2024-06-1", "Returned", "2024-06-03", "Accounting", "Juan Dela Cruz", "admin")
                    p.SaveARItems("2024-06-1", Laptop, "101")
+                   ' Ten more items take the receipt past its ten item rows.
+                   For i = 1 To 10
+                       PropertyData.Deliver("P-" & i.ToString("00"), "Stool", "Wooden", 500)
+                       PropertyData.Issue("P-" & i.ToString("00"), "ICS-2024-02-JDC1", 500)
+                       p.SaveARItems("2024-06-1", "P-" & i.ToString("00"), "101")
+                   Next
                    p.SaveARDetails("2024-07-2", "Damaged", "2024-07-10", "Registrar", "Maria Santos", "admin")
                    p.SaveARItems("2024-07-2", Chair, "101")
                End Sub)
@@ -479,6 +485,7 @@ Public Class PropertyTests
         Assert.Equal("2024-06-1", listed())
         UI.Run(Sub() PropertyData.Raise(s.DGList, "CellMouseClick", 2, 0))
         Dim sheet = PropertyData.Export(s.btnExport)
-        Assert.Equal({Laptop, "Laptop, Core i7, SN-1", "PAR-2024-02-JDC1", "Juan Dela Cruz", Laptop, ""}, PropertyData.Cells(sheet, "J7", "D7", "D17", "G22", "J32", "J8"))
+        Assert.Equal({Laptop, "Laptop, Core i7, SN-1", "P-10", "PAR-2024-02-JDC1, ICS-2024-02-JDC1", "Returned", "Juan Dela Cruz", "AR No.:", Laptop, "P-10", "PAR-2024-02-JDC1, ICS-2024-02-JDC1", "Juan Dela Cruz"},
+                     PropertyData.Cells(sheet, "J7", "D7", "J17", "D18", "D20", "G23", "H31", "J33", "J43", "D44", "G49"))
     End Sub
 End Class
