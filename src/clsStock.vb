@@ -249,7 +249,6 @@ Public Class clsStock
 ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 0, @fund, @pro_type, @office, @officer)"
                     Dim pattern As String = "\((.*?)\)"
 
-                    Dim strStockNumber As String = "S15-5030-1"
                     Dim strStockPO As String = "SPO15-5030-"
 
                     Dim requiredLength As Integer = propertyNo.Split(" "c, "("c)(0).Length
