@@ -138,8 +138,9 @@ Module ModConn
             Dim SQLCom As New MySqlCommand(StringCommand, SQLCon)
             AddValues(SQLCom, Values)
             SQLCom.ExecuteNonQuery
+        Finally
+            SQLCon.Close
         End Try
-        SQLCon.Close
     End Sub
     Public Sub OpenWindowsForm(ByVal FormName As String, ByVal FormText As String)
         Dim frmActive As Form
@@ -205,14 +206,20 @@ Module ModConn
             TheCode = "00101101111"
         End If
 
+        ' Each character stands for its value plus 32; in code set C that value is a pair of digits.
+        Dim TheValues As String = TheText
         If CodeLetter = "C" Or CodeLetter = "c" Then
             CheckSum = 105
             TheCode = "00101100011"
+            TheValues = ""
+            For CurrentCharLoc = 1 To Len(TheText) Step 2
+                TheValues = TheValues & ChrW(Val(Mid(TheText, CurrentCharLoc, 2)) + 32)
+            Next
         End If
 
-        For CurrentCharLoc = 1 To Len(TheText)
-            CheckSum = CheckSum + (Asc(Mid(TheText, CurrentCharLoc, 1)) - 32) * CurrentCharLoc
-            Select Case Asc(Mid(TheText, CurrentCharLoc, 1))
+        For CurrentCharLoc = 1 To Len(TheValues)
+            CheckSum = CheckSum + (AscW(Mid(TheValues, CurrentCharLoc, 1)) - 32) * CurrentCharLoc
+            Select Case AscW(Mid(TheValues, CurrentCharLoc, 1))
                 Case 32 : TheCode = TheCode & "00100110011"
                 Case 33 : TheCode = TheCode & "00110010011"
                 Case 34 : TheCode = TheCode & "00110011001"
@@ -472,8 +479,9 @@ Module ModConn
             AddValues(SQLCMD, Values)
             sdr = SQLCMD.ExecuteReader
             dt.Load(sdr, LoadOption.OverwriteChanges)
-            onlineCon.Close
         Catch ex As Exception
+        Finally
+            onlineCon.Close
         End Try
         Return dt
     End Function

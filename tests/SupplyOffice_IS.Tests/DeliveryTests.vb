@@ -122,18 +122,24 @@ Public Class DeliveryTests
         Assert.Equal({"4010-1|12|12|250.00|PO-1", "4010-2|20|0|10.00|PO-1"}, Rows("Select stock_no, qty, bal_qty, unit_price, po_num from tbl_stockcard order by id"))
         Assert.Equal({"026-5030-1|LAPTOP|SN-1|OFFICE EQUIPMENT|20000.00|PO-1|1"}, Rows("Select property_no, ppe, add_desc, pro_type, amount, po_num, is_deleted + 0 from tbl_property"))
 
-        ' Saved while connected, with the online server refusing the PO, it is stored once.
+        ' Saved while connected, with the online server refusing the PO, it is stored once, and
+        ' the refused insert's connection is closed, so a second save leaves no more open.
         Db.QueryOn(Configuration.ConfigurationManager.AppSettings("onlineconn"), "Drop table tbl_po_details")
-        UI.Run(Sub()
-                   Dim status = Forms.frmMain.tssNetStatus.Text
-                   Forms.frmMain.tssNetStatus.Text = "Connected"
-                   Try
-                       Call New clsPO().SaveNewPODetails("PO-2", "2026-01-06 09:00:00", "ACME TRADING", "JUAN CRUZ", "ADMIN", "01", "admin", "IAR-PO-2", "OR-2", "Main")
-                   Finally
-                       Forms.frmMain.tssNetStatus.Text = status
-                   End Try
-               End Sub)
+        Dim connections As New List(Of Long)
+        For i = 1 To 2
+            UI.Run(Sub()
+                       Dim status = Forms.frmMain.tssNetStatus.Text
+                       Forms.frmMain.tssNetStatus.Text = "Connected"
+                       Try
+                           Call New clsPO().SaveNewPODetails("PO-2", "2026-01-06 09:00:00", "ACME TRADING", "JUAN CRUZ", "ADMIN", "01", "admin", "IAR-PO-2", "OR-2", "Main")
+                       Finally
+                           Forms.frmMain.tssNetStatus.Text = status
+                       End Try
+                   End Sub)
+            connections.Add(CLng(Db.Scalar("Select count(*) from information_schema.processlist where db = @p0", New MySql.Data.MySqlClient.MySqlConnectionStringBuilder(Configuration.ConfigurationManager.AppSettings("onlineconn")).Database)))
+        Next
         Assert.Equal(1L, Db.Scalar("Select count(*) from tbl_po_details where po_num = 'PO-2'"))
+        Assert.Equal(connections(0), connections(1))
     End Sub
 
     <Fact>
