@@ -179,7 +179,7 @@ Public Class frmAcknowledgementReceipt
             Dim count As Integer = dgList.Rows.Count() - 2
             'Remove duplicate
             For duprow As Integer = 0 To count
-                If currentCell = dgList.Rows(duprow).Cells(e.ColumnIndex).Value.ToString And e.RowIndex <> duprow Then
+                If currentCell = Convert.ToString(dgList.Rows(duprow).Cells(e.ColumnIndex).Value) And e.RowIndex <> duprow Then
                     MsgBox("Item already selected. Please selected other PPE in the list if available.", MsgBoxStyle.Information, "Duplicate Entry")
                     dgList.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ""
                     Exit Sub

@@ -309,6 +309,8 @@ Public Class PropertyTests
                            PropertyData.Raise(a.dgList, "CellMouseClick", a.clmPropertyNo.Index, r)
                        Next
                        If no = 1 Then PropertyData.Raise(a.dgList, "CellMouseClick", 0, 2)
+                       ' A description edit while a listed row has no description yet
+                       If no = 2 Then a.dgList.Rows.Add() : PropertyData.Raise(a.dgList, "CellEndEdit", a.clmDesc.Index, 0)
                    End Sub)
             Assert.Equal(month & no, UI.Run(Function() a.lblARNo.Text))
             Assert.Equal({"Record saved."}, UI.Answer(Sub() a.btnSave.PerformClick()))
