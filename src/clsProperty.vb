@@ -238,7 +238,7 @@ Public Class clsProperty
 
                                 If propertyNumberIterate = proNoFinalize Then
                                     CheckSimilat = False
-
+                                    cm = 0
                                     Exit For
                                 ElseIf frmNewDelivery.f.dgDelivery.Rows.Count = cm Then
                                     CheckSimilat = True
@@ -1019,11 +1019,12 @@ Public Class clsProperty
                             Dim cm As Integer
                             For Each dgRow As DataGridViewRow In frmNewDelivery.f.dgDelivery.Rows
                                 cm += 1
-                                Dim propertyNumberIterate As String = row.Cells("clmPropertyNo").Value.ToString
+                                Dim propertyNumberIterate As String = dgRow.Cells("clmPropertyNo").Value.ToString
                                 y1 = GetOrigPN & "(" & CharacterIncrement(LoopAdder) & ")"
 
                                 If propertyNumberIterate = y1 Then
                                     CheckChild = False
+                                    cm = 0
                                     Exit For
                                 ElseIf frmNewDelivery.f.dgDelivery.Rows.Count = cm Then
                                     CheckChild = True
@@ -1050,10 +1051,11 @@ Public Class clsProperty
                             Dim cm As Integer
                             For Each dgRow As DataGridViewRow In frmNewDelivery.f.dgDelivery.Rows
                                 cm += 1
-                                Dim propertyNumberIterate As String = row.Cells("clmPropertyNo").Value.ToString
+                                Dim propertyNumberIterate As String = dgRow.Cells("clmPropertyNo").Value.ToString
                                 y1 = newPropertyNo
                                 If propertyNumberIterate = y1 Then
                                     CheckSimilat = False
+                                    cm = 0
 
                                     Exit For
                                 ElseIf frmNewDelivery.f.dgDelivery.Rows.Count = cm Then
