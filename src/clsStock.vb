@@ -214,8 +214,11 @@ Public Class clsStock
     Public Shared Sub ExportDataToMySQL(excelFilePath As String)
         ' Create Excel application object
         Dim excelApp As New Microsoft.Office.Interop.Excel.Application()
-        Dim workbook As Microsoft.Office.Interop.Excel.Workbook = excelApp.Workbooks.Open(excelFilePath)
-        Dim worksheet As Microsoft.Office.Interop.Excel.Worksheet = workbook.Sheets("Sheet1") ' Change the sheet name if needed
+        Dim workbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim worksheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Try
+        workbook = excelApp.Workbooks.Open(excelFilePath)
+        worksheet = workbook.Sheets("Sheet1") ' Change the sheet name if needed
 
         ' Establish MySQL connection
         Using connection As New MySqlConnection(StrConnection)
@@ -561,12 +564,14 @@ ini_officer) VALUES (@propertno, @description, @add_desc, @unit, @qty, @amount, 
             Next
         End Using
 
-        ' Close the workbook and release resources
-        workbook.Close()
+        Finally
+        ' Close the workbook and release resources, also after the format message or an error
+        If workbook IsNot Nothing Then workbook.Close()
         excelApp.Quit()
-        If System.Runtime.InteropServices.Marshal.IsComObject(worksheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(worksheet)
-        If System.Runtime.InteropServices.Marshal.IsComObject(workbook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(workbook)
+        If worksheet IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(worksheet) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(worksheet)
+        If workbook IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(workbook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(workbook)
         If System.Runtime.InteropServices.Marshal.IsComObject(excelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+        End Try
     End Sub
     Public Function DisplayRecord(ByVal StrType As String) As String
 
